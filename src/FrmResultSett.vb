@@ -1,0 +1,167 @@
+Imports ODBCCLayer.CLayer
+
+''' <summary>
+''' Dialog that loads the footer texts, positions and page heights from result_settings and writes
+''' them back.
+''' </summary>
+Public Class FrmResultSett
+
+    Private Sub FrmResultSett_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Dim dr As DataRow = getDataRow("select * from result_settings where item_name='middle_footer'")
+        If Not (dr Is Nothing) Then
+            Dim txt As String = CStr(dr.Item("item_text"))
+            ' Expects item_text to hold three parts joined by '#', as written on save; a '#' typed
+            ' inside a line becomes an extra separator when reloaded.
+            Dim arr As String() = txt.Split(New Char() {CChar("#")})
+            TxtMF1.Text = arr(0)
+            TxtMF2.Text = arr(1)
+            TxtMF3.Text = arr(2)
+            TxtMFLeft.Text = CStr(dr.Item("item_x"))
+            TxtMFTop.Text = CStr(dr.Item("item_y"))
+        Else
+            ' Used when the row is missing; a single space matches what Save stores for a blank
+            ' line.
+            TxtMF1.Text = " "
+            TxtMF2.Text = " "
+            TxtMF3.Text = " "
+            TxtMFLeft.Text = "5000"
+            TxtMFTop.Text = "25"
+        End If
+
+        dr = getDataRow("select * from result_settings where item_name='right_footer'")
+        If Not (dr Is Nothing) Then
+            Dim txt As String = CStr(dr.Item("item_text"))
+            Dim arr As String() = txt.Split(New Char() {CChar("#")})
+            TxtRF1.Text = arr(0)
+            TxtRF2.Text = arr(1)
+            TxtRF3.Text = arr(2)
+            TxtRFLeft.Text = CStr(dr.Item("item_x"))
+            TxtRFTop.Text = CStr(dr.Item("item_y"))
+        Else
+            TxtRF1.Text = " "
+            TxtRF2.Text = " "
+            TxtRF3.Text = " "
+            TxtRFLeft.Text = "7895"
+            TxtRFTop.Text = "25"
+        End If
+
+        dr = getDataRow("select * from result_settings where item_name='bottom_footer'")
+        If Not (dr Is Nothing) Then
+            Dim txt As String = CStr(dr.Item("item_text"))
+            Dim arr As String() = txt.Split(New Char() {CChar("#")})
+            TxtBF.Text = arr(0)
+            TxtBFLeft.Text = CStr(dr.Item("item_x"))
+            TxtBFTop.Text = CStr(dr.Item("item_y"))
+        Else
+            TxtBF.Text = " "
+            TxtBFLeft.Text = "7895"
+            TxtBFTop.Text = "25"
+        End If
+
+        ' This row stores the header height in item_x and the footer height in item_y.
+        dr = getDataRow("select * from result_settings where item_name='height'")
+        If Not (dr Is Nothing) Then
+            TxtHHeight.Text = CStr(dr.Item("item_x"))
+            TxtFHeight.Text = CStr(dr.Item("item_y"))
+        Else
+            TxtHHeight.Text = "3070"
+            TxtFHeight.Text = "3261"
+        End If
+    End Sub
+
+    Private Sub ButtSave_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        ' Blank lines are saved as one space, so the joined text always keeps three parts.
+        If TxtMF1.Text.Trim = "" Then TxtMF1.Text = " "
+        If TxtMF2.Text.Trim = "" Then TxtMF2.Text = " "
+        If TxtMF3.Text.Trim = "" Then TxtMF3.Text = " "
+        Dim errstr As String = ""
+        ' The positions go into the SQL unquoted, so they must pass IsNumeric before the update is
+        ' built.
+        If Not IsNumeric(TxtMFTop.Text) Then
+            errstr = "-> Invalid Top Position for Middle Footer" & vbCrLf
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtMFTop.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(TxtMFLeft.Text) Then
+            errstr &= "-> Invalid Left Position for Middle Footer" & vbCrLf
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtMFLeft.Focus()
+            Exit Sub
+        End If
+
+        ' Each footer is written before the next one is checked, so an invalid later field leaves
+        ' the earlier footers already saved.
+        Dim str As String = TxtMF1.Text & "#" & TxtMF2.Text & "#" & TxtMF3.Text
+        ' Single quotes are doubled for the string literal. This is an UPDATE only, so a row
+        ' missing from the table gets nothing stored.
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & TxtMFLeft.Text & ", item_y=" & TxtMFTop.Text & " where item_name='middle_footer'")
+
+        If TxtRF1.Text.Trim = "" Then TxtRF1.Text = " "
+        If TxtRF2.Text.Trim = "" Then TxtRF2.Text = " "
+        If TxtRF3.Text.Trim = "" Then TxtRF3.Text = " "
+        'check rf
+        If Not IsNumeric(TxtRFTop.Text) Then
+            errstr = "-> Invalid Top Position for Right Footer" & vbCrLf
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtRFTop.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(TxtRFLeft.Text) Then
+            errstr &= "-> Invalid Left Position for Right Footer" & vbCrLf
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtRFLeft.Focus()
+            Exit Sub
+        End If
+
+        str = TxtRF1.Text & "#" & TxtRF2.Text & "#" & TxtRF3.Text
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & TxtRFLeft.Text & ", item_y=" & TxtRFTop.Text & " where item_name='right_footer'")
+
+        If TxtBF.Text.Trim = "" Then TxtBF.Text = " "
+        If Not IsNumeric(TxtBFTop.Text) Then
+            errstr = "-> Invalid Top Position for Bottom Footer" & vbCrLf
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtBFTop.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(TxtBFLeft.Text) Then
+            errstr &= "-> Invalid Left Position for Bottom Footer" & vbCrLf
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtBFLeft.Focus()
+            Exit Sub
+        End If
+
+        str = TxtBF.Text
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & TxtBFLeft.Text & ", item_y=" & TxtBFTop.Text & " where item_name='bottom_footer'")
+
+        If Not IsNumeric(TxtHHeight.Text) Then
+            errstr = "Invalid Header Height"
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtHHeight.Focus()
+            Exit Sub
+        End If
+        If Not IsNumeric(TxtFHeight.Text) Then
+            errstr = "Invalid Footer Height"
+            MsgBox(errstr, MsgBoxStyle.Exclamation, "Error")
+            TxtFHeight.Focus()
+            Exit Sub
+        End If
+
+        executeUpdate("update result_settings SET item_x=" & TxtHHeight.Text & ", item_y=" & TxtFHeight.Text & " where item_name='height'")
+
+        MsgBox("Changes have been saved", MsgBoxStyle.Information, "Save")
+    End Sub
+
+    Private Sub BtnDel_Click(sender As System.Object, e As System.EventArgs) Handles BtnDel.Click
+        ' Disposing closes the form without saving.
+        Me.Dispose()
+    End Sub
+
+    Private Sub BtnSave_Click(sender As System.Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub BtnClose_Click(sender As System.Object, e As System.EventArgs)
+
+    End Sub
+End Class
