@@ -2046,7 +2046,7 @@ Partial Class FrmMain
         DataGridViewCellStyle6.Format = "#0.00"
         Me.BAmt.DefaultCellStyle = DataGridViewCellStyle6
         Me.BAmt.HeaderText = "Balance"
-        Me.BAmt.Name = "BAmt"
+        Me.BAmt.Name = "bamt"
         Me.BAmt.ReadOnly = True
         Me.BAmt.Visible = False
         Me.BAmt.Width = 70

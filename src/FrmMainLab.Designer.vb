@@ -1298,7 +1298,7 @@ Partial Class FrmMainLab
         DataGridViewCellStyle8.Format = "#0.00"
         Me.BAmt.DefaultCellStyle = DataGridViewCellStyle8
         Me.BAmt.HeaderText = "Balance"
-        Me.BAmt.Name = "BAmt"
+        Me.BAmt.Name = "bamt"
         Me.BAmt.ReadOnly = True
         Me.BAmt.Visible = False
         Me.BAmt.Width = 70

@@ -2169,7 +2169,7 @@ Partial Class FrmMainUser
         DataGridViewCellStyle12.Format = "#0.00"
         Me.BAmt.DefaultCellStyle = DataGridViewCellStyle12
         Me.BAmt.HeaderText = "Balance"
-        Me.BAmt.Name = "BAmt"
+        Me.BAmt.Name = "bamt"
         Me.BAmt.ReadOnly = True
         Me.BAmt.Visible = False
         Me.BAmt.Width = 70

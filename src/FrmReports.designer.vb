@@ -1,5 +1,10 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmReports
     Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1133,4 +1138,63 @@ Partial Class FrmReports
 
     End Sub
 
+    Friend WithEvents PayRecTableStyle1 As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents SlipNoBoxColumn40 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents aDateBoxColumn41 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents scodeBoxColumn42 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents CnameBoxColumn43 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents SNameTextBoxColumn47 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents RamtBoxColumn44 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents PAMtTextBoxColumn47 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents pmodeBoxColumn45 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents pnameBoxColumn46 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents pdateBoxColumn47 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents pdescBoxColumn48 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TableDrReport As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents DataGridTextBoxColumn1 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn2 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn17 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn3 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn4 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn5 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn6 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn7 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn13 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn14 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn15 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn16 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn18 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn21 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TableDeptReports As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents ClmRefNo As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn9 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn22 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn10 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn24 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn23 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn11 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn27 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn12 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn25 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn26 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridDrDeptReport As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents DataGridTextBoxColumn19 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGridTextBoxColumn20 As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents DataGriddrlxe As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents TextBoxRefNo As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents dTextbdate As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TextBoxpname As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TextBoxLabAmt As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TextBoxXRay As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TextBoxECG As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TextBoxTot As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents Lab2 As System.Windows.Forms.Label
+    Friend WithEvents BtnOk As System.Windows.Forms.Button
+    Friend WithEvents PDlg As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents Prn As System.Windows.Forms.PrintDialog
+    Friend WithEvents PDoc As System.Drawing.Printing.PrintDocument
+    Friend WithEvents G3 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnPrintD As System.Windows.Forms.Button
+    Friend WithEvents BtnPrintC As System.Windows.Forms.Button
+    Friend WithEvents BtnClose As System.Windows.Forms.Button
 End Class

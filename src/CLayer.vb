@@ -1,6 +1,8 @@
-Imports System.Data.OleDb
+Imports System.Configuration
+Imports System.Data.Common
 
-Public Class CLayerxxx
+Namespace Global.ODBCCLayer
+Public Class CLayer
     ''' <summary>
     ''' These are shared session values, set once and read by every form.
     ''' </summary>
@@ -8,13 +10,120 @@ Public Class CLayerxxx
     Public Shared userName As String
     Public Shared userMode As String
     Public Shared CompName As String
-    Private Shared c As OleDbConnection
-    Private Shared ccmd As OleDbCommand
+    Private Shared c As DbConnection
+    Private Shared ccmd As DbCommand
+    Private Shared trans As DbTransaction
     ''' <summary>
-    ''' The database file is expected in the application's startup folder. The Jet 4.0 provider only
-    ''' loads in a 32-bit process.
+    ''' The labdb connection of App.config, whose provider is registered under
+    ''' system.data/DbProviderFactories. The database file is labdb2017.mdb in the startup folder.
     ''' </summary>
-    Public Shared str As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\labdb.mdb;Persist Security Info=False;Jet OLEDB:Database Password=" & "<db-password>"
+    Public Shared str As String = ConfigurationManager.ConnectionStrings("labdb").ConnectionString
+    Private Shared factory As DbProviderFactory = DbProviderFactories.GetFactory(ConfigurationManager.ConnectionStrings("labdb").ProviderName)
+
+#Region "Data access"
+    Private Shared Function connection() As DbConnection
+        If c Is Nothing Then
+            c = factory.CreateConnection()
+            c.ConnectionString = str
+        End If
+        If c.State <> ConnectionState.Open Then c.Open()
+        Return c
+    End Function
+
+    Private Shared Function command(ByVal sql As String, ByVal values() As Object) As DbCommand
+        ccmd = connection().CreateCommand()
+        ccmd.CommandText = sql
+        ccmd.Transaction = trans
+        For Each v As Object In values
+            Dim p As DbParameter = ccmd.CreateParameter()
+            p.Value = v
+            ccmd.Parameters.Add(p)
+        Next
+        Return ccmd
+    End Function
+
+    ''' <summary>
+    ''' The first column of the first row, or Nothing when there is no row or the value is NULL
+    ''' (the dashboards pass a sum over no rows straight to Val). Values for ? placeholders follow
+    ''' the SQL, in order.
+    ''' </summary>
+    Public Shared Function getValue(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Dim t As DataTable = getDataTable(sql, values)
+        If t.Rows.Count = 0 OrElse t.Rows(0)(0) Is DBNull.Value Then Return Nothing
+        Return t.Rows(0)(0)
+    End Function
+
+    Public Shared Function getDataTable(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Return getDataSet(sql, values).Tables(0)
+    End Function
+
+    ''' <summary>
+    ''' The first row, or Nothing when there is none.
+    ''' </summary>
+    Public Shared Function getDataRow(ByVal sql As String, ByVal ParamArray values() As Object) As DataRow
+        Dim t As DataTable = getDataTable(sql, values)
+        If t.Rows.Count = 0 Then Return Nothing
+        Return t.Rows(0)
+    End Function
+
+    Public Shared Function getDataSet(ByVal sql As String, ByVal ParamArray values() As Object) As DataSet
+        Dim ds As New DataSet
+        Dim da As DbDataAdapter = factory.CreateDataAdapter()
+        da.SelectCommand = command(sql, values)
+        da.Fill(ds)
+        Return ds
+    End Function
+
+    ''' <summary>
+    ''' Runs the statement and returns the number of rows it changed. Errors reach the caller.
+    ''' </summary>
+    Public Shared Function executeUpdate(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Return command(sql, values).ExecuteNonQuery()
+    End Function
+
+    ''' <summary>
+    ''' Runs the statement in the transaction that beginTrans opened. A failed statement rolls the
+    ''' transaction back before the error reaches the caller.
+    ''' </summary>
+    Public Shared Function exeUpdate(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Try
+            Return command(sql, values).ExecuteNonQuery()
+        Catch
+            If trans IsNot Nothing Then
+                trans.Rollback()
+                trans = Nothing
+            End If
+            Throw
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' True when the query returns any row.
+    ''' </summary>
+    Public Shared Function check(ByVal sql As String, ByVal ParamArray values() As Object) As Boolean
+        Return getDataTable(sql, values).Rows.Count > 0
+    End Function
+
+    ''' <summary>
+    ''' Clears the list and adds the first column of each row.
+    ''' </summary>
+    Public Shared Sub fillList(ByVal list As Object, ByVal sql As String, ByVal ParamArray values() As Object)
+        list.Items.Clear()
+        For Each r As DataRow In getDataTable(sql, values).Rows
+            list.Items.Add(r(0).ToString())
+        Next
+    End Sub
+
+    Public Shared Sub beginTrans()
+        trans = connection().BeginTransaction()
+    End Sub
+
+    Public Shared Sub commitTrans()
+        If trans IsNot Nothing Then trans.Commit()
+        trans = Nothing
+    End Sub
+#End Region
+
 
 
 #Region "Doller Amount in Words"
@@ -201,3 +310,4 @@ Public Class CLayerxxx
 
 #End Region
 End Class
+End Namespace

@@ -1,0 +1,3 @@
+Public Class FrmAccEntry
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmPatHistory
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmPatVisit
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmRTFResult
+    Inherits System.Windows.Forms.Form
+End Class

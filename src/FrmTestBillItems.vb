@@ -1,0 +1,3 @@
+Public Class FrmTestBillItems
+    Inherits System.Windows.Forms.Form
+End Class

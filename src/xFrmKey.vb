@@ -1,0 +1,22 @@
+''' <summary>
+''' Activation key entry, such as a raise of the bill-number limit (ActicationType "BILL"). No key
+''' is made or accepted here: every key is refused.
+''' </summary>
+Public Class xFrmKey
+    Inherits System.Windows.Forms.Form
+    Public ActicationType As String = ""
+    Friend WithEvents TxtKey As New TextBox
+    Friend WithEvents BtnOk As New Button
+
+    Public Sub New()
+        ClientSize = New Size(320, 80)
+        TxtKey.SetBounds(12, 12, 296, 20)
+        BtnOk.SetBounds(228, 44, 80, 26)
+        BtnOk.Text = "Activate"
+        Controls.AddRange(New Control() {TxtKey, BtnOk})
+    End Sub
+
+    Private Sub BtnOk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnOk.Click
+        MsgBox("Invalid key.", MsgBoxStyle.Exclamation, Text)
+    End Sub
+End Class

@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Builds obratec and its tests and runs the tests under Mono in a virtual display.
+# Installs what a new machine lacks.
+set -euo pipefail
+cd "$(dirname "$0")"
+source ./tools.sh
+dotnet build tests/obratec.Tests/obratec.Tests.vbproj -c Release -nologo -v q
+rm -f tests/obratec.Tests/bin/Release/net48/labdb2017.mdb
+start_services
+trap stop_services EXIT
+export MONO_IOMAP=all
+xvfb-run -a mono "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+  tests/obratec.Tests/bin/Release/net48/obratec.Tests.dll -parallel none -noshadow "$@"
