@@ -8,4 +8,4 @@ start_services
 trap stop_services EXIT
 export MONO_IOMAP=all
 cd src/bin/Release/net48
-if [ -n "${DISPLAY:-}" ]; then mono obratec.exe; else xvfb-run -a -s "-screen 0 1366x768x24" mono obratec.exe; fi
+if [ -n "${DISPLAY:-}" ]; then mono obratec.exe; else xvfb-run -a -s "-screen 0 1920x1080x24" mono obratec.exe; fi

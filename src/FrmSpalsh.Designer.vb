@@ -44,7 +44,7 @@ Partial Class FrmSpalsh
         'BtnOk
         '
         Me.BtnOk.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.BtnOk.Location = New System.Drawing.Point(300, 110)
+        Me.BtnOk.Location = New System.Drawing.Point(400, 110)
         Me.BtnOk.Name = "BtnOk"
         Me.BtnOk.Size = New System.Drawing.Size(80, 26)
         Me.BtnOk.Text = "OK"
@@ -52,7 +52,7 @@ Partial Class FrmSpalsh
         'FrmSpalsh
         '
         Me.AcceptButton = Me.BtnOk
-        Me.ClientSize = New System.Drawing.Size(400, 150)
+        Me.ClientSize = New System.Drawing.Size(500, 150)
         Me.Controls.Add(Me.LabTitle)
         Me.Controls.Add(Me.LabVersion)
         Me.Controls.Add(Me.LabLab)
