@@ -54,13 +54,15 @@ Friend Class ToExcel
         xcol = 2
 
         Dim opdate As String = ""
+        ' Tot is Shared, so it starts again at zero here; otherwise the total would carry the
+        ' sums of earlier exports in the same process.
+        Tot = 0
         For Jex As Integer = 0 To dt.Rows.Count - 1
             Dim dr As DataRow = dt.Rows(Jex)
             xcol = 2
             Dim pname = dr("pname").ToString()
-            ' Tot is Shared and is not cleared in this method, so the sum carries over from any
-            ' earlier export in the same process. The String is converted to a number, added to,
-            ' and stored back as text; for example, "150" + 49.5 gives "199.5".
+            ' The String is converted to a number, added to, and stored back as text; for example,
+            ' "150" + 49.5 gives "199.5".
             Tot = Tot + Val(dr("namt"))
             ' The amount is written as text with two decimals, padded on the left to 10
             ' characters; for example, 49.5 becomes "     49.50".
@@ -104,7 +106,6 @@ Friend Class ToExcel
         interity.Font.Bold = True
         interity.Font.Size = 12
         interity.Borders.Color = RGB(0, 0, 0)
-        ' This writes the shared total, which includes sums from earlier calls, if any.
         sheet.Cells(xrow, xcol + 5) = Tot
 
     End Sub
@@ -159,12 +160,11 @@ Friend Class ToExcel
         xcol = 2
 
         Dim opdate As String = ""
+        Tot = 0
         For Jex As Integer = 0 To dt.Rows.Count - 1
             Dim dr As DataRow = dt.Rows(Jex)
             xcol = 2
             Dim pname = dr("pname").ToString()
-            ' This adds into the same shared Tot as exportToExcel, so both lists accumulate into
-            ' one running total.
             Tot = Tot + Val(dr("namt"))
             Dim amt = Format(Val(dr("namt")), "0.00").PadLeft(10, " "c)
             sheet.Cells(xrow, xcol) = dr("refno")
