@@ -277,7 +277,7 @@ Partial Public Class FrmReports
         LabFoot.Text = ""
     End Sub
 
-    Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         ' MyType picks the report. DeptReports and DeptNetColl both load the same department
         ' report.
         Select Case MyType
@@ -311,8 +311,78 @@ Partial Public Class FrmReports
                 load_User_Result_Report()
         End Select
     End Sub
+    ''' <summary>
+    ''' Prints one page of the department test summary ("View All") from the DataSet bound to
+    ''' DataGrid1: test name, amount and count per row, with the amount and test totals on the last
+    ''' page. Rows and totals carry across pages through i, tr and tp, as in PrintDeptReport.
+    ''' </summary>
     Public Sub print_deptSummary(ByRef e As System.Drawing.Printing.PrintPageEventArgs)
-
+        Dim dr As DataRow
+        Dim g As Graphics = e.Graphics
+        Dim pn As New Pen(System.Drawing.Color.Black)
+        Dim lblfont As System.Drawing.Font
+        Dim gx As Integer = leftX
+        Dim gy As Integer = topX
+        Dim vy As Integer = 700
+        Dim x As String
+        dr = getDataRow("select * from billtext")
+        If Not dr Is Nothing Then
+            x = dr("cname")
+        Else
+            x = "THE COMPANY NAME "
+        End If
+        Dim strary() As String = x.Split("$")
+        lblfont = New System.Drawing.Font("Times New Roman", 16, FontStyle.Regular)
+        g.DrawString(strary(0), lblfont, pn.Brush, 50, 20)
+        lblfont = New System.Drawing.Font("Times New Roman", 12, FontStyle.Regular)
+        g.DrawString("Department wise Test Summary from " & Format(Dtp1.Value, "dd-MM-yy") & " to " & Format(Dtp2.Value, "dd-MM-yy"), lblfont, pn.Brush, 50, 45)
+        pn.DashStyle = Drawing2D.DashStyle.Dot
+        g.DrawLine(pn, gx, gy - 5, vy, gy - 5)
+        lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
+        g.DrawString("Sl.No.", lblfont, pn.Brush, gx, gy + 2)
+        g.DrawString("Test Name", lblfont, pn.Brush, gx + 55, gy + 2)
+        g.DrawString("Amount", lblfont, pn.Brush, gx + 420, gy + 2)
+        g.DrawString("No. of Tests", lblfont, pn.Brush, gx + 520, gy + 2)
+        gy += 20
+        g.DrawLine(pn, gx, gy, vy, gy)
+        gy = gy + 1
+        gx = leftX + 3
+        Dim dt As DataTable = CType(DataGrid1.DataSource, DataSet).Tables(0)
+        Dim str As String
+        lblfont = New System.Drawing.Font("Courier New", 12, FontStyle.Regular)
+        While 1
+            dr = dt.Rows(i)
+            g.DrawString(i + 1, lblfont, pn.Brush, gx, gy + 2)
+            g.DrawString(dr("iname"), lblfont, pn.Brush, gx + 50, gy + 2)
+            tr += Val(dr("irate1"))
+            str = Format(Val(dr("irate1")), "0.00").PadLeft(15, " ")
+            g.DrawString(str, lblfont, pn.Brush, gx + 330, gy + 2)
+            tp += Val(dr("tcount"))
+            str = Format(Val(dr("tcount")), "0").PadLeft(10, " ")
+            g.DrawString(str, lblfont, pn.Brush, gx + 500, gy + 2)
+            gy += 25
+            i += 1
+            If i = dt.Rows.Count Then
+                nextpage = False
+                Exit While
+            ElseIf gy + 100 > e.PageBounds.Height Then
+                nextpage = True
+                Exit While
+            End If
+        End While
+        gy = gy + 1
+        g.DrawLine(pn, gx, gy, vy, gy)
+        If nextpage = True Then
+            g.DrawString("Page :" & pageno & ", Cont...", lblfont, pn.Brush, gx, gy + 1)
+            e.HasMorePages = True
+            pageno += 1
+        Else
+            lblfont = New System.Drawing.Font("Arial", 11, FontStyle.Regular)
+            g.DrawString("Total Amount:" & Format(tr, "0.00"), lblfont, pn.Brush, gx + 150, gy + 2)
+            g.DrawString("Total Test :" & Format(tp, "0"), lblfont, pn.Brush, gx + 400, gy + 2)
+            g.DrawLine(pn, gx, gy + 22, vy, gy + 22)
+            g.DrawString("Page :" & pageno & ",END.", lblfont, pn.Brush, gx, gy + 2)
+        End If
     End Sub
 
 End Class

@@ -317,7 +317,7 @@ Partial Public Class FrmReports
     ''' Resets all paging state and totals. Without this, a second print from the same form would
     ''' start at the old row index and add to the old totals.
     ''' </summary>
-    Private Sub PDoc_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PDoc_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PDoc.BeginPrint
         currRow = 1
         leftX = 50
         topX = 100
@@ -335,7 +335,7 @@ Partial Public Class FrmReports
         pageno = 1
     End Sub
 
-    Private Sub PDoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PDoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PDoc.PrintPage
 
         Select Case MyType
 
@@ -408,7 +408,7 @@ Partial Public Class FrmReports
 
     End Sub
 
-    Private Sub DataGrid1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DataGrid1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid1.MouseDoubleClick
 
         Dim frm As New FrmResults
 
@@ -442,7 +442,7 @@ Partial Public Class FrmReports
 
     End Sub
 
-    Private Sub DataGrid1_Navigate(ByVal sender As Object, ByVal ne As System.Windows.Forms.NavigateEventArgs)
+    Private Sub DataGrid1_Navigate(ByVal sender As Object, ByVal ne As System.Windows.Forms.NavigateEventArgs) Handles DataGrid1.Navigate
 
     End Sub
 
@@ -476,10 +476,10 @@ Partial Public Class FrmReports
     End Sub
 
 
-    Private Sub FrmReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
-    Private Sub BtnPrintD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPrintD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintD.Click
 
     End Sub
 #End Region

@@ -161,6 +161,9 @@ Partial Public Class FrmReports
                 BtnPrintD.Visible = False
                 Panel1.Visible = False
                 BtnPrintC.Visible = True
+                DataGrid1.Location = DgvBillDetails.Location
+                DataGrid1.Size = DgvBillDetails.Size
+                DataGrid1.Visible = True
                 load_ueser_Result_summary()
             Case FrmRecPayViewType.PendingResults
                 Me.Text = "Pending Results"
@@ -190,6 +193,7 @@ Partial Public Class FrmReports
                 Lab1.Text = "Select Department"
                 Me.Text = "Department wise Test Summary"
                 fillList(List1, "select distinct idept from test_mas order by idept")
+                BtnPrintC.Visible = True
                 LabFoot.Width = LabFoot.Width + BtnPrintD.Width
                 Panel1.Visible = True
                 List1.Items.Insert(0, "View All")
@@ -202,6 +206,9 @@ Partial Public Class FrmReports
                 Lab1.Visible = False
                 BtnPrintD.Visible = False
                 Panel1.Visible = False
+                DataGrid1.Location = DgvBillDetails.Location
+                DataGrid1.Size = DgvBillDetails.Size
+                DataGrid1.Visible = True
                 load_DeptReport()
             Case FrmRecPayViewType.TestRepots
                 Lab1.Text = "Select Test"
@@ -227,6 +234,9 @@ Partial Public Class FrmReports
                 Lab1.Visible = True
                 Panel1.Visible = True
                 BtnPrintD.Visible = False
+                DataGrid1.Location = DgvBillDetails.Location
+                DataGrid1.Size = DgvBillDetails.Size
+                DataGrid1.Visible = True
             Case FrmRecPayViewType.UserBilling
                 LabFoot.Width = LabFoot.Width + BtnPrintD.Width
                 List1.Items.Clear()
@@ -237,13 +247,16 @@ Partial Public Class FrmReports
                 Lab1.Visible = True
                 Panel1.Visible = True
                 BtnPrintD.Visible = False
+                DataGrid1.Location = DgvBillDetails.Location
+                DataGrid1.Size = DgvBillDetails.Size
+                DataGrid1.Visible = True
             ' An unknown MyType shows an error and leaves every optional control hidden.
             Case Else
                 MsgBox("MyType Error")
                 Exit Sub
         End Select
     End Sub
-    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         ' Dispose closes the form and frees its controls, so this instance cannot be shown again.
         Me.Dispose()
     End Sub
@@ -252,7 +265,7 @@ Partial Public Class FrmReports
     ''' Prints from DataGrid1's data source only, through the shared PDoc preview. Report types not
     ''' listed in the Select below do nothing.
     ''' </summary>
-    Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrintC.Click
         Dim dt As DataTable
         Dim ret As Object = DataGrid1.DataSource
         If TypeOf ret Is DataTable Then
@@ -312,7 +325,7 @@ Partial Public Class FrmReports
     ''' Reloads the report each time the selection changes, using the report type that setup_Form
     ''' set up the list for. Report types without a list are not handled here.
     ''' </summary>
-    Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
         Select Case MyType
             Case FrmRecPayViewType.DrReport
                 load_DrReport()
