@@ -158,7 +158,6 @@ Partial Class FrmReports
         Me.DataGrid1.SelectionForeColor = System.Drawing.Color.White
         Me.DataGrid1.Size = New System.Drawing.Size(804, 357)
         Me.DataGrid1.TabIndex = 1
-        Me.DataGrid1.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.PayRecTableStyle1, Me.TableDrReport, Me.TableDeptReports, Me.DataGridDrDeptReport, Me.DataGriddrlxe, Me.MonthlyStyle1})
         Me.DataGrid1.Visible = False
         '
         'PayRecTableStyle1
@@ -635,6 +634,9 @@ Partial Class FrmReports
         Me.DataGridTextBoxColumn29.HeaderText = "Net Amount"
         Me.DataGridTextBoxColumn29.MappingName = "namt"
         Me.DataGridTextBoxColumn29.Width = 200
+        ' The table styles join the grid once their mapping names are set: Mono refuses a second
+        ' style with the same (still empty) mapping name.
+        Me.DataGrid1.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.PayRecTableStyle1, Me.TableDrReport, Me.TableDeptReports, Me.DataGridDrDeptReport, Me.DataGriddrlxe, Me.MonthlyStyle1})
         '
         'Dtp1
         '
