@@ -133,7 +133,9 @@ Partial Class FrmReports
         Me.DataGrid1.AlternatingBackColor = System.Drawing.Color.SkyBlue
         Me.DataGrid1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGrid1.BackColor = System.Drawing.Color.Black
+        ' Mono paints the rows of a table style in the grid's own colours (.NET in the style's, Window),
+        ' so black here would hide the black text of every other row.
+        Me.DataGrid1.BackColor = System.Drawing.SystemColors.Window
         Me.DataGrid1.BackgroundColor = System.Drawing.Color.AliceBlue
         Me.DataGrid1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.DataGrid1.CaptionBackColor = System.Drawing.Color.SteelBlue
