@@ -133,7 +133,9 @@ Partial Class FrmReports
         Me.DataGrid1.AlternatingBackColor = System.Drawing.Color.SkyBlue
         Me.DataGrid1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGrid1.BackColor = System.Drawing.Color.Black
+        ' Mono paints the rows of a table style in the grid's own colours (.NET in the style's, Window),
+        ' so black here would hide the black text of every other row.
+        Me.DataGrid1.BackColor = System.Drawing.SystemColors.Window
         Me.DataGrid1.BackgroundColor = System.Drawing.Color.AliceBlue
         Me.DataGrid1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.DataGrid1.CaptionBackColor = System.Drawing.Color.SteelBlue
@@ -158,7 +160,6 @@ Partial Class FrmReports
         Me.DataGrid1.SelectionForeColor = System.Drawing.Color.White
         Me.DataGrid1.Size = New System.Drawing.Size(804, 357)
         Me.DataGrid1.TabIndex = 1
-        Me.DataGrid1.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.PayRecTableStyle1, Me.TableDrReport, Me.TableDeptReports, Me.DataGridDrDeptReport, Me.DataGriddrlxe, Me.MonthlyStyle1})
         Me.DataGrid1.Visible = False
         '
         'PayRecTableStyle1
@@ -635,6 +636,9 @@ Partial Class FrmReports
         Me.DataGridTextBoxColumn29.HeaderText = "Net Amount"
         Me.DataGridTextBoxColumn29.MappingName = "namt"
         Me.DataGridTextBoxColumn29.Width = 200
+        ' The table styles join the grid once their mapping names are set: Mono refuses a second
+        ' style with the same (still empty) mapping name.
+        Me.DataGrid1.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.PayRecTableStyle1, Me.TableDrReport, Me.TableDeptReports, Me.DataGridDrDeptReport, Me.DataGriddrlxe, Me.MonthlyStyle1})
         '
         'Dtp1
         '
