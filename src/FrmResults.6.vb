@@ -253,7 +253,7 @@ NextBill:
         ' inserted as typed.
         mess = "Hello%20" + TxtPName.Text + ",%20Your%20Lab%20Report%20is%20Ready%20at%20" + ODBCCLayer.CLayer.CompName + "."
         wplace = "https://api.whatsapp.com/send?phone=" + mobile_no + "&text=" + mess
-        System.Diagnostics.Process.Start(wplace)
+        openLink(wplace)
     End Sub
 
     Private Sub Button4_Click_2(sender As Object, e As EventArgs) Handles Button4.Click
