@@ -117,9 +117,8 @@ Partial Public Class FrmMain
 
     Public Sub loadtest()
         Dim dt, dtl As DataTable
-        ' Needs a current row in GVRef. Cell 0 is refno, the first column selected in
-        ' loadpatients.
-        dt = ODBCCLayer.CLayer.getDataTable("select * from patients where refno='" & GVRef.CurrentRow.Cells(0).Value & "'")
+        ' Needs a current row in GVRef. The bill number is its RefNo column; cell 0 is the time.
+        dt = ODBCCLayer.CLayer.getDataTable("select * from patients where refno='" & GVRef.CurrentRow.Cells("RefNo").Value & "'")
         If dt.Rows.Count > 0 Then
             LabRefDtTime.Text = Format(dt.Rows(0).Item("rdate"), "dd-MMM-yy : hh:mm tt")
             LabSmplDate.Text = Format(dt.Rows(0).Item("sdate"), "dd-MMM-yy : hh:mm tt")
@@ -132,7 +131,7 @@ Partial Public Class FrmMain
             LabBal.Text = Format(Val(LabBillTotal.Text) - Val(TxtPAid.Text), "#0.00")
             LabStaff.Text = dt.Rows(0).Item("scode")
             ' bill_det rows belong to a referral through billno, which holds the patient's refno.
-            dtl = ODBCCLayer.CLayer.getDataTable("select slno,iname,scode from bill_det where billno='" & GVRef.CurrentRow.Cells(0).Value & "' order by slno")
+            dtl = ODBCCLayer.CLayer.getDataTable("select slno,iname,scode from bill_det where billno='" & GVRef.CurrentRow.Cells("RefNo").Value & "' order by slno")
             DgvBill.DataSource = dtl
         End If
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class FrmMainLab
         ' The day's list runs from midnight of the chosen day to midnight of the next. BETWEEN is
         ' inclusive, so a patient registered at exactly midnight appears on both days. Derived
         ' columns: with tamt 500, damt 50 and pamt 300, namt is 450 and bamt is 150. refno must
-        ' stay the first column, because loadtest, Button18 and Button19 read it as Cells(0).
+        ' stay the first column, because Button18 and Button19 read it as Cells(0).
         ' GVRef_CellFormatting looks up "bamt" by name.
         dt = CLayer.getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-damt-pamt as bamt from patients where rdate between #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and #" & Format(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         GVRef.DataSource = dt
@@ -54,7 +54,7 @@ Partial Public Class FrmMainLab
         Dim r As DataTableReader
         ' Callers must make sure GVRef has a current row. Appending "" turns an empty cell into an
         ' empty string, and doubling single quotes keeps the value inside the SQL literal.
-        dt = CLayer.getDataTable("select * from patients where refno='" & Replace(GVRef.CurrentRow.Cells(0).Value & "", "'", "''") & "'")
+        dt = CLayer.getDataTable("select * from patients where refno='" & Replace(GVRef.CurrentRow.Cells("RefNo").Value & "", "'", "''") & "'")
 
         ' If no patient row matches, the labels and the bill grid keep the previous patient's
         ' values.
@@ -69,7 +69,7 @@ Partial Public Class FrmMainLab
             LabBal.Text = Format(Val(LabTotal.Text) - Val(TxtPAid.Text), "#0.00")
             LabStaff.Text = dt.Rows(0)("scode")
             ' Bill lines are keyed by billno, which holds the patient's refno.
-            dtBill = CLayer.getDataTable("select slno,iname,scode from bill_det where billno='" & Replace(GVRef.CurrentRow.Cells(0).Value & "", "'", "''") & "' order by slno")
+            dtBill = CLayer.getDataTable("select slno,iname,scode from bill_det where billno='" & Replace(GVRef.CurrentRow.Cells("RefNo").Value & "", "'", "''") & "' order by slno")
             DgvBill.DataSource = dtBill
         End If
     End Sub

@@ -128,12 +128,11 @@ Partial Public Class FrmMainUser
     End Sub
 
     ''' <summary>
-    ''' This needs GVRef.CurrentRow to be set. The first cell of the row is used as the bill
-    ''' reference.
+    ''' This needs GVRef.CurrentRow to be set. Its RefNo cell is used as the bill reference.
     ''' </summary>
     Public Sub loadtest()
         ' Doubling single quotes keeps the reference inside the SQL string literal.
-        Dim refdt As DataTable = getDataTable("select * from patients where refno='" & Replace(Convert.ToString(GVRef.CurrentRow.Cells(0).Value), "'", "''") & "'")
+        Dim refdt As DataTable = getDataTable("select * from patients where refno='" & Replace(Convert.ToString(GVRef.CurrentRow.Cells("RefNo").Value), "'", "''") & "'")
         If refdt.Rows.Count > 0 Then
             LabRefDtTime.Text = Format$(refdt.Rows(0).Item("rdate"), "dd-MMM-yy : hh:mm tt")
             LabSmplDate.Text = Format$(refdt.Rows(0).Item("sdate"), "dd-MMM-yy : hh:mm tt")
@@ -146,7 +145,7 @@ Partial Public Class FrmMainUser
             LabStaff.Text = refdt.Rows(0).Item("scode")
 
             ' bill_det.billno holds the same value as patients.refno.
-            Dim Dt As DataTable = getDataTable("select slno,iname,scode from bill_det where billno='" & Replace(Convert.ToString(GVRef.CurrentRow.Cells(0).Value), "'", "''") & "' order by slno")
+            Dim Dt As DataTable = getDataTable("select slno,iname,scode from bill_det where billno='" & Replace(Convert.ToString(GVRef.CurrentRow.Cells("RefNo").Value), "'", "''") & "' order by slno")
             DgvBill.DataSource = Dt
         End If
 

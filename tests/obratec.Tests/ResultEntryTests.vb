@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' Result entry (FrmResults): a bill's results typed, saved, deleted, noted, sent out and marked
@@ -9,7 +10,7 @@ Public Class ResultEntryTests
     ''' <summary>
     ''' A test item (test_report row) as the test master stores it; returns its tcode.
     ''' </summary>
-    Private Shared Function Item(ByVal iname As String, ByVal tname As String, ByVal slno As Integer, ByVal rtype As String, ByVal nunit As String, ByVal nvalue As String, Optional ByVal hrange As String = "-", Optional ByVal rrange As String = "-") As Long
+    Friend Shared Function Item(ByVal iname As String, ByVal tname As String, ByVal slno As Integer, ByVal rtype As String, ByVal nunit As String, ByVal nvalue As String, Optional ByVal hrange As String = "-", Optional ByVal rrange As String = "-") As Long
         CLayer.executeUpdate("insert into test_report(tname,slno,icateg,iname,nvalue,nunit,tnote,ttype,idept,rtype,hrange,rrange) values(?,?,'General',?,?,?,'-','Test Item','PATHOLOGY',?,?,?)",
                              tname, slno, iname, nvalue, nunit, rtype, hrange, rrange)
         Return CLng(CLayer.getValue("select max(tcode) from test_report"))
@@ -19,7 +20,7 @@ Public Class ResultEntryTests
     ''' The empty result rows of the test at position bslno of a bill, as the billing window's
     ''' Save writes them: result "-", the item's unit and normal value.
     ''' </summary>
-    Private Shared Sub Results(ByVal refno As String, ByVal bslno As Integer, ByVal ParamArray tcodes() As Long)
+    Friend Shared Sub Results(ByVal refno As String, ByVal bslno As Integer, ByVal ParamArray tcodes() As Long)
         For Each tcode As Long In tcodes
             Dim r As DataRow = CLayer.getDataRow("select * from test_report where tcode=?", tcode)
             CLayer.executeUpdate("insert into test_result(tcode,tresult,refno,munit,nvalues,bslno,test_memo) values(?,'-',?,?,?,?,'')", tcode, refno, r("nunit"), r("nvalue"), bslno)
@@ -29,7 +30,7 @@ Public Class ResultEntryTests
     ''' <summary>
     ''' A bill of one test with a numeric and a text item.
     ''' </summary>
-    Private Shared Sub SugarBill(ByVal refno As String, ByVal day As Date)
+    Friend Shared Sub SugarBill(ByVal refno As String, ByVal day As Date)
         TestData.Bill(refno, day, 0, 200, 0, "RE Sugar", 200)
         Results(refno, 1, Item("RE Sugar", "Glucose (Fasting)", 1, "Numeric", "mg/dl", "70 - 110", "70#110", "0#1000"),
                 Item("RE Sugar", "Remarks", 2, "Text", "", "-"))
@@ -38,7 +39,7 @@ Public Class ResultEntryTests
     ''' <summary>
     ''' The results window, shown, with the bill opened as Enter in the number box does.
     ''' </summary>
-    Private Shared Function Open(ByVal refno As String) As FrmResults
+    Friend Shared Function Open(ByVal refno As String) As FrmResults
         Dim f As New FrmResults
         f.Show()
         f.TxtRefNo.Text = refno
@@ -49,7 +50,7 @@ Public Class ResultEntryTests
     ''' <summary>
     ''' Types a result into a row of the grid, as a user does.
     ''' </summary>
-    Private Shared Sub Type(ByVal f As FrmResults, ByVal row As Integer, ByVal value As String)
+    Friend Shared Sub Type(ByVal f As FrmResults, ByVal row As Integer, ByVal value As String)
         f.Dgv.CurrentCell = f.Dgv("tresult", row)
         f.Dgv.BeginEdit(True)
         f.Dgv.EditingControl.Text = value
@@ -58,8 +59,9 @@ Public Class ResultEntryTests
 
     ''' <summary>
     ''' Acts on the first form of type T once it is on screen (a dialog the code under test opens).
+    ''' Disposing the timer returned gives up waiting.
     ''' </summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+    Friend Shared Function WhenShown(Of T As Form)(ByVal act As Action(Of T)) As Timer
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
@@ -69,6 +71,14 @@ Public Class ResultEntryTests
                                 act(f)
                             End Sub
         tm.Start()
+        Return tm
+    End Function
+
+    ''' <summary>
+    ''' Raises a control's event the way Windows does, for controls the designer keeps hidden.
+    ''' </summary>
+    Friend Shared Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
     End Sub
 
     Private Shared Function Pending(ByVal day As Date) As String
@@ -115,6 +125,33 @@ Public Class ResultEntryTests
     End Sub
 
     <Fact>
+    Public Sub TheDashboardsResultButtonOpensTheChosenTestOfTheBill()
+        Dim day As New Date(2032, 1, 14)
+        TestData.Bill("E11/1", day.AddHours(9), 0, 300, 0, "RE Sugar", 200, "RE Urine", 100)
+        Results("E11/1", 1, Item("RE Sugar", "Glucose (Fasting)", 1, "Numeric", "mg/dl", "70 - 110"))
+        Results("E11/1", 2, Item("RE Urine", "Colour", 1, "List", "", "Pale yellow"))
+        Using boxes As New MsgBoxes()
+            Using m As New FrmMain
+                m.Show()
+                m.Dtp1.SetDate(day)
+                m.loadpatients()
+                Dim row As DataGridViewRow = m.GVRef.Rows.Cast(Of DataGridViewRow)().First(Function(r) CType(r.DataBoundItem, DataRowView)("refno").ToString() = "E11/1")
+                m.GVRef.CurrentCell = row.Cells(0)
+                Raise(m.GVRef, "OnCellClick", New DataGridViewCellEventArgs(0, row.Index))
+                m.DgvBill.CurrentCell = m.DgvBill.Rows(1).Cells(0)
+                Raise(m.Button15, "OnClick", EventArgs.Empty)
+                Dim f As FrmResults = m.MdiChildren.OfType(Of FrmResults)().Single()
+                Assert.Equal("Mr. E11/1", f.TxtPName.Text)
+                Assert.Equal("RE Urine", f.v1.SelectedItems(0).SubItems(1).Text)
+                Assert.Equal(1, f.Dgv.Rows.Count)
+                Assert.Equal("Colour", f.Dgv("tname", 0).Value)
+                Assert.True(f.Dgv.Enabled)
+            End Using
+            Assert.Equal("", boxes.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheResultItemAndANewNumberClearsTheForm()
         SugarBill("E2/1", New Date(2032, 1, 6))
         Using boxes As New MsgBoxes(DialogResult.Yes)
@@ -140,16 +177,18 @@ Public Class ResultEntryTests
         Dim shown As String = Nothing
         Using boxes As New MsgBoxes()
             Using f As FrmResults = Open("E3/1")
-                WhenShown(Of FrmResNote)(Sub(n)
-                                             n.Rtb1.Text = "Sample taken after 12 hours fasting"
-                                             n.BtnSave.PerformClick()
-                                         End Sub)
-                f.Button6.PerformClick()
-                WhenShown(Of FrmResNote)(Sub(n)
-                                             shown = n.TxtTCode.Text & ": " & n.Rtb1.Text
-                                             n.Close()
-                                         End Sub)
-                f.Button6.PerformClick()
+                Using WhenShown(Of FrmResNote)(Sub(n)
+                                                   n.Rtb1.Text = "Sample taken after 12 hours fasting"
+                                                   n.BtnSave.PerformClick()
+                                               End Sub)
+                    f.Button6.PerformClick()
+                End Using
+                Using WhenShown(Of FrmResNote)(Sub(n)
+                                                   shown = n.TxtTCode.Text & ": " & n.Rtb1.Text
+                                                   n.Close()
+                                               End Sub)
+                    f.Button6.PerformClick()
+                End Using
             End Using
             Assert.Contains("Save: Note saved", boxes.Text)
         End Using
