@@ -166,11 +166,11 @@ x:
         f.fillGridR(refno, iname)
         f.load_res_set()
         ' When ChkPrintAll is checked, preview runs with no item name. Otherwise only the selected
-        ' DgvBill item is passed.
+        ' DgvBill item is passed, quoted as the list preview(iname) expects.
         If ChkPrintAll.Checked Then
             f.preview()
         Else
-            f.preview(iname)
+            f.preview("'" & iname.Replace("'", "''") & "'")
         End If
         f.Dispose()
     End Sub

@@ -614,7 +614,7 @@ Partial Public Class FrmMainLab
             If ChkPrintAll.Checked = True Then
                 FrmR.preview()
             Else
-                FrmR.preview(itnm)
+                FrmR.preview("'" & itnm.Replace("'", "''") & "'")
             End If
 
             ' This results form is never shown. It exists only to build the preview and is

@@ -285,7 +285,7 @@ Partial Public Class FrmMainUser
 
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         If ODBCCLayer.CLayer.check("select * from bill_set where ncurr>nupto") Then
             MsgBox("System error : check bill integrity ", MsgBoxStyle.Critical, "Error")
             End
@@ -305,7 +305,7 @@ Partial Public Class FrmMainUser
                 If Me.ChkPrintAll.Checked Then
                     fab.preview()
                 Else
-                    fab.preview(i)
+                    fab.preview("'" & i.Replace("'", "''") & "'")
                 End If
                 fab.Dispose()
             End If

@@ -278,6 +278,80 @@ Partial Public Class FrmResults
     End Sub
 #End Region
 
+#Region "REPORT"
+    ''' <summary>
+    ''' Previews the bill's entered results in the layout chosen with ChkEco and ChkMiddle. With
+    ''' "Print Only Selected Tests" ticked, only the tests ticked in the list are printed.
+    ''' </summary>
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+        load_res_set()
+        If ChkAllTest.Checked AndAlso v1.CheckedItems.Count > 0 Then
+            Dim names As New List(Of String)
+            For Each li As ListViewItem In v1.CheckedItems
+                names.Add("'" & li.SubItems(1).Text.Replace("'", "''") & "'")
+            Next
+            preview(String.Join(",", names))
+        Else
+            preview()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Exports the result report of the bill to a file chosen in the save dialog, after the same
+    ''' payment rule as the preview (datatable due_report_print).
+    ''' </summary>
+    Private Sub BTnToPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTnToPDF.Click
+        Dim t As Object = CLayer.getValue("select datavalue from datatable where datakey='due_report_print'")
+        Dim drp As String = "0"
+        If t IsNot Nothing Then drp = t.ToString()
+        If Val(LabTotal.Text) > Val(TxtPAid.Text) Then
+            If drp = "1" Then
+                MsgBox("Payment not complete. Can not genereate report...!", MsgBoxStyle.Exclamation, "Account")
+                Exit Sub
+            ElseIf MsgBox("Payment not complete" & vbNewLine & "Do you want to continue ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Report") = MsgBoxResult.No Then
+                Exit Sub
+            End If
+        End If
+        ' exportToPDF binds the report to dt.
+        dt = CLayer.getDataTable("select * from QTestResult where refno=? and ltrim(tresult)<>'-' order by bslno,icateg,iname,slno", TxtRefNo.Text)
+        If dt.Rows.Count = 0 Then
+            MsgBox("Nothing to print ....", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim fname As String = exportToPDF()
+        If fname Is Nothing Then Exit Sub
+        If fname = "ERR" Then
+            MsgBox("Faile to export due to some error.", MsgBoxStyle.Critical, "Export to PDF")
+        ElseIf fname = "LOCK" Then
+            MsgBox("PDF file already exist and currently open.Failed to overwrite", MsgBoxStyle.Exclamation)
+        Else
+            MsgBox("Report saved to " & fname, MsgBoxStyle.Information, "Export to PDF")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Prints PDoc on the printer chosen in the print dialog.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        PrintDialog1.Document = PDoc
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then PDoc.Print()
+    End Sub
+
+    ''' <summary>
+    ''' A print run starts on page 1 at the first row, with the fonts and pen of the page and the
+    ''' footer settings read again.
+    ''' </summary>
+    Private Sub PDoc_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PDoc.BeginPrint
+        pageNo = 1
+        rowCount = 0
+        load_res_set()
+        f = New Font("Arial", 10)
+        hf = New Font("Arial", 12, FontStyle.Bold)
+        gf = New Font("Arial", 10, FontStyle.Bold)
+        p = New Pen(Color.Black)
+    End Sub
+#End Region
+
     ''' <summary>
     ''' Opens a web address in the browser.
     ''' </summary>
