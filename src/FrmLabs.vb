@@ -3,7 +3,9 @@ Imports ODBCCLayer
 Public Class FrmLabs
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
-        Me.Dispose()
+        ' Close, not Dispose: the main windows open this form with ShowDialog, and Mono leaves the
+        ' main window disabled when a modal form is disposed.
+        Me.Close()
     End Sub
 
     Private Sub FrmLabs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -86,7 +86,9 @@ Public Class FrmUserSettings
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Dispose()
+        ' Close, not Dispose: some menus open this form with ShowDialog, and Mono leaves the main
+        ' window disabled when a modal form is disposed.
+        Me.Close()
     End Sub
 
     Private Sub CmbName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
