@@ -120,6 +120,7 @@ Public Class FrmUserSettings
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If (MsgBox("Do you want to Delete ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete") = MsgBoxResult.Yes) Then
             executeUpdate("delete from user_mas where uname='" & TxtUName.Text.Replace("'", "''") & "'")
+            fill()
         End If
     End Sub
 End Class
