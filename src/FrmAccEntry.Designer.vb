@@ -55,7 +55,7 @@ Partial Class FrmAccEntry
         Me.GroupBox1.Controls.Add(Me.BtnClose)
         Me.GroupBox1.Location = New System.Drawing.Point(9, 3)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(400, 288)
+        Me.GroupBox1.Size = New System.Drawing.Size(430, 288)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -96,7 +96,7 @@ Partial Class FrmAccEntry
         Me.CmbHead.FormattingEnabled = True
         Me.CmbHead.Location = New System.Drawing.Point(120, 56)
         Me.CmbHead.Name = "CmbHead"
-        Me.CmbHead.Size = New System.Drawing.Size(265, 24)
+        Me.CmbHead.Size = New System.Drawing.Size(295, 24)
         Me.CmbHead.TabIndex = 1
         '
         'RbReceipt
@@ -116,9 +116,9 @@ Partial Class FrmAccEntry
         '
         Me.RbPayment.AutoSize = True
         Me.RbPayment.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RbPayment.Location = New System.Drawing.Point(250, 92)
+        Me.RbPayment.Location = New System.Drawing.Point(260, 92)
         Me.RbPayment.Name = "RbPayment"
-        Me.RbPayment.Size = New System.Drawing.Size(140, 20)
+        Me.RbPayment.Size = New System.Drawing.Size(150, 20)
         Me.RbPayment.TabIndex = 3
         Me.RbPayment.Text = "Payment (Expense)"
         Me.RbPayment.UseVisualStyleBackColor = True
@@ -157,7 +157,7 @@ Partial Class FrmAccEntry
         Me.TxtDesc.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtDesc.Location = New System.Drawing.Point(120, 160)
         Me.TxtDesc.Name = "TxtDesc"
-        Me.TxtDesc.Size = New System.Drawing.Size(265, 22)
+        Me.TxtDesc.Size = New System.Drawing.Size(295, 22)
         Me.TxtDesc.TabIndex = 5
         '
         'Label5
@@ -183,7 +183,7 @@ Partial Class FrmAccEntry
         'BtnSave
         '
         Me.BtnSave.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BtnSave.Location = New System.Drawing.Point(218, 246)
+        Me.BtnSave.Location = New System.Drawing.Point(248, 246)
         Me.BtnSave.Name = "BtnSave"
         Me.BtnSave.Size = New System.Drawing.Size(81, 30)
         Me.BtnSave.TabIndex = 7
@@ -193,7 +193,7 @@ Partial Class FrmAccEntry
         'BtnClose
         '
         Me.BtnClose.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BtnClose.Location = New System.Drawing.Point(304, 246)
+        Me.BtnClose.Location = New System.Drawing.Point(334, 246)
         Me.BtnClose.Name = "BtnClose"
         Me.BtnClose.Size = New System.Drawing.Size(81, 30)
         Me.BtnClose.TabIndex = 8
@@ -204,7 +204,7 @@ Partial Class FrmAccEntry
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(418, 297)
+        Me.ClientSize = New System.Drawing.Size(448, 297)
         Me.Controls.Add(Me.GroupBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "FrmAccEntry"
