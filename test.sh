@@ -9,5 +9,8 @@ rm -f tests/obratec.Tests/bin/Release/net48/labdb2017.mdb
 start_services
 trap stop_services EXIT
 export MONO_IOMAP=all
-xvfb-run -a mono "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+# The runner is copied beside the tests, so Application.StartupPath is the program's folder there too.
+cp "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.console.exe* \
+  "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.runner.*.dll tests/obratec.Tests/bin/Release/net48/
+xvfb-run -a mono tests/obratec.Tests/bin/Release/net48/xunit.console.exe \
   tests/obratec.Tests/bin/Release/net48/obratec.Tests.dll -parallel none -noshadow "$@"
