@@ -14,8 +14,9 @@ Public Class FrmDataClear
 
                 ODBCCLayer.CLayer.beginTrans()
                 ODBCCLayer.CLayer.exeUpdate("delete from patient_mas")
-                ' The <= comparison also removes rows dated on the chosen day.
-                ODBCCLayer.CLayer.exeUpdate("delete from patients where rdate<=#" & Format(Dtp1.Value, "dd-MMM-yyyy") & "#")
+                ' The <= comparison also removes rows dated on the chosen day. A bill's rdate holds the
+                ' time of billing, so its bound is the last second of that day.
+                ODBCCLayer.CLayer.exeUpdate("delete from patients where rdate<=#" & Format(Dtp1.Value, "dd-MMM-yyyy") & " 23:59:59#")
                 ODBCCLayer.CLayer.exeUpdate("delete from drdeptref where bdate<=#" & Format(Dtp1.Value, "dd-MMM-yyyy") & "#")
                 ODBCCLayer.CLayer.exeUpdate("delete from acc_entry where edate<=#" & Format(Dtp1.Value, "dd-MMM-yyyy") & "#")
                 ODBCCLayer.CLayer.commitTrans()
