@@ -38,7 +38,7 @@ Public Class FrmBackup
             rr = ODBCCLayer.CLayer.executeUpdate("update datetable set date_value=Now() where date_type='last_backup'")
             ' Doubled single quotes keep a folder name with an apostrophe inside the SQL literal.
             rr = ODBCCLayer.CLayer.executeUpdate("update datatable set datavalue='" & Replace(Txt1.Text, "'", "''") & "' where datakey='back_up_path'")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
 
         Catch ex As Exception
@@ -55,7 +55,7 @@ Public Class FrmBackup
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

@@ -36,6 +36,6 @@ Public Class FrmDataClear
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -29,6 +29,6 @@ Public Class FrmPatHistory
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

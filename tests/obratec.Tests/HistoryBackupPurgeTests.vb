@@ -132,6 +132,7 @@ Public Class HistoryBackupPurgeTests
                     main.Button16.PerformClick()
                 End Using
                 Assert.Equal("", boxes.Text)
+                Assert.True(main.Enabled)
                 Dim copy As String = Directory.GetFiles(folder).Single()
                 Assert.StartsWith("dbup" & Today.Day & "_" & Today.Month & "_" & Today.Year & "_", Path.GetFileName(copy))
                 Assert.Equal(live, File.ReadAllBytes(copy))
@@ -197,6 +198,7 @@ Public Class HistoryBackupPurgeTests
                                                 End Sub)
                     DoubleClick(lab.Label11)
                 End Using
+                Assert.True(lab.Enabled)
                 Assert.Contains("You are going to clear the data before 10-Jan-2002", boxes.Text)
             End Using
         Finally
@@ -234,6 +236,7 @@ Public Class HistoryBackupPurgeTests
                                                 End Sub)
                     DoubleClick(lab.Label11)
                 End Using
+                Assert.True(lab.Enabled)
                 Assert.Equal({"User: Invald User." & vbCrLf & "This option is not avaolable"}, boxes.Shown)
             End Using
         Finally
