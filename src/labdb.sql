@@ -280,7 +280,7 @@ INSERT INTO billtext VALUES (
   'Reg: 000REG000$30$110$9$0',
   'Thank you$30$400$9$0',
   'Results are for clinical use only$30$520$8$2',
-  '.');
+  'logo.jpg$30$20');
 
 INSERT INTO result_text VALUES ('Demo Clinical Laboratory', 'Clinical laboratory and diagnostics',
   '12 Sample Street', 'Sample Town 000000', 'Ph: 0000 5550100', 'Mob: 0000000000',
