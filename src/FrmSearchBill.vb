@@ -76,8 +76,9 @@ Public Class FrmSearchBill
     End Sub
 
     ''' <summary>
-    ''' The form is disposed whether or not a row is selected. Callers read data1 and data2
-    ''' afterwards, and an empty string means no choice was made.
+    ''' The form is closed whether or not a row is selected. Callers read data1 and data2
+    ''' afterwards, and an empty string means no choice was made. (Closed, not disposed: Mono
+    ''' leaves the other windows disabled when a modal form is disposed.)
     ''' </summary>
     Public Sub OKClick()
         If Dgv1.CurrentRow IsNot Nothing Then
@@ -85,19 +86,19 @@ Public Class FrmSearchBill
             ' the pid field.
             data1 = Dgv1.CurrentRow.Cells("refno").Value
             data2 = Dgv1.CurrentRow.Cells("patid").Value
-            Me.Dispose()
+            Me.Close()
         Else
             MsgBox("No rows selected")
             data1 = ""
             data2 = ""
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Sub CancelClick()
         data1 = ""
         data2 = ""
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
