@@ -293,6 +293,8 @@ Partial Public Class FrmNewPatient
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
         newclass.Document = PDoc
         newclass.ShowDialog()
+        ' Mono's preview keeps its own controller on the document; restore a printing one.
+        PDoc.PrintController = New StandardPrintController
         Button4_Click(sender, e)
         newClick()
 
@@ -312,6 +314,8 @@ Partial Public Class FrmNewPatient
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
         newclass.Document = PDoc
         newclass.ShowDialog()
+        ' Mono's preview keeps its own controller on the document; restore a printing one.
+        PDoc.PrintController = New StandardPrintController
         Exit Sub
 
       Else

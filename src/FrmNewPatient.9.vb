@@ -607,6 +607,8 @@ Partial Public Class FrmNewPatient
 
         p.Document = PDocBC
         p.ShowDialog()
+        ' Mono's preview keeps its own controller on the document; restore a printing one.
+        PDocBC.PrintController = New StandardPrintController
 
 
     End Sub
