@@ -10,7 +10,10 @@ start_services
 trap stop_services EXIT
 export MONO_IOMAP=all
 # The runner is copied beside the tests, so Application.StartupPath is the program's folder there too.
-cp "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.console.exe* \
-  "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.runner.*.dll tests/obratec.Tests/bin/Release/net48/
-xvfb-run -a mono tests/obratec.Tests/bin/Release/net48/xunit.console.exe \
-  tests/obratec.Tests/bin/Release/net48/obratec.Tests.dll -parallel none -noshadow "$@"
+# The tests run in the runner's own domain (an unloaded domain finalizes the forms left open, which
+# Mono's WinForms can't), so the runner takes the program's configuration.
+out=tests/obratec.Tests/bin/Release/net48
+cp "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.console.exe \
+  "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.runner.*.dll $out/
+cp $out/obratec.Tests.dll.config $out/xunit.console.exe.config
+xvfb-run -a mono $out/xunit.console.exe $out/obratec.Tests.dll -parallel none -noshadow -noappdomain "$@"
