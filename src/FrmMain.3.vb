@@ -185,24 +185,24 @@ x:
         Dim f As New FrmNewPatient
 
         ' The form is shown before its reference number is filled, and find then runs on the live
-        ' form using column 0 of the patient grid.
+        ' form using the RefNo column of the patient grid.
         f.MdiParent = Me
         f.Show()
 
         If Not GVRef.CurrentRow Is Nothing Then
-            f.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            f.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             f.find()
         End If
     End Sub
 
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         ' This follows the same order as the new-patient screen: show the form first, then fill
-        ' TxtRefNo from column 0 and call find.
+        ' TxtRefNo from the RefNo column and call find.
         Dim f As New FrmReceiptEntry
         f.MdiParent = Me
         f.Show()
         If Not GVRef.CurrentRow Is Nothing Then
-            f.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            f.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             f.find()
         End If
     End Sub

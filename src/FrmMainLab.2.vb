@@ -8,7 +8,7 @@ Partial Public Class FrmMainLab
         ' The day's list runs from midnight of the chosen day to midnight of the next. BETWEEN is
         ' inclusive, so a patient registered at exactly midnight appears on both days. Derived
         ' columns: with tamt 500, damt 50 and pamt 300, namt is 450 and bamt is 150. refno must
-        ' stay the first column, because Button18 and Button19 read it as Cells(0).
+        ' stay in the select, because loadtest, Button18 and Button19 read it from the RefNo column.
         ' GVRef_CellFormatting looks up "bamt" by name.
         dt = CLayer.getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-damt-pamt as bamt from patients where rdate between #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and #" & Format(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         GVRef.DataSource = dt
@@ -643,10 +643,10 @@ Partial Public Class FrmMainLab
         Dim frmP As New FrmNewPatient
         frmP.MdiParent = Me
         frmP.Show()
-        ' The form is shown first, then given the reference number from column 0 and told to find
+        ' The form is shown first, then given the reference number from the RefNo column and told to find
         ' it.
         If GVRef.CurrentRow IsNot Nothing Then
-            frmP.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            frmP.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             frmP.find()
         End If
     End Sub
@@ -657,7 +657,7 @@ Partial Public Class FrmMainLab
         FrmR.Show()
         ' Same pattern as the patient form: show first, then fill the reference and find.
         If GVRef.CurrentRow IsNot Nothing Then
-            FrmR.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            FrmR.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             FrmR.find()
         End If
     End Sub

@@ -333,7 +333,7 @@ Partial Public Class FrmMainUser
         fab.MdiParent = Me
         fab.Show()
         If GVRef.CurrentRow IsNot Nothing Then
-            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             fab.find()
         End If
     End Sub
@@ -343,7 +343,7 @@ Partial Public Class FrmMainUser
         fab.MdiParent = Me
         fab.Show()
         If GVRef.CurrentRow IsNot Nothing Then
-            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             fab.find()
         End If
     End Sub
@@ -615,21 +615,21 @@ Partial Public Class FrmMainUser
         If GVRef.CurrentRow IsNot Nothing Then
             ' The first cell of the current GVRef row is taken as the reference number. The column
             ' order of GVRef must keep it first.
-            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             fab.find()
         End If
     End Sub
 
     ''' <summary>
     ''' This follows the same order as the billing button: Show first, then set the reference number
-    ''' from column 0, then find().
+    ''' from the RefNo column, then find().
     ''' </summary>
     Private Sub Button19_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         Dim fab As New FrmReceiptEntry
         fab.MdiParent = Me
         fab.Show()
         If GVRef.CurrentRow IsNot Nothing Then
-            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells(0).Value
+            fab.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             fab.find()
         End If
     End Sub

@@ -333,10 +333,10 @@ Public Class BillingTests
             Try
                 main.Button8.PerformClick()
                 Dim before As Double = Val(If(mode = "CASH", main.LabRecCash, main.LabRecBank).Text)
-                main.Button13.PerformClick()
+                ' The dashboard's Receipt button opens the bill chosen in the day's list.
+                main.GVRef.CurrentCell = main.GVRef.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("RefNo").Value = refno).Cells("RefNo")
+                main.Button19.PerformClick()
                 Dim f As FrmReceiptEntry = main.MdiChildren.OfType(Of FrmReceiptEntry).Single()
-                f.TxtRefNo.Text = refno
-                f.find()
                 Assert.Equal({"550", "300", "250"}, {f.LabTotal.Text, f.TxtPAid.Text, f.LabBal.Text})
                 f.CmbPMode.SelectedItem = mode
                 f.BtnSave.PerformClick()
