@@ -6,8 +6,8 @@ cd "$(dirname "$0")"
 source ./tools.sh
 dotnet build tests/obratec.Tests/obratec.Tests.vbproj -c Release -nologo -v q
 rm -f tests/obratec.Tests/bin/Release/net48/labdb2017.mdb
-start_services
 trap stop_services EXIT
+start_services tests/obratec.Tests/bin/Release/net48
 export MONO_IOMAP=all
 # The runner is copied beside the tests, so Application.StartupPath is the program's folder there too.
 # The tests run in the runner's own domain (an unloaded domain finalizes the forms left open, which
