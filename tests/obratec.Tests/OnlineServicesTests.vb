@@ -134,6 +134,28 @@ Public Class OnlineServicesTests
     End Sub
 
     <Fact>
+    Public Sub ResultSmsSendsAtMostFourOfTheResultsNamedInSmsText()
+        TestData.Bill("W9T/1", New Date(2032, 4, 2, 12, 0, 0), 0, 100, 0, "W9 Lipid", 100)
+        Dim results(,) As String = {{"W9 Chol", "180", "CHOL"}, {"W9 Trig", "150", "TG"}, {"W9 Note", "fasting", ""}, {"W9 HDL", "40", "HDL"}, {"W9 LDL", "100", "LDL"}, {"W9 VLDL", "30", "VLDL"}}
+        For i As Integer = 0 To results.GetLength(0) - 1
+            CLayer.executeUpdate("insert into test_report(tname,slno,iname) values(?,?,'W9 Lipid')", results(i, 0), i + 1)
+            CLayer.executeUpdate("insert into test_result(tcode,tresult,refno,munit,nvalues,bslno,hflag) select tcode,?,'W9T/1','','',1,'0' from test_report where tname=?", results(i, 1), results(i, 0))
+            If results(i, 2) <> "" Then CLayer.executeUpdate("insert into sms_text values(?,?,?)", " " & results(i, 0).ToUpper(), results(i, 2), i)
+        Next
+        ToSMS.SENDID = "LABTST"
+        ToSMS.smsBal = 5
+        Using boxes As New MsgBoxes(DialogResult.Yes), f As New FrmResults
+            f.Show()
+            f.TxtRefNo.Text = "W9T/1"
+            f.loadPat()
+            Click(f.Button7)
+            Assert.Contains("Result SMS: Status: 000", boxes.Text)
+            Assert.Equal(4, ToSMS.smsBal)
+        End Using
+        Assert.Contains("LABTST" & vbTab & "9000000000" & vbTab & "Dear Mr. W9T/1, your results: CHOL:180,TG:150,HDL:40,LDL:100", Kept("smsUrl", "/messages"))
+    End Sub
+
+    <Fact>
     Public Sub BulkUploadSendsTheRangesPatientsNewThenUpdated()
         TestData.Bill("W9U/1", New Date(2032, 4, 3, 10, 0, 0), 0, 100, 0, "CBC", 100)
         TestData.Bill("W9U/2", New Date(2032, 4, 5, 10, 0, 0), 0, 100, 0, "CBC", 100)
