@@ -1,15 +1,21 @@
 Imports System.Configuration
 Imports System.IO
 Imports System.Net
-Imports System.Reflection
 Imports LabResMod
 
 ''' <summary>
 ''' SMS and the online report portal, through the billing, result and SMS options windows, against
-''' the stand-ins that test.sh starts (stubs/LabServer and the FTP server in OBRATEC_FTP_DIR).
+''' the stand-ins that test.sh starts (stubs/LabServer and the FTP server in OBRATEC_FTP_DIR). The
+''' SMS and upload controls of the result window are hidden, so their events are raised as Windows
+''' would.
 ''' </summary>
 Public Class OnlineServicesTests
     Implements IDisposable
+
+    Shared Sub New()
+        CLayer.executeUpdate("delete from test_mas where iname='W9 Sugar'")
+        CLayer.executeUpdate("insert into test_mas values('W9 Sugar','W9 Biochemistry','PATHOLOGY',200,200,200,200,50,'W9SG','-')")
+    End Sub
 
     Public Sub New()
         ' The lab's name, as the login sets it.
@@ -35,63 +41,66 @@ Public Class OnlineServicesTests
         Return If(line Is Nothing, 0, CInt(line.Split(vbTab)(1)))
     End Function
 
-    ''' <summary>
-    ''' Clicks a control as the mouse would, hidden ones too (PerformClick skips a hidden button).
-    ''' </summary>
     Private Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        ResultEntryTests.Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>
-    ''' The billing window with a bill found, as the dashboard's Bill button opens it, for a lab whose
-    ''' sys_tab.comp_code is sendId while it loads.
+    ''' A new bill typed into the billing window and saved, for a lab whose sys_tab.comp_code is
+    ''' sendId and whose bill SMS is on (datatable billsms status 1) while the window loads.
+    ''' Returns its ref no.
     ''' </summary>
-    Private Shared Function BillingWindow(ByVal refno As String, ByVal sendId As String) As FrmNewPatient
-        CLayer.executeUpdate("update sys_tab set comp_code=?", sendId)
-        Try
-            Dim f As New FrmNewPatient
-            f.Show()
-            f.TxtRefNo.Text = refno
-            f.find()
-            Return f
-        Finally
-            CLayer.executeUpdate("update sys_tab set comp_code='labdemo'")
-        End Try
+    Private Shared Function SaveBill(ByVal sendId As String, ByVal name As String) As String
+        Using f As New FrmNewPatient, dialogs As New Dialogs()
+            CLayer.executeUpdate("update sys_tab set comp_code=?", sendId)
+            CLayer.executeUpdate("update datatable set datastatus='1' where datakey='billsms'")
+            Try
+                f.Show()
+            Finally
+                CLayer.executeUpdate("update sys_tab set comp_code='labdemo'")
+                CLayer.executeUpdate("update datatable set datastatus='0' where datakey='billsms'")
+            End Try
+            f.TxtMobile.Text = "9876509999"
+            f.TxtPName.Text = name
+            f.TxtAge.Text = "40"
+            f.TxtDName.Text = "Dr. Test"
+            dialogs.Then(Of FrmSearch)(Sub(s)
+                                           s.TxtSearch.Text = "W9 Sugar"
+                                           s.Button1.PerformClick()
+                                       End Sub).Then(Of FrmSearch)(Sub(s) s.Button2.PerformClick())
+            f.BtnSearchG.PerformClick()
+            f.TxtPaid.Text = "200"
+            dialogs.Then(Of PrintPreviewDialog)(Sub(d) d.Close())
+            Dim refno As String = f.TxtRefNo.Text
+            f.BtnSave.PerformClick()
+            Assert.Equal(0, dialogs.Left)
+            Return refno
+        End Using
     End Function
 
     <Fact>
-    Public Sub BillSmsReachesTheGatewayAndLowersTheBalance()
-        TestData.Bill("W9S/1", New Date(2032, 4, 1, 10, 0, 0), 0, 100, 0, "CBC", 100)
+    Public Sub ASavedBillsSmsReachesTheGatewayAndLowersTheBalance()
         Dim before As Integer = Charged()
-        Using boxes As New MsgBoxes(DialogResult.Yes), f As FrmNewPatient = BillingWindow("W9S/1", "LABTST")
-            Assert.True(f.ChkSMSAlert.Enabled)
-            f.ChkSMSAlert.Checked = True
-            ToSMS.smsBal = 5
-            Click(f.BtnSMS)
+        ToSMS.smsBal = 5
+        Dim refno As String
+        Using boxes As New MsgBoxes(DialogResult.Yes)
+            refno = SaveBill("LABTST", "W9 Bill Sms")
             Assert.Contains("Sending SMS(LABTST): SMS :", boxes.Text)
-            Assert.Contains("Status: 000", boxes.Text)
-            Assert.Equal(4, ToSMS.smsBal)
-            Assert.Equal("SMS Balance: 4", f.LabSMSBal.Text)
+            Assert.Contains("Status: 000" & vbCrLf & "SMS sent successfully", boxes.Text)
         End Using
-        Assert.Contains("LABTST" & vbTab & "9000000000" & vbTab & "Dear Mr. W9S/1, your bill W9S/1 is registered at Demo Clinical Laboratory.", Kept("smsUrl", "/messages"))
+        Assert.Equal(4, ToSMS.smsBal)
+        Assert.Contains("LABTST" & vbTab & "9876509999" & vbTab & "Dear Mr.W9 Bill Sms, your bill " & refno & " is registered at Demo Clinical Laboratory.", Kept("smsUrl", "/messages"))
         Assert.Equal(before + 1, Charged())
     End Sub
 
-    <Fact>
-    Public Sub BillSmsIsRefusedWithoutASenderIdOrABalance()
-        TestData.Bill("W9S/2", New Date(2032, 4, 1, 11, 0, 0), 0, 100, 0, "CBC", 100)
+    <Theory>
+    <InlineData("labdemo", "")>
+    <InlineData("LABTST", "SMS Service: Your SMS Balance is 0" & vbCrLf & "Please purchase SMS...")>
+    Public Sub ASavedBillsSmsIsRefusedWithoutASenderIdOrABalance(ByVal sendId As String, ByVal refusal As String)
         Dim sent As Integer = Kept("smsUrl", "/messages").Length
-        ToSMS.smsBal = 5
-        Using boxes As New MsgBoxes(), f As FrmNewPatient = BillingWindow("W9S/2", "labdemo")
-            Assert.False(f.ChkSMSAlert.Enabled)
-            Click(f.BtnSMS)
-            Assert.Equal("SMS: SMS option not avilable", boxes.Text)
-        End Using
-        ToSMS.smsBal = 0
-        Using boxes As New MsgBoxes(), f As FrmNewPatient = BillingWindow("W9S/2", "LABTST")
-            f.ChkSMSAlert.Checked = True
-            Click(f.BtnSMS)
-            Assert.Equal("SMS Service: Your SMS Balance is 0" & vbCrLf & "Please purchase SMS...", boxes.Text)
+        Using boxes As New MsgBoxes()
+            SaveBill(sendId, "W9 No Sms " & sendId)
+            Assert.Equal(refusal, boxes.Text)
         End Using
         Assert.Equal(sent, Kept("smsUrl", "/messages").Length)
     End Sub
@@ -104,10 +113,7 @@ Public Class OnlineServicesTests
         TestData.Bill(refno, New Date(2032, 4, 2, 10, 0, 0), 0, 100, 0, "CBC", 100)
         ToSMS.SENDID = sendId
         ToSMS.smsBal = balance
-        Using boxes As New MsgBoxes(), f As New FrmResults
-            f.Show()
-            f.TxtRefNo.Text = refno
-            f.loadPat()
+        Using boxes As New MsgBoxes(), f As FrmResults = ResultEntryTests.Open(refno)
             Click(f.BtnSendReadySMS)
             Assert.StartsWith(refusal, boxes.Text)
             Assert.Equal(balance, ToSMS.smsBal)
@@ -121,10 +127,7 @@ Public Class OnlineServicesTests
         ToSMS.SENDID = "LABTST"
         ToSMS.smsBal = 5
         Dim before As Integer = Charged()
-        Using boxes As New MsgBoxes(DialogResult.Yes), f As New FrmResults
-            f.Show()
-            f.TxtRefNo.Text = "W9R/2"
-            f.loadPat()
+        Using boxes As New MsgBoxes(DialogResult.Yes), f As FrmResults = ResultEntryTests.Open("W9R/2")
             Click(f.BtnSendReadySMS)
             Assert.Contains("Send SMS(LABTST): SMS :" & vbCrLf & "Dear Mr. W9R/2, your report W9R/2 is ready at Demo Clinical Laboratory.", boxes.Text)
             Assert.Contains("Result SMS: Status: 102" & vbCrLf & "Failed to sent SMS", boxes.Text)
@@ -138,16 +141,13 @@ Public Class OnlineServicesTests
         TestData.Bill("W9T/1", New Date(2032, 4, 2, 12, 0, 0), 0, 100, 0, "W9 Lipid", 100)
         Dim results(,) As String = {{"W9 Chol", "180", "CHOL"}, {"W9 Trig", "150", "TG"}, {"W9 Note", "fasting", ""}, {"W9 HDL", "40", "HDL"}, {"W9 LDL", "100", "LDL"}, {"W9 VLDL", "30", "VLDL"}}
         For i As Integer = 0 To results.GetLength(0) - 1
-            CLayer.executeUpdate("insert into test_report(tname,slno,iname) values(?,?,'W9 Lipid')", results(i, 0), i + 1)
-            CLayer.executeUpdate("insert into test_result(tcode,tresult,refno,munit,nvalues,bslno,hflag) select tcode,?,'W9T/1','','',1,'0' from test_report where tname=?", results(i, 1), results(i, 0))
+            ResultEntryTests.Results("W9T/1", 1, ResultEntryTests.Item("W9 Lipid", results(i, 0), i + 1, "Numeric", "", "-"))
+            CLayer.executeUpdate("update test_result set tresult=? where refno='W9T/1' and tcode in(select tcode from test_report where tname=?)", results(i, 1), results(i, 0))
             If results(i, 2) <> "" Then CLayer.executeUpdate("insert into sms_text values(?,?,?)", " " & results(i, 0).ToUpper(), results(i, 2), i)
         Next
         ToSMS.SENDID = "LABTST"
         ToSMS.smsBal = 5
-        Using boxes As New MsgBoxes(DialogResult.Yes), f As New FrmResults
-            f.Show()
-            f.TxtRefNo.Text = "W9T/1"
-            f.loadPat()
+        Using boxes As New MsgBoxes(DialogResult.Yes), f As FrmResults = ResultEntryTests.Open("W9T/1")
             Click(f.Button7)
             Assert.Contains("Result SMS: Status: 000", boxes.Text)
             Assert.Equal(4, ToSMS.smsBal)
@@ -166,9 +166,8 @@ Public Class OnlineServicesTests
             f.Dtp2.Value = New Date(2032, 4, 4)
             f.Button2.PerformClick()
             Assert.Equal(1, f.Dgv1.Rows.Count)
-            Dim cellClick As MethodInfo = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-            cellClick.Invoke(f.Dgv1, {New DataGridViewCellEventArgs(0, 0)})
-            cellClick.Invoke(f.Dgv1, {New DataGridViewCellEventArgs(0, 0)})
+            ResultEntryTests.Raise(f.Dgv1, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
+            ResultEntryTests.Raise(f.Dgv1, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
             Assert.Equal("obratec: INS#W9U1" & vbLf & "obratec: UPD#W9U1", boxes.Text)
         End Using
         Dim uploaded As String() = Kept("portalUrl", "/patients")
@@ -178,25 +177,41 @@ Public Class OnlineServicesTests
 
     <Fact>
     Public Sub ReportUploadPutsThePatientOnThePortalAndThePdfOnTheFtpServer()
-        TestData.Bill("W9P/1", New Date(2032, 4, 6, 10, 0, 0), 0, 100, 0, "CBC", 100)
-        Dim pdf As String = Path.Combine(Path.GetTempPath(), "W9P_1.pdf")
-        File.WriteAllText(pdf, "report of W9P/1")
-        Using boxes As New MsgBoxes(), f As New FrmResults
-            f.Show()
-            f.TxtRefNo.Text = "W9P/1"
-            f.loadPat()
-            ' As "Upload Report" leaves it once the exported report was opened to be checked.
-            f.LabLink.Tag = pdf
-            f.BtnUpload.Enabled = True
-            Click(f.BtnUpload)
-            Assert.Contains("Patient details uploaded." & vbCrLf & "Report uploaded successfully.", boxes.Text)
-            Assert.Equal(ConfigurationManager.AppSettings("resultUrl") & "/W9P10000.pdf", f.LabLink.Text)
-            Assert.False(f.BtnUpload.Enabled)
-            Using client As New WebClient()
-                Assert.Equal("report of W9P/1", client.DownloadString(f.LabLink.Text))
+        TestData.Bill("W9P/1", New Date(2032, 4, 6, 10, 0, 0), 0, 100, 0, "W9 Sugar", 100)
+        ResultEntryTests.Results("W9P/1", 1, ResultEntryTests.Item("W9 Sugar", "W9 Glucose", 1, "Numeric", "mg/dl", "70 - 110"))
+        CLayer.executeUpdate("update test_result set tresult='95' where refno='W9P/1'")
+        Dim pdf As String = Path.Combine(Path.GetTempPath(), "obratec-W9P_1-" & Guid.NewGuid().ToString("N") & ".pdf")
+        Try
+            Using boxes As New MsgBoxes(), f As FrmResults = ResultEntryTests.Open("W9P/1")
+                ' "Upload Report" exports the report to the file typed into the save dialog.
+                Using tm As New Timer With {.Interval = 50}
+                    AddHandler tm.Tick, Sub()
+                                            Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                            If d Is Nothing Then Exit Sub
+                                            tm.Stop()
+                                            d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".pdf") AndAlso Not c.Text.Contains("*")).Text = pdf
+                                            d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                        End Sub
+                    tm.Start()
+                    Click(f.Button11)
+                End Using
+                Assert.Equal(pdf, f.LabLink.Tag)
+                ' As "Varify" leaves it once the report was opened to be checked.
+                f.BtnUpload.Enabled = True
+                Click(f.BtnUpload)
+                Assert.Contains("Patient details uploaded." & vbCrLf & "Report uploaded successfully.", boxes.Text)
+                Assert.Equal(ConfigurationManager.AppSettings("resultUrl") & "/W9P10000.pdf", f.LabLink.Text)
+                Assert.False(f.BtnUpload.Enabled)
+                Using client As New WebClient()
+                    Assert.Equal(File.ReadAllText(pdf), client.DownloadString(f.LabLink.Text))
+                End Using
             End Using
-        End Using
-        Assert.Equal("report of W9P/1", File.ReadAllText(Path.Combine(Environment.GetEnvironmentVariable("OBRATEC_FTP_DIR"), "W9P10000.pdf")))
+            Dim landed As String = File.ReadAllText(Path.Combine(Environment.GetEnvironmentVariable("OBRATEC_FTP_DIR"), "W9P10000.pdf"))
+            Assert.Equal(File.ReadAllText(pdf), landed)
+            Assert.Contains("LabPName: Mr. W9P/1", landed)
+        Finally
+            File.Delete(pdf)
+        End Try
         Assert.Equal(1L, CLng(CLayer.getValue("select up_stat from patients where refno='W9P/1'")))
         Assert.Contains(Kept("portalUrl", "/patients"), Function(l) l.StartsWith("LAB001" & vbTab & "W9P1" & vbTab) AndAlso l.EndsWith(vbTab & "9000000000"))
     End Sub
@@ -204,10 +219,7 @@ Public Class OnlineServicesTests
     <Fact>
     Public Sub AReportThatWasNotMadeIsNotUploadedNorMarked()
         TestData.Bill("W9P/2", New Date(2032, 4, 6, 11, 0, 0), 0, 100, 0, "CBC", 100)
-        Using boxes As New MsgBoxes(), f As New FrmResults
-            f.Show()
-            f.TxtRefNo.Text = "W9P/2"
-            f.loadPat()
+        Using boxes As New MsgBoxes(), f As FrmResults = ResultEntryTests.Open("W9P/2")
             f.LabLink.Tag = Path.Combine(Path.GetTempPath(), "W9P_2-missing.pdf")
             f.BtnUpload.Enabled = True
             Click(f.BtnUpload)
