@@ -16,4 +16,11 @@ out=tests/obratec.Tests/bin/Release/net48
 cp "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.console.exe \
   "$(nuget_packages)/xunit.runner.console/2.9.3/tools/net48/"xunit.runner.*.dll $out/
 cp $out/obratec.Tests.dll.config $out/xunit.console.exe.config
-xvfb-run -a mono $out/xunit.console.exe $out/obratec.Tests.dll -parallel none -noshadow -noappdomain "$@"
+# Mono's WinForms can throw from the finalizers of forms left undisposed as the runner exits, after
+# the results are in, so the run is judged by the runner's summary.
+log=$(mktemp)
+timeout 3600 xvfb-run -a mono $out/xunit.console.exe $out/obratec.Tests.dll -parallel none -noshadow -noappdomain "$@" 2>&1 \
+  | tee "$log" || true
+summary=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' "$log" | tail -1 || true)
+rm -f "$log"
+grep -qE 'Errors: 0, Failed: 0,' <<<"$summary"
