@@ -243,8 +243,11 @@ Partial Public Class FrmReports
         Dim msg As String
         ' MyType picks between one department's test list and a per-department collection summary.
         If MyType = FrmRecPayViewType.DeptReports Then
-            ds = getDataSet("select refno,rdate,iname,irate from QPatientsBill where cdate(rdate) between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and idept='" & Replace(List1.Text, "'", "''") & "' order by refno")
-            dr = getDataRow("select sum(irate),count(idept) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and idept ='" & Replace(List1.Text, "'", "''") & "'")
+            ' Index 0 ("View All") applies no department filter, as in load_DeptSummary.
+            Dim deptFilter As String = ""
+            If List1.SelectedIndex <> 0 Then deptFilter = " and idept='" & Replace(List1.Text, "'", "''") & "'"
+            ds = getDataSet("select refno,rdate,iname,irate from QPatientsBill where cdate(rdate) between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#" & deptFilter & " order by refno")
+            dr = getDataRow("select sum(irate),count(idept) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#" & deptFilter)
             If dr IsNot Nothing Then
                 If dr(0) Is DBNull.Value Then
                     msg = "Total Amount : 0.00"
@@ -256,8 +259,9 @@ Partial Public Class FrmReports
             End If
             DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
             ds.Tables(0).TableName = "DeptReports"
-            DataGrid1.DataSource = ds
-            DataGrid1.DataMember = "DeptReports"
+            ' One call binds both: Mono's grid draws no columns when DataSource changes under a
+            ' DataMember already set, as it does from the second department picked on.
+            DataGrid1.SetDataBinding(ds, "DeptReports")
             LabFoot.Text = msg
 
         ElseIf MyType = FrmRecPayViewType.DeptNetColl Then
