@@ -67,7 +67,7 @@ Partial Public Class FrmReports
         Lab1.Visible = False
         ' Months are grouped by their 'MMM-yyyy' text but ordered through CDATE, so they sort by
         ' date. Sorting the text would put Feb-2024 before Jan-2024.
-        tds = getDataSet("select format(rdate,'MMM-yyyy') as rdate1,sum(tamt) as tamt1,sum(damt) as damt1,sum(tamt-damt) as namt,sum(pamt) as pamt1,sum(tamt-damt-pamt) as bamt from patients WHERE rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#  group by (format(rdate,'MMM-yyyy')) ORDER BY CDATE(format(rdate,'MMM-yyyy')) ")
+        tds = getDataSet("select format(rdate,'MMM-yyyy') as rdate1,sum(tamt) as tamt1,sum(damt) as damt1,sum(tamt-damt) as namt,sum(pamt+bank_amt) as pamt1,sum(tamt-damt-pamt-bank_amt) as bamt from patients WHERE rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#  group by (format(rdate,'MMM-yyyy')) ORDER BY CDATE(format(rdate,'MMM-yyyy')) ")
 
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "monthly"
@@ -97,7 +97,8 @@ Partial Public Class FrmReports
             Dim ttdt As Object
             Try
                 ' Compute returns DBNull when no rows match, so each footer piece is skipped for
-                ' an empty range.
+                ' an empty range, which starts from zero totals instead.
+                If tdt.Rows.Count = 0 Then LabFoot.Text = "Total : 0.00  |  Discount : 0.00  |  Net Amt : 0.00" & vbCrLf & "Received : 0.00(Bank: 0.00 | Cash: 0.00)  |  Due Amt : 0.00"
                 ttdt = tdt.Compute("sum(tamt)", "")
                 If Not (ttdt Is DBNull.Value) Then
                     ttdt = Format(Val(ttdt), "##,##0.00")
@@ -233,7 +234,7 @@ Partial Public Class FrmReports
         Dim mstr As String
         ' The selected list entry is matched against scode, so only bills under that code are
         ' listed.
-        tds = getDataSet("select refno,rdate,pname,tamt,damt,(tamt-damt) as namt,pamt,namt-pamt as bamt from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "' order by rdate, refno")
+        tds = getDataSet("select refno,rdate,pname,tamt,damt,(tamt-damt) as namt,pamt,namt-pamt-bank_amt as bamt from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "' order by rdate, refno")
         tdr = getDataRow("select count(refno) from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "'")
         If Not (tdr Is Nothing) Then
             mstr = "Total Records : " & tdr(0)

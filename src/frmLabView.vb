@@ -90,8 +90,9 @@ Public Class FrmLabView
         If dt IsNot Nothing Then
             Dim n
             Try
-                ' With no rows the sum is DBNull and the footer keeps its earlier text. Example:
-                ' 12345.6 is shown as "12,345.60".
+                ' With no rows the sum is DBNull and the footer shows 0.00. Example: 12345.6 is
+                ' shown as "12,345.60".
+                LabFoot.Text = "0.00"
                 n = dt.Compute("sum(dueamt)", "")
                 If Not n Is System.DBNull.Value Then
                     n = Format(Val(n), "##,##0.00")
@@ -178,6 +179,7 @@ Public Class FrmLabView
         If dt IsNot Nothing Then
             Dim n
             Try
+                LabFoot.Text = "0.00"
                 n = dt.Compute("sum(bal_amt)", "")
                 If Not n Is System.DBNull.Value Then
                     n = Format(Val(n), "##,##0.00")
