@@ -96,6 +96,8 @@ Public Class FrmTestItemss
         TxtUnit.Text = ""
         CmbTType.Text = "Test Item"
         CmbResultType.Text = "Text"
+        LstOp.Items.Clear()
+        TxtOp.Text = ""
         Dim sl As Object
         ' Order numbers count within one report name (iname). If the largest slno is 7, the next
         ' line gets 8. MAX returns DBNull when the report has no lines yet, so numbering starts at
