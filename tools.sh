@@ -1,7 +1,7 @@
 # Sourced by test.sh and start.sh: installs what a new machine lacks, and starts and stops the
 # services the program calls.
 need=""
-for p in mono-complete libmono-sqlite4.0-cil xvfb xauth python3-pyftpdlib cups-daemon cups-client ghostscript; do
+for p in mono-complete libmono-sqlite4.0-cil xvfb xauth python3-pyftpdlib cups-daemon cups-client ghostscript xdg-utils; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then
