@@ -57,8 +57,11 @@ Public Class MastersTests
                     d.BtnAdd.PerformClick()
                 Next
                 d.BtnOK.PerformClick()
+                ' The next new parameter starts with no options.
+                d.TxtTName.Text = "M8 Colour"
+                d.BtnOK.PerformClick()
                 d.BtnClose.PerformClick()
-                Assert.Equal(3, f.DgvItems.Rows.Count)
+                Assert.Equal(4, f.DgvItems.Rows.Count)
 
                 ' Edit the numeric parameter's unit, then delete the text one.
                 f.DgvItems.CurrentCell = f.DgvItems.Rows(0).Cells("tname")
@@ -70,7 +73,7 @@ Public Class MastersTests
                 d.BtnClose.PerformClick()
                 f.DgvItems.CurrentCell = f.DgvItems.Rows(1).Cells("tname")
                 f.BtnDelItem.PerformClick()
-                Assert.Equal(2, f.DgvItems.Rows.Count)
+                Assert.Equal(3, f.DgvItems.Rows.Count)
             Finally
                 f.Dispose()
             End Try
@@ -80,8 +83,9 @@ Public Class MastersTests
         ' What billing reads for scheme 1 and 2, and the parameters it copies into a bill's results.
         Assert.Equal({"150|120|PATHOLOGY|40|M8BS|M8 Biochemistry"}, Rows("select irate_1,irate_2,idept,icost,icode,icateg from test_mas where iname=?", "M8 Blood Sugar"))
         Assert.Equal({"M8 Fasting|1|Numeric|mmol/l|10#900|70#110|M8 Biochemistry|PATHOLOGY", "M8 Appearance|3|List| |-|-|M8 Biochemistry|PATHOLOGY"},
-                     Rows("select tname,slno,rtype,nunit,rrange,hrange,icateg,idept from test_report where iname=? order by slno", "M8 Blood Sugar"))
+                     Rows("select tname,slno,rtype,nunit,rrange,hrange,icateg,idept from test_report where iname=? and tname<>'M8 Colour' order by slno", "M8 Blood Sugar"))
         Assert.Equal({"Clear", "Turbid"}, Rows("select toutput from toutputs where tcode in (select tcode from test_report where tname='M8 Appearance') order by toutput"))
+        Assert.Empty(Rows("select toutput from toutputs where tcode in (select tcode from test_report where tname='M8 Colour')"))
     End Sub
 
     <Theory>

@@ -139,11 +139,17 @@ Public Class ReportsTests
         ' A second export totals its own rows only.
         sheet = Exported(Sub() f.ButExp.PerformClick())
         Assert.Equal("Total,,,,,300", sheet(11).Substring(1, 13))
+
+        ' A range with no bills shows zero totals, not the last range's.
+        f.Dtp1.Value = New Date(2041, 1, 20)
+        f.Dtp2.Value = New Date(2041, 1, 21)
+        f.BtnOk.PerformClick()
+        Assert.Equal("Total : 0.00  |  Discount : 0.00  |  Net Amt : 0.00" & vbCrLf & "Received : 0.00(Bank: 0.00 | Cash: 0.00)  |  Due Amt : 0.00", f.LabFoot.Text)
     End Sub
 
     <Fact>
     Public Sub MonthlySummaryTotalsEachMonthOfTheRange()
-        Bill("41/201", New Date(2041, 2, 27, 10, 0, 0), "Dr. R02", 50, 300, 0, "R02 CBC", 400)
+        Bill("41/201", New Date(2041, 2, 27, 10, 0, 0), "Dr. R02", 50, 300, 50, "R02 CBC", 400)
         Bill("41/202", New Date(2041, 3, 2, 10, 0, 0), "Dr. R02", 0, 100, 0, "R02 CBC", 250)
         Bill("41/203", New Date(2041, 3, 31, 23, 0, 0), "Dr. R02", 0, 0, 0, "R02 CBC", 150)
         Bill("41/204", New Date(2041, 4, 1, 9, 0, 0), "Dr. R02", 0, 0, 0, "R02 CBC", 999)
@@ -153,7 +159,9 @@ Public Class ReportsTests
         Assert.True(f.DataGrid1.Visible)
         Assert.Equal({"Feb-2041", "Mar-2041"}, Col(dt, "rdate1"))
         Assert.Equal({"350", "400"}, Col(dt, "namt"))
-        Assert.Equal({"50", "300"}, Col(dt, "bamt"))
+        ' Bank payments count as received, not as due.
+        Assert.Equal({"350", "100"}, Col(dt, "pamt1"))
+        Assert.Equal({"0", "300"}, Col(dt, "bamt"))
     End Sub
 
     <Fact>
@@ -184,7 +192,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub UserBillingListsThePickedUsersBills()
         User("r05biller")
-        Bill("41/501", New Date(2041, 7, 2, 10, 0, 0), "Dr. R05", 20, 100, 0, "R05 CBC", 200)
+        Bill("41/501", New Date(2041, 7, 2, 10, 0, 0), "Dr. R05", 20, 100, 30, "R05 CBC", 200)
         Bill("41/502", New Date(2041, 7, 3, 10, 0, 0), "Dr. R05", 0, 0, 0, "R05 CBC", 200)
         Bill("41/503", New Date(2041, 7, 20, 10, 0, 0), "Dr. R05", 0, 0, 0, "R05 CBC", 200)
         CLayer.executeUpdate("update patients set scode='r05biller' where refno in ('41/501','41/503')")
@@ -193,7 +201,7 @@ Public Class ReportsTests
         Assert.True(f.DataGrid1.Visible)
         Dim dt As DataTable = Report(f)
         Assert.Equal({"41/501"}, Col(dt, "refno"))
-        Assert.Equal({"80"}, Col(dt, "bamt"))
+        Assert.Equal({"50"}, Col(dt, "bamt"))
         Assert.Equal("Total Records : 1", f.LabFoot.Text)
     End Sub
 
@@ -312,6 +320,9 @@ Public Class ReportsTests
         f.List1.SelectedItem = "R11 HORMONES"
         Assert.Equal({"R11 TSH"}, Col(Report(f), "iname"))
         Assert.Equal("Total Amt: 400.00 , No. of Test : 1", f.LabFoot.Text)
+        f.List1.SelectedIndex = 0
+        Assert.Equal({"R11 CBC", "R11 TSH"}, Col(Report(f), "iname").OrderBy(Function(x) x).ToArray())
+        Assert.Equal("Total Amt: 500.00 , No. of Test : 2", f.LabFoot.Text)
     End Sub
 
     <Fact>
@@ -372,6 +383,8 @@ Public Class ReportsTests
         Assert.Equal({"41/1402"}, Col(f.DgvDrStmt.DataSource, "refno"))
         f.List1.SelectedIndex = 0
         Assert.Equal({"300"}, Col(f.DgvDrSumm.DataSource, "namt"))
+        f.Button1.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>
@@ -397,6 +410,9 @@ Public Class ReportsTests
         Assert.Equal({"41/1601"}, Col(f.DgDueBill.DataSource, "refno"))
         Assert.Equal({"150"}, Col(f.DgDueBill.DataSource, "bal_amt"))
         Assert.Equal("150.00", f.LabFoot.Text)
+        f.Dtp1.Value = New Date(2042, 7, 5)
+        f.BtnOk.PerformClick()
+        Assert.Equal("0.00", f.LabFoot.Text)
     End Sub
 
     <Fact>
@@ -410,5 +426,8 @@ Public Class ReportsTests
         f.Cmb1.SelectedItem = "R17LAB"
         Assert.Equal({"R17 Biopsy"}, Col(f.Dg1.DataSource, "iname"))
         Assert.Equal("400.00", f.LabFoot.Text)
+        f.Dtp1.Value = New Date(2042, 8, 4)
+        f.BtnOk.PerformClick()
+        Assert.Equal("0.00", f.LabFoot.Text)
     End Sub
 End Class

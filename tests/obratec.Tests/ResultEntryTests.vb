@@ -228,6 +228,11 @@ Public Class ResultEntryTests
     Public Sub TheWhatsAppReportReadyMessageOpensItsLink()
         SugarBill("E6/1", New Date(2032, 1, 10))
         CLayer.CompName = "Demo Lab"
+        ' The machine's own opener takes the link; BROWSER has it hand the link to "true".
+        Environment.SetEnvironmentVariable("BROWSER", "true")
+        Using f As FrmResults = Open("E6/1")
+            f.BtnPdfWhatsApp.PerformClick()
+        End Using
         ' A stand-in browser opener on the PATH records the address it is given.
         Dim dir As String = Path.Combine(Path.GetTempPath(), "obratec-open-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
@@ -248,6 +253,7 @@ Public Class ResultEntryTests
             Assert.Equal("https://api.whatsapp.com/send?phone=919000000000&text=Hello%20Mr. E6/1,%20Your%20Lab%20Report%20is%20Ready%20at%20Demo Lab.", File.ReadAllText(opened))
         Finally
             Environment.SetEnvironmentVariable("PATH", oldPath)
+            Environment.SetEnvironmentVariable("BROWSER", Nothing)
             Directory.Delete(dir, True)
         End Try
     End Sub
