@@ -74,8 +74,7 @@ Partial Public Class FrmReports
             ' The table name must match the DataMember set two lines below, or the grid shows
             ' nothing.
             ds.Tables(0).TableName = "DrReport"
-            DataGrid1.DataSource = ds
-            DataGrid1.DataMember = "DrReport"
+            DataGrid1.SetDataBinding(ds, "DrReport")
         End If
     End Sub
 
@@ -100,8 +99,7 @@ Partial Public Class FrmReports
             End If
             DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
             ds.Tables(0).TableName = "DrDeptReport"
-            DataGrid1.DataSource = ds
-            DataGrid1.DataMember = "DrDeptReport"
+            DataGrid1.SetDataBinding(ds, "DrDeptReport")
             LabFoot.Text = msg
 
         Else
@@ -122,8 +120,7 @@ Partial Public Class FrmReports
             End Try
             DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
             ds.Tables(0).TableName = "DrDeptReport"
-            DataGrid1.DataSource = ds
-            DataGrid1.DataMember = "DrDeptReport"
+            DataGrid1.SetDataBinding(ds, "DrDeptReport")
             LabFoot.Text = msg
 
         End If
@@ -232,8 +229,7 @@ Partial Public Class FrmReports
         Next
         ds = New DataSet
         ds.Tables.Add(dt)
-        DataGrid1.DataSource = ds
-        DataGrid1.DataMember = "drlxe"
+        DataGrid1.SetDataBinding(ds, "drlxe")
         List1.Visible = True
     End Sub
 
@@ -281,8 +277,7 @@ Partial Public Class FrmReports
             End If
             DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
             ds.Tables(0).TableName = "DeptReports"
-            DataGrid1.DataSource = ds
-            DataGrid1.DataMember = "DeptReports"
+            DataGrid1.SetDataBinding(ds, "DeptReports")
             LabFoot.Text = msg
 
         End If

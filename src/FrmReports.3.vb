@@ -55,8 +55,7 @@ Partial Public Class FrmReports
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         ' DataMember must match this table name, or the grid does not bind to the table.
         tds.Tables(0).TableName = "DeptReports"
-        DataGrid1.DataSource = tds
-        DataGrid1.DataMember = "DeptReports"
+        DataGrid1.SetDataBinding(tds, "DeptReports")
         LabFoot.Text = mstr
     End Sub
     Public Sub load_MonthlySummary()
@@ -71,8 +70,7 @@ Partial Public Class FrmReports
 
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "monthly"
-        DataGrid1.DataSource = tds
-        DataGrid1.DataMember = "monthly"
+        DataGrid1.SetDataBinding(tds, "monthly")
         LabFoot.Text = mstr
     End Sub
     ''' <summary>
@@ -174,8 +172,7 @@ Partial Public Class FrmReports
             End If
             DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
             tds.Tables(0).TableName = "DrReport"
-            DataGrid1.DataSource = tds
-            DataGrid1.DataMember = "DrReport"
+            DataGrid1.SetDataBinding(tds, "DrReport")
             LabFoot.Text = mstr
         ElseIf MyType = FrmRecPayViewType.DeptNetColl Then
             Dim tdss As DataSet
@@ -195,8 +192,7 @@ Partial Public Class FrmReports
             End If
             DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
             tdss.Tables(0).TableName = "DeptReports"
-            DataGrid1.DataSource = tdss
-            DataGrid1.DataMember = "DeptReports"
+            DataGrid1.SetDataBinding(tdss, "DeptReports")
             LabFoot.Text = tstr
         End If
     End Sub
@@ -220,8 +216,7 @@ Partial Public Class FrmReports
         mstr = "Total Records : " & iCount
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "DeptReports"
-        DataGrid1.DataSource = tds
-        DataGrid1.DataMember = "DeptReports"
+        DataGrid1.SetDataBinding(tds, "DeptReports")
         LabFoot.Text = mstr
 
     End Sub
@@ -243,8 +238,7 @@ Partial Public Class FrmReports
         End If
         DataGrid1.CaptionText = "Bills Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", By : " & List1.Text
         tds.Tables(0).TableName = "DrReport"
-        DataGrid1.DataSource = tds
-        DataGrid1.DataMember = "DrReport"
+        DataGrid1.SetDataBinding(tds, "DrReport")
         LabFoot.Text = mstr
     End Sub
     Sub load_User_Result_Report()
@@ -262,8 +256,7 @@ Partial Public Class FrmReports
         End If
         DataGrid1.CaptionText = "Result Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", By : " & List1.Text
         tds.Tables(0).TableName = "DrReport"
-        DataGrid1.DataSource = tds
-        DataGrid1.DataMember = "DrReport"
+        DataGrid1.SetDataBinding(tds, "DrReport")
         LabFoot.Text = mstr
     End Sub
     Sub load_ueser_Result_summary()
@@ -273,8 +266,7 @@ Partial Public Class FrmReports
         tds = getDataSet("select refno,rdate,iname,pname,ruser,buser,rdate as rdate1,resdate from QPatientsBill where cdate(rdate) between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "DeptReports"
-        DataGrid1.DataSource = tds
-        DataGrid1.DataMember = "DeptReports"
+        DataGrid1.SetDataBinding(tds, "DeptReports")
         LabFoot.Text = ""
     End Sub
 

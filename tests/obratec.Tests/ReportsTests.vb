@@ -203,6 +203,9 @@ Public Class ReportsTests
         Assert.Equal({"41/501"}, Col(dt, "refno"))
         Assert.Equal({"50"}, Col(dt, "bamt"))
         Assert.Equal("Total Records : 1", f.LabFoot.Text)
+        ' A second pick still draws the grid's columns.
+        f.List1.SelectedItem = "Admin"
+        Assert.NotEqual(0, f.DataGrid1.VisibleColumnCount)
     End Sub
 
     <Fact>
