@@ -14,6 +14,10 @@ pgrep -x cupsd >/dev/null || cupsd
 for _ in 1 2 3 4 5 6 7 8 9 10; do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
 lpstat -p Obratec >/dev/null 2>&1 || { lpadmin -p Obratec -E -v file:///dev/null && lpadmin -d Obratec; }
 
+# Mono's save dialog (Export to PDF, Upload Report) opens in the user's Desktop folder and refuses
+# to save while that folder is missing.
+mkdir -p "$HOME/Desktop"
+
 nuget_packages() {
   dotnet nuget locals global-packages -l | sed 's/^global-packages: *//'
 }
