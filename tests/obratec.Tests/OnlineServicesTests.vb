@@ -184,15 +184,7 @@ Public Class OnlineServicesTests
         Try
             Using boxes As New MsgBoxes(), f As FrmResults = ResultEntryTests.Open("W9P/1")
                 ' "Upload Report" exports the report to the file typed into the save dialog.
-                Using tm As New Timer With {.Interval = 50}
-                    AddHandler tm.Tick, Sub()
-                                            Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                                            If d Is Nothing Then Exit Sub
-                                            tm.Stop()
-                                            d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".pdf") AndAlso Not c.Text.Contains("*")).Text = pdf
-                                            d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                                        End Sub
-                    tm.Start()
+                Using ResultEntryTests.WhenSaving(pdf)
                     Click(f.Button11)
                 End Using
                 Assert.Equal(pdf, f.LabLink.Tag)

@@ -75,6 +75,22 @@ Public Class ResultEntryTests
     End Function
 
     ''' <summary>
+    ''' Types a file name into the next save dialog shown and presses Save.
+    ''' </summary>
+    Friend Shared Function WhenSaving(ByVal file As String) As Timer
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                If d Is Nothing Then Exit Sub
+                                tm.Stop()
+                                d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".pdf") AndAlso Not c.Text.Contains("*")).Text = file
+                                d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                            End Sub
+        tm.Start()
+        Return tm
+    End Function
+
+    ''' <summary>
     ''' Raises a control's event the way Windows does, for controls the designer keeps hidden.
     ''' </summary>
     Friend Shared Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)

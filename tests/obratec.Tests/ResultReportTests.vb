@@ -135,16 +135,7 @@ Public Class ResultReportTests
         Try
             Using boxes As New MsgBoxes()
                 Using f As FrmResults = ResultEntryTests.Open(refno)
-                    ' The save dialog gets the file name typed in and Save pressed.
-                    Using tm As New Timer With {.Interval = 50}
-                        AddHandler tm.Tick, Sub()
-                                                Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                                                If d Is Nothing Then Exit Sub
-                                                tm.Stop()
-                                                d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".pdf") AndAlso Not c.Text.Contains("*")).Text = file
-                                                d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                                            End Sub
-                        tm.Start()
+                    Using ResultEntryTests.WhenSaving(file)
                         f.BTnToPDF.PerformClick()
                     End Using
                 End Using
