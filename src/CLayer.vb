@@ -196,7 +196,7 @@ Public Class CLayer
                 Case 5
                     If CInt(Left(sn, 2)) > 19 Then
                         res = res & getDigit(CInt(Left(sn, 1)) * 10)
-                        res = res & getDigit(CInt(Mid(sn, 2, 1))) & " Thousand "
+                        res = res & RTrim(" " & getDigit(CInt(Mid(sn, 2, 1)))) & " Thousand "
                     Else
                         res = res & getDigit(Left(sn, 2)) & " Thousand "
                     End If
@@ -212,27 +212,27 @@ Public Class CLayer
                 Case 7
                     If CInt(Left(sn, 2)) > 19 Then
                         res = res & getDigit(CInt(Left(sn, 1)) * 10)
-                        res = res & getDigit(CInt(Mid(sn, 2, 1))) & " Lakhs "
+                        res = res & RTrim(" " & getDigit(CInt(Mid(sn, 2, 1)))) & " Lakhs "
                     Else
                         res = res & getDigit(Left(sn, 2)) & " Lakhs "
                     End If
                     sn = CInt(Right(sn, 5)).ToString()
                     Exit Select
                 Case 8
-                    res = res & getDigit(Left(sn, 1)) & " Core "
+                    res = res & getDigit(Left(sn, 1)) & " Crore "
                     sn = CInt(Right(sn, 7)).ToString()
                     Exit Select
                 Case 9
                     If CInt(Left(sn, 2)) > 19 Then
                         res = res & getDigit(CInt(Left(sn, 1)) * 10)
-                        res = res & getDigit(CInt(Mid(sn, 2, 1))) & " Core "
+                        res = res & RTrim(" " & getDigit(CInt(Mid(sn, 2, 1)))) & " Crore "
                     Else
-                        res = res & getDigit(Left(sn, 2)) & " Core "
+                        res = res & getDigit(Left(sn, 2)) & " Crore "
                     End If
                     sn = CInt(Right(sn, 7)).ToString()
                     Exit Select
                 Case 10
-                    res = res & getDigit(Left(sn, 1)) & " Million "
+                    res = res & getDigit(Left(sn, 1)) & If(CInt(Mid(sn, 2, 2)) = 0, " Hundred Crore ", " Hundred ")
                     sn = CInt(Right(sn, 9)).ToString()
                     Exit Select
                 Case Else
@@ -274,7 +274,7 @@ Public Class CLayer
             Case 12
                 Return "Twelve"
             Case 13
-                Return "Theirteen"
+                Return "Thirteen"
             Case 14
                 Return "Fourteen"
             Case 15
@@ -286,13 +286,13 @@ Public Class CLayer
             Case 18
                 Return "Eighteen"
             Case 19
-                Return "Ninteen"
+                Return "Nineteen"
             Case 20
                 Return "Twenty"
             Case 30
-                Return "Theirty"
+                Return "Thirty"
             Case 40
-                Return "Fourty"
+                Return "Forty"
             Case 50
                 Return "Fifty"
             Case 60
@@ -302,7 +302,7 @@ Public Class CLayer
             Case 80
                 Return "Eighty"
             Case 90
-                Return "Ninty"
+                Return "Ninety"
             Case Else
                 Return ""
         End Select
