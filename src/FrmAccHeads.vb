@@ -61,7 +61,7 @@ Public Class FrmAccHeads
             Exit Sub
         End If
 
-        If MsgBox("Do you want to save ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Save") <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox("Do you want to save ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Save") <> MsgBoxResult.Yes Then Exit Sub
 
         ' Duplicates are checked against the loaded list items, not by querying the table.
         If Not LstHead.Items.Contains(TxtHead.Text) Then
@@ -97,7 +97,7 @@ Public Class FrmAccHeads
             Exit Sub
         End If
 
-        If MsgBox("Do you want to delete ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Save") <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox("Do you want to delete ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Save") <> MsgBoxResult.Yes Then Exit Sub
 
         executeUpdate("delete from acc_master where ahead='" & Replace(TxtHead.Text, "'", "''") & "'")
         LstHead.Items.Remove(TxtHead.Text)
