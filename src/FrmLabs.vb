@@ -20,6 +20,14 @@ Public Class FrmLabs
         Return Replace(value, "'", "''")
     End Function
 
+    Private Function LabExists(ByVal code As String) As Boolean
+        Try
+            Return CLayer.check("select lab_code from col_labs where lab_code=?", code)
+        Catch
+            Return False
+        End Try
+    End Function
+
     Private Sub LstIName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LstIName.SelectedIndexChanged
         Dim dt As New DataTable, dr As DataRow
         dt = CLayer.getDataTable("select * from col_labs where lab_code='" & SqlText(CStr(LstIName.SelectedItem)) & "'")
@@ -88,7 +96,7 @@ Public Class FrmLabs
                     New_click()
                 Catch ex As OleDb.OleDbException
 
-                    If ex.ErrorCode = -2147467259 Then ' duplicate record
+                    If ex.ErrorCode = -2147467259 AndAlso LabExists(TxtLabName.Text) Then ' duplicate record
                         MsgBox("The same test exist", MsgBoxStyle.Exclamation, "Add")
                         TxtLabName.Focus()
                     Else
@@ -106,8 +114,8 @@ Public Class FrmLabs
                     CLayer.executeUpdate("update col_labs set lab_name='" & SqlText(TxtLabDesc.Text.Trim) & "',lab_cname='" & SqlText(TxtConName.Text) & "',lab_mob='" & SqlText(TxtContTele.Text) & "' where lab_code='" & SqlText(TxtLabName.Text) & "'")
                 Catch ex As OleDb.OleDbException
 
-                    If ex.ErrorCode = -2147467259 Then ' duplicate record
-                        MsgBox("The same Lab exist", MsgBoxStyle.Exclamation, "Edit")
+                    If ex.ErrorCode = -2147467259 Then
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Edit")
                         TxtLabName.Focus()
                     Else
                         MsgBox(ex.ErrorCode & ex.Message)
