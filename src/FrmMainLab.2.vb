@@ -5,13 +5,12 @@ Partial Public Class FrmMainLab
     Public Sub loadpatients()
         Dim dt As New DataTable
         Dim dtBill As DataTable
-        ' The day's list runs from midnight of the chosen day to midnight of the next. BETWEEN is
-        ' inclusive, so a patient registered at exactly midnight appears on both days. Derived
+        ' The day's list runs from midnight of the chosen day up to, not including, midnight of the
+        ' next, so a patient registered at exactly midnight appears on one day only. Derived
         ' columns: with tamt 500, damt 50 and pamt 300, namt is 450 and bamt is 150. refno must
         ' stay in the select, because loadtest, Button18 and Button19 read it from the RefNo column.
         ' GVRef_CellFormatting looks up "bamt" by name.
-        dt = CLayer.getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-damt-pamt as bamt from patients where rdate between #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and #" & Format(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
-        GVRef.DataSource = dt
+        dt = CLayer.getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-damt-pamt as bamt from patients where rdate >= #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         ' The bill grid's table exists only after loadtest has bound one. On the first load there
         ' is nothing to clear, and the detail labels keep their empty designer text.
         dtBill = DgvBill.DataSource
@@ -25,6 +24,7 @@ Partial Public Class FrmMainLab
             LabBal.Text = ""
             LabStaff.Text = ""
         End If
+        GVRef.DataSource = dt
         Dim obj As Object
         ' The cash total matches edate by equality with a midnight date literal, unlike the range
         ' used for rdate. Only entries whose edate equals the day at midnight are counted. A
