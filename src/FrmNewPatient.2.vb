@@ -354,14 +354,14 @@ Partial Public Class FrmNewPatient
                 Dim dr As DataRow = dt.Rows(Dg.CurrentRowIndex)
 
                 LabTotal.Text = Format(Val(LabTotal.Text) - Val(dr("irate")), "#.00")
-                If LabIName.Tag = "CARDIOLOGY" Then
-                    LabEAmt.Text = Val(LabEAmt.Text) - Val(TxtRate.Text)
-                ElseIf LabIName.Tag = "RADIOLOGY" Then
-                    LabXAmt.Text = Val(LabXAmt.Text) - Val(TxtRate.Text)
-                ElseIf LabIName.Tag = "SCANS" Then
-                    LabSCAmt.Text = Val(LabSCAmt.Text) - Val(TxtRate.Text)
+                If dr("idept").ToString = "CARDIOLOGY" Then
+                    LabEAmt.Text = Val(LabEAmt.Text) - Val(dr("irate"))
+                ElseIf dr("idept").ToString = "RADIOLOGY" Then
+                    LabXAmt.Text = Val(LabXAmt.Text) - Val(dr("irate"))
+                ElseIf dr("idept").ToString = "SCANS" Then
+                    LabSCAmt.Text = Val(LabSCAmt.Text) - Val(dr("irate"))
                 Else
-                    Lablamt.Text = Val(Lablamt.Text) - Val(TxtRate.Text)
+                    Lablamt.Text = Val(Lablamt.Text) - Val(dr("irate"))
                 End If
 
                 Dim i As Integer
