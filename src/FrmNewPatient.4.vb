@@ -107,8 +107,9 @@ Partial Public Class FrmNewPatient
             ' The image always comes from "logo.jpg" in the current working directory; logo1
             ' supplies only its x and y. A missing file or a bad logo1 value skips the logo
             ' without stopping the print.
-            Dim img As Image = Image.FromFile("logo.jpg")
-            g.DrawImage(img, Integer.Parse(values(1)), Integer.Parse(values(2)))
+            Using img As Image = Image.FromFile("logo.jpg")
+                g.DrawImage(img, Integer.Parse(values(1)), Integer.Parse(values(2)))
+            End Using
         Catch ex As Exception
         End Try
 
@@ -297,8 +298,9 @@ Partial Public Class FrmNewPatient
 
         values = logo.Split("$")
         Try
-            Dim img As Image = Image.FromFile("logo.jpg")
-            g.DrawImage(img, Integer.Parse(values(1)), Integer.Parse(values(2)))
+            Using img As Image = Image.FromFile("logo.jpg")
+                g.DrawImage(img, Integer.Parse(values(1)), Integer.Parse(values(2)))
+            End Using
         Catch ex As Exception
         End Try
 
