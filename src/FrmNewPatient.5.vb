@@ -54,13 +54,15 @@ Partial Public Class FrmNewPatient
         ' still prints without a logo. The "." fallback takes that path.
         aData = logo1.Split("$")
         Try
-            Dim pic As Image = Image.FromFile(aData(0))
-            g.DrawImage(pic, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
+            Using pic As Image = Image.FromFile(aData(0))
+                g.DrawImage(pic, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
+            End Using
         Catch ex As Exception
         End Try
 
 
         '####################### First Line 
+        font1.Dispose()
         aData = cname.Split("$")
         ' Letterhead fields are "text$x$y$size$style". The style number is cast to the FontStyle
         ' flags, so 1 is bold, 2 italic and 3 both.
@@ -68,42 +70,50 @@ Partial Public Class FrmNewPatient
         font1 = New Font("Arial", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '############# LINE 2
+        font1.Dispose()
         aData = cabout.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Arial Narrow", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '################# LINE 3
+        font1.Dispose()
         aData = caddr1.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '###############LINE 4
+        font1.Dispose()
         aData = caddr2.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '################# LINE 5
+        font1.Dispose()
         aData = caddr3.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '################# LINE 6
+        font1.Dispose()
         aData = caddr4.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '#########################  LINE 7
+        font1.Dispose()
         aData = tinno.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), Integer.Parse(aData(2)))
         '####################### LINE 8
+        font1.Dispose()
         aData = cst.Split("$")
         fst = Integer.Parse(aData(4))
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         '####################### FOOTER 
         aData = fnote.Split("$")
         fst = Integer.Parse(aData(4))
+        font1.Dispose()
         font1 = New Font("Times New Roman", Integer.Parse(aData(3)), fst)
         ' A footer text of "TEST" draws vertical guides at a quarter, half and three quarters of
         ' pWidth for lining up the layout. For example, pWidth 800 puts them at x = 200, 400 and
@@ -124,6 +134,7 @@ Partial Public Class FrmNewPatient
         ' Header border runs 3 pixels above topx, from the left margin to pWidth.
         g.DrawLine(p2, curLeft, curTop - 3, pWidth, curTop - 3)
         '----------------
+        font1.Dispose()
         font1 = New Font("Arial", 9, FontStyle.Bold)
         g.DrawString("Name:", font1, p2.Brush, curLeft + 10, curTop + 2)
         g.DrawString("Age:", font1, p2.Brush, curLeft + 10, curTop + 22)
@@ -132,6 +143,7 @@ Partial Public Class FrmNewPatient
         g.DrawString("Bill.No:", font1, p2.Brush, curLeft + 290, curTop + 2)
         g.DrawString("Date :", font1, p2.Brush, curLeft + 290, curTop + 22)
 
+        font1.Dispose()
         font1 = New Font("Arial", 10, FontStyle.Regular)
         g.DrawString(CmbSuffix.Text & " " & TxtPName.Text, font1, p2.Brush, curLeft + 60, curTop + 2)
         g.DrawString(TxtAge.Text, font1, p2.Brush, curLeft + 60, curTop + 22)
@@ -145,17 +157,20 @@ Partial Public Class FrmNewPatient
         '############################ BETWEEN LINE #######################
         curTop = curTop + 60
         p2.DashStyle = DashStyle.Dot
+        font1.Dispose()
         font1 = New Font("Arial", 9, FontStyle.Bold)
         g.DrawString("Sl.No.", font1, p2.Brush, curLeft + 5, curTop + 5)
         g.DrawString("Test Details", font1, p2.Brush, curLeft + 100, curTop + 5)
         g.DrawString("Rate", font1, p2.Brush, curLeft + 380, curTop + 5)
 
+        font1.Dispose()
         font1 = New Font("Arial", 10, FontStyle.Regular)
         curTop = curTop + 20
         g.DrawLine(p2, curLeft, curTop, pWidth, curTop)
         '############################# DETAILS LINES #################
         curTop = curTop + 4
         curLeft = leftX
+        font1.Dispose()
         font1 = New Font("Courier New", 11, FontStyle.Regular)
 
         ' Rows advance 22 pixels each and are numbered from 1 on the print.
@@ -180,6 +195,7 @@ Partial Public Class FrmNewPatient
         g.DrawString("Paid:", font1, p2.Brush, curLeft + 300, curTop + 23)
         g.DrawString("Bal :", font1, p2.Brush, curLeft + 300, curTop + 45)
 
+        font1.Dispose()
         font1 = New Font("Courier New", 10, FontStyle.Bold)
         g.DrawString(Format(Val(LabTotal.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, curLeft + 360, curTop + 2)
         g.DrawString(Format(Val(TxtPaid.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, curLeft + 360, curTop + 24)
@@ -195,6 +211,7 @@ Partial Public Class FrmNewPatient
 
         End If
         '############## FOOTER 
+        font1.Dispose()
         font1 = New Font("Courier New", 10, FontStyle.Regular)
         ' Only the text part of cst is printed. Its configured position and font are not used
         ' here.
@@ -206,6 +223,7 @@ Partial Public Class FrmNewPatient
         '################# NEW LINE 1 
         aData = fnote.Split("$")
         fst = Integer.Parse(aData(4))
+        font1.Dispose()
         font1 = New Font("Arial", Integer.Parse(aData(3)), fst)
         ' "." marks an empty footer and "TEST" is the guide-line switch, so neither is printed as
         ' text.
@@ -214,6 +232,8 @@ Partial Public Class FrmNewPatient
             ' bill, so the footer always sits under the bottom border.
             g.DrawString(aData(0), font1, p2.Brush, Integer.Parse(aData(1)), curTop)
         End If
+        font1.Dispose()
+        p2.Dispose()
 
     End Sub
 
@@ -297,6 +317,7 @@ Partial Public Class FrmNewPatient
         g.DrawString("Name :", font1, p2.Brush, posLeft + 5, posTop + 20)
         g.DrawString("Ref.By:", font1, p2.Brush, posLeft + 5, posTop + 40)
 
+        font1.Dispose()
         font1 = New Font("Arial", 10, FontStyle.Regular)
         g.DrawString(TxtRefNo.Tag, font1, p2.Brush, posLeft + 60, posTop)
         g.DrawString(Format(Dtp.Value, "dd-MM-yy,hh:mm:tt"), font1, p2.Brush, posLeft + 320, posTop)
@@ -311,6 +332,7 @@ Partial Public Class FrmNewPatient
         Dim rowno As Int32
         Dim r2 As DataRow
         Dim tempval As String
+        font1.Dispose()
         font1 = New Font("Arial", 11, FontStyle.Regular)
         g.DrawString("Sl.No.", font1, p2.Brush, posLeft, posTop)
         g.DrawString("Test Details", font1, p2.Brush, posLeft + 100, posTop)
@@ -319,6 +341,7 @@ Partial Public Class FrmNewPatient
         posTop = posTop + 5
         ' Rows are indented 5 pixels from the column headings.
         posLeft = billLeftX + 5
+        font1.Dispose()
         font1 = New Font("Courier New", 12, FontStyle.Regular)
 
 
@@ -341,6 +364,7 @@ Partial Public Class FrmNewPatient
         posLeft = billLeftX
         posTop = botTopX
         posLeft = botLeftX
+        font1.Dispose()
         font1 = New Font("Courier New", 11, FontStyle.Bold)
         ' The cst text is repeated on every page.
         g.DrawString(cst.Split("$")(0), font1, p2.Brush, posLeft + 30, posTop + 65)
@@ -355,19 +379,24 @@ Partial Public Class FrmNewPatient
             g.DrawString("Paid:", font1, p2.Brush, posLeft + 280, posTop + 25)
             g.DrawString("Bal :", font1, p2.Brush, posLeft + 280, posTop + 45)
 
+            font1.Dispose()
             font1 = New Font("Courier New", 12, FontStyle.Bold)
             g.DrawString(Format(Val(LabTotal.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, posLeft + 340, posTop + 5)
             g.DrawString(Format(Val(TxtPaid.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, posLeft + 340, posTop + 25)
             g.DrawString(Format(Val(LabBal.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, posLeft + 340, posTop + 45)
             If Val(TxtDAmt.Text) > 0 Then
+                font1.Dispose()
                 font1 = New Font("Courier New", 12, FontStyle.Regular)
                 g.DrawString("Discount:", font1, p2.Brush, posLeft + 10, posTop + 5)
                 g.DrawString("Net Amt :", font1, p2.Brush, posLeft + 10, posTop + 30)
+                font1.Dispose()
                 font1 = New Font("Courier New", 12, FontStyle.Bold)
                 g.DrawString(Format(Val(TxtDAmt.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, posLeft + 70, posTop + 5)
                 g.DrawString(Format(Val(LabNAmt.Text), "0.00").PadLeft(10, " "), font1, p2.Brush, posLeft + 70, posTop + 30)
             End If
         End If
+        font1.Dispose()
+        p2.Dispose()
 
     End Sub
 
