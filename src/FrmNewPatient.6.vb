@@ -109,8 +109,9 @@ Partial Public Class FrmNewPatient
         Try
             ' The image comes from logo.jpg in the working directory. A missing file or a logo1
             ' without x and y skips the logo and the page still prints.
-            Dim returnImage = Image.FromFile("logo.jpg")
-            g.DrawImage(returnImage, Integer.Parse(logo(1)), Integer.Parse(logo(2)))
+            Using returnImage As Image = Image.FromFile("logo.jpg")
+                g.DrawImage(returnImage, Integer.Parse(logo(1)), Integer.Parse(logo(2)))
+            End Using
         Catch ex As Exception
 
         End Try
@@ -325,8 +326,9 @@ Partial Public Class FrmNewPatient
 
         Dim logo() As String = logo1.Split("$")
         Try
-            Dim returnImage = Image.FromFile("logo.jpg")
-            g.DrawImage(returnImage, Integer.Parse(logo(1)), Integer.Parse(logo(2)))
+            Using returnImage As Image = Image.FromFile("logo.jpg")
+                g.DrawImage(returnImage, Integer.Parse(logo(1)), Integer.Parse(logo(2)))
+            End Using
         Catch ex As Exception
             ' The error is shown in a dialog, and the page carries on without the logo once the
             ' dialog closes.
