@@ -77,8 +77,9 @@ Partial Public Class FrmNewPatient
         ' Any failure here, from a missing file to a bad coordinate, shows the exception text in a
         ' message box and the rest of the page still draws.
         Try
-            Dim img1 As Image = Image.FromFile("logo.jpg")
-            G.DrawImage(img1, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
+            Using img1 As Image = Image.FromFile("logo.jpg")
+                G.DrawImage(img1, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
+            End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -92,36 +93,43 @@ Partial Public Class FrmNewPatient
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
         ' Size is in points. X and Y are fixed page positions, in hundredths of an inch, and do
         ' not depend on where the bill body starts.
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
         retval = tabout.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
         retval = taddr1.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
         retval = taddr2.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
         retval = taddr3.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
         retval = taddr4.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
         retval = ttinno.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
         G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
 
@@ -129,10 +137,12 @@ Partial Public Class FrmNewPatient
         ' totals.
         retval = tcst.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
 
         retval = tnote.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Times New Roman", Integer.Parse(retval(3)), fnStyle)
 
         ' From here on, positions are relative to the bill body, not to the letterhead.
@@ -144,17 +154,20 @@ Partial Public Class FrmNewPatient
         G.DrawLine(pen, X, Y - 5, Me.pWidth, Y - 5)
         'PRINT BILL GENERAL DATA
         Y = Y + 0
+        mfont.Dispose()
         mfont = New Font("Arial", 10, FontStyle.Regular)
         G.DrawString("Bill No:", mfont, pen.Brush, X + 10, Y + 2)
         G.DrawString("Ref.Date:", mfont, pen.Brush, X + 200, Y + 2)
         G.DrawString("Name :", mfont, pen.Brush, X + 10, Y + 27)
         G.DrawString("Ref.By:", mfont, pen.Brush, X + 10, Y + 52)
 
+        mfont.Dispose()
         mfont = New Font("Arial", 10, FontStyle.Bold)
         G.DrawString(Me.TxtRefNo.Text, mfont, pen.Brush, X + 70, Y + 2)
         ' hh is the 12-hour clock and tt the AM/PM marker, so the time part reads like "02:30:PM".
         G.DrawString(Format(Me.Dtp.Value, "dd/MM/yy,hh:mm:tt"), mfont, pen.Brush, X + 280, Y + 2)
 
+        mfont.Dispose()
         mfont = New Font("Arial", 10, FontStyle.Bold)
         ' The sex combo must hold text because its first letter is taken. The pieces join with no
         ' spaces: suffix, name, "(34/M)", then the mobile number.
@@ -163,6 +176,7 @@ Partial Public Class FrmNewPatient
 
         ' DISPLAY BAR CODE, BARCODE SIGN
 
+        mfont.Dispose()
         mfont = New Font("Free 3 of 9", 42, FontStyle.Regular)
         ' Code 39 needs the asterisks as start and stop characters. The "Free 3 of 9" font must be
         ' installed for bars to appear.
@@ -179,6 +193,7 @@ Partial Public Class FrmNewPatient
         ' black on it.
         G.FillRectangle(bshItem1, X, CInt(Y + 2), Me.pWidth - Me.billLeftX, 25)
 
+        mfont.Dispose()
         mfont = New Font("Arial", 11, FontStyle.Regular)
         G.DrawString("Sl.No.", mfont, pen.Brush, X + 10, CInt(Y + 7))
         G.DrawString("Test Details", mfont, pen.Brush, X + 110, CInt(Y + 7))
@@ -193,6 +208,7 @@ Partial Public Class FrmNewPatient
 
         Dim sval As String
 
+        mfont.Dispose()
         mfont = New Font("Courier New", 12, FontStyle.Regular)
         For iRow = 0 To dt.Rows.Count - 1
             dr = dt.Rows(iRow)
@@ -214,18 +230,22 @@ Partial Public Class FrmNewPatient
         End If
         G.DrawLine(pen, X - 8, Y, Me.pWidth, Y)
 
+        mfont.Dispose()
         mfont = New Font("Courier New", 14, FontStyle.Bold)
         G.DrawString("Net Amt:", mfont, pen.Brush, X + 300, Y + 5)
 
+        mfont.Dispose()
         mfont = New Font("Courier New", 12, FontStyle.Bold)
         G.DrawString("Paid:", mfont, pen.Brush, X + 300, Y + 30)
         G.DrawString("Bal :", mfont, pen.Brush, X + 300, Y + 55)
 
+        mfont.Dispose()
         mfont = New Font("Courier New", 14, FontStyle.Bold)
         ' The 14-point net amount starts 20 units left of the 12-point figures, so their wider
         ' digits end near the same right edge.
         G.DrawString(Format(Val(Me.LabNAmt.Text), "0.00").PadLeft(10, " "c), mfont, pen.Brush, X + 400, Y + 5)
 
+        mfont.Dispose()
         mfont = New Font("Courier New", 12, FontStyle.Bold)
         ' Paid is cash and bank added together, e.g. 300 and 200 print "    500.00".
         G.DrawString(Format(Val(Me.TxtPaid.Text) + Val(Me.TxtPaidBank.Text), "0.00").PadLeft(10, " "c), mfont, pen.Brush, X + 420, Y + 30)
@@ -234,15 +254,18 @@ Partial Public Class FrmNewPatient
         ' Total and discount appear only for a positive discount. A blank, zero or negative
         ' discount hides them.
         If Val(Me.TxtDAmt.Text) > 0 Then
+            mfont.Dispose()
             mfont = New Font("Courier New", 10, FontStyle.Regular)
             G.DrawString("Total:", mfont, pen.Brush, X + 10, Y + 15)
             G.DrawString("Discount:", mfont, pen.Brush, X + 10, Y + 40)
 
+            mfont.Dispose()
             mfont = New Font("Courier New", 10, FontStyle.Bold)
             G.DrawString(Format(Val(Me.LabTotal.Text), "0.00").PadLeft(10, " "c), mfont, pen.Brush, X + 70, Y + 15)
             G.DrawString(Format(Val(Me.TxtDAmt.Text), "0.00").PadLeft(10, " "c), mfont, pen.Brush, X + 70, Y + 40)
         End If
 
+        mfont.Dispose()
         mfont = New Font("Courier New", 12, FontStyle.Regular)
 
         ' Only the text part of the CST value prints, at a position tied to the totals.
@@ -254,12 +277,15 @@ Partial Public Class FrmNewPatient
         ' the closing rule. Its font is Arial, not Times New Roman.
         retval = tnote.Split("$")
         fnStyle = CType(Integer.Parse(retval(4)), FontStyle)
+        mfont.Dispose()
         mfont = New Font("Arial", Integer.Parse(retval(3)), fnStyle)
 
         ' A footer text of "TEST" or "." means no footer line is printed.
         If Not retval(0) = "TEST" And Not retval(0) = "." Then
             G.DrawString(retval(0), mfont, pen.Brush, Integer.Parse(retval(1)), Y + 2)
         End If
+        mfont.Dispose()
+        pen.Dispose()
     End Sub
     ''' <summary>
     ''' Plain layout with an Age/Sex field and a gray header band. It has no Handles clause, so it
@@ -324,8 +350,9 @@ Partial Public Class FrmNewPatient
         retval = logo.Split("$")
 
         Try
-            Dim img1 As Image = Image.FromFile("logo.jpg")
-            G.DrawImage(img1, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
+            Using img1 As Image = Image.FromFile("logo.jpg")
+                G.DrawImage(img1, Integer.Parse(retval(1)), Integer.Parse(retval(2)))
+            End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
