@@ -98,9 +98,9 @@ Partial Public Class FrmNewPatient
         ' in the working directory.
         ss = LogoString.Split("$")
         Try
-            Dim mImage As Image
-            mImage = Image.FromFile("logo.jpg")
-            g.DrawImage(mImage, Integer.Parse(ss(1)), Integer.Parse(ss(2)))
+            Using mImage As Image = Image.FromFile("logo.jpg")
+                g.DrawImage(mImage, Integer.Parse(ss(1)), Integer.Parse(ss(2)))
+            End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
