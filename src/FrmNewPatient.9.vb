@@ -416,7 +416,7 @@ Partial Public Class FrmNewPatient
         path = "https://www.reports.example/reports/data/abc1.pdf"
         ' The text parameter is built already encoded, so any new fixed words need %20 in place of
         ' spaces.
-        msg = "Hello%20" & TxtPName.Text & ",%20Thank%20You%20for%20visiting%20" & CLayer.CompName & ".Your%20Ref%20No%20is%20" & TxtRefNo.Text
+        msg = "Hello%20" & Uri.EscapeDataString(TxtPName.Text) & ",%20Thank%20You%20for%20visiting%20" & Uri.EscapeDataString(CLayer.CompName) & ".Your%20Ref%20No%20is%20" & Uri.EscapeDataString(TxtRefNo.Text)
         Dim r As String
         r = "https://api.whatsapp.com/send?phone=" & gtel & "&text=" & msg
         System.Diagnostics.Process.Start(r)
@@ -634,6 +634,8 @@ Partial Public Class FrmNewPatient
         ' A size of 30 gives a 240 by 90 bitmap, as set in createBarCodeWithDescription.
         bc = createBarCodeWithDescription(pname, refno, 30)
         g.DrawImage(bc, 3, 10)
+        bc.Dispose()
+        p.Dispose()
 
     End Sub
     Public Function createBarCodeSimple(ByVal info As String) As Bitmap
@@ -714,6 +716,7 @@ Partial Public Class FrmNewPatient
         ' Dispose of objects to prevent memory hemorrage
         graphic.Flush()
         barcodeFont.Dispose()
+        smallerFont.Dispose()
         graphic.Dispose()
         Return bmp
     End Function
