@@ -117,7 +117,7 @@ Public Class FrmReceiptEntry
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         ' An empty amount passes this check, and Val then reads it as 0.
-        If Not IsNumeric(TxtAmt.Text) And TxtAmt.Text <> "" Then
+        If (Not IsNumeric(TxtAmt.Text) And TxtAmt.Text <> "") Or Val(TxtAmt.Text) < 0 Then
             MsgBox("Invalid Entry", MsgBoxStyle.Exclamation, "Error")
             TxtAmt.Focus()
             Exit Sub
