@@ -50,6 +50,7 @@ Public Class FrmRepoDrs
         ' Single quotes are doubled so the typed text stays inside the SQL literal. The list is
         ' requeried on every keystroke.
         fillList(List1, "select drname from dr_tab WHERE drname like '%" + TxtSearch.Text.Replace("'", "''") + "%'  order by drname")
+        List1.Items.Insert(0, "Net Collection")
     End Sub
 
     Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
@@ -64,14 +65,14 @@ Public Class FrmRepoDrs
         End If
         If List1.SelectedIndex = 0 Then
             If CmbScheme.SelectedIndex = 0 Then
-                ' The upper bound is the day after Dtp2, because "between" is inclusive and
-                ' compares whole timestamps. For a range ending on the 7th, the query runs to
+                ' The upper bound is the day after Dtp2, excluded, because rdate compares whole
+                ' timestamps. For a range ending on the 7th, the query runs up to but not including
                 ' midnight at the start of the 8th, so all of the 7th is included. Only rows whose
                 ' can_note is '-' are counted.
-                dt = getDataTable("select dname,sum(tamt)as tamt1,sum(damt)as damt1,sum(tamt-damt)as namt,count(refno) as tcount from patients where can_note='-' AND (rdate between #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "#) group by dname")
+                dt = getDataTable("select dname,sum(tamt)as tamt1,sum(damt)as damt1,sum(tamt-damt)as namt,count(refno) as tcount from patients where can_note='-' AND (rdate >= #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "#) group by dname")
 
             Else
-                dt = getDataTable("select dname,sum(tamt)as tamt1,sum(damt)as damt1,sum(tamt-damt)as namt,count(refno) as tcount from patients where can_note='-' AND pat_scheme='" + CmbScheme.Text.Replace("'", "''") + "' AND (rdate between #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") _
+                dt = getDataTable("select dname,sum(tamt)as tamt1,sum(damt)as damt1,sum(tamt-damt)as namt,count(refno) as tcount from patients where can_note='-' AND pat_scheme='" + CmbScheme.Text.Replace("'", "''") + "' AND (rdate >= #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") _
                                 + "#) group by dname")
             End If
 
@@ -97,10 +98,10 @@ Public Class FrmRepoDrs
             If CmbScheme.SelectedIndex = 0 Then
                 ' Rows are ordered by rdate because the printout shows a date only when it differs
                 ' from the previous row.
-                dt = getDataTable("select refno ,rdate,pname+'('+cstr(page)+ age_type +','+psex+')' AS pat_det,pname,page,psex, paddr,tamt,damt,tamt-damt as namt from patients where rdate between #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and dname like '" + List1.SelectedItem.ToString.Replace("'", "''") + "' AND can_note='-' order by rdate,prefno")
+                dt = getDataTable("select refno ,rdate,pname+'('+cstr(page)+ age_type +','+psex+')' AS pat_det,pname,page,psex, paddr,tamt,damt,tamt-damt as namt from patients where rdate >= #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and dname like '" + List1.SelectedItem.ToString.Replace("'", "''") + "' AND can_note='-' order by rdate,prefno")
 
             Else
-                dt = getDataTable("select refno ,rdate,pname+'('+cstr(page)+ age_type+','+psex+')' AS pat_det,pname,page,psex, paddr,tamt,damt,tamt-damt as namt from patients where rdate between #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and dname like '" + List1.SelectedItem.ToString.Replace("'", "''") + "' AND pat_scheme='" + CmbScheme.Text.Replace("'", "''") + "' AND can_note='-' order by rdate,prefno")
+                dt = getDataTable("select refno ,rdate,pname+'('+cstr(page)+ age_type+','+psex+')' AS pat_det,pname,page,psex, paddr,tamt,damt,tamt-damt as namt from patients where rdate >= #" + Format(Dtp1.Value.Date, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and dname like '" + List1.SelectedItem.ToString.Replace("'", "''") + "' AND pat_scheme='" + CmbScheme.Text.Replace("'", "''") + "' AND can_note='-' order by rdate,prefno")
 
             End If
             DgvDrStmt.DataSource = dt
@@ -176,8 +177,10 @@ Public Class FrmRepoDrs
         Dim fs As FontStyle = FontStyle.Regular
         str1 = desc.Split("$")
         If str1.Length > 4 Then fs = Integer.Parse(str1(4))
-        f = New Font("Times New Roman", 16, FontStyle.Regular)
+        f.Dispose()
+        f = New Font("Times New Roman", 16, fs)
         g.DrawString(str1(0), f, p.Brush, 50, 20)
+        f.Dispose()
         f = New Font("Times New Roman", 12, FontStyle.Regular)
         g.DrawString("Lab/Dr. wise collection from " + Format(Dtp1.Value, "dd-MM-yy") + " to " + Format(Dtp2.Value, "dd-MM-yy"), f, p.Brush, 50, 45)
         g.DrawString("Lab/Dr.:  " + List1.Text, f, p.Brush, 50, 70)
@@ -186,6 +189,7 @@ Public Class FrmRepoDrs
         p.DashStyle = Drawing2D.DashStyle.Dot
         g.DrawLine(p, leftM, topM - 5, ht, topM - 5)
 
+        f.Dispose()
         f = New Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Sl.No.", f, p.Brush, leftM, topM)
         g.DrawString("Date", f, p.Brush, leftM + 50, topM)
@@ -201,6 +205,7 @@ Public Class FrmRepoDrs
         sdate = ""
         While True
             dr = table.Rows(i)
+            f.Dispose()
             f = New Font("Arial", 10, FontStyle.Regular)
             ''sl.no
             g.DrawString(i + 1, f, p.Brush, leftM, topM + 2)
@@ -242,9 +247,10 @@ Public Class FrmRepoDrs
                     End If
                 Next
                 caP = leftM + 120
+                f.Dispose()
                 f = New Font("Arial", 8, FontStyle.Regular)
                 ' Mid drops the trailing ", " left by the loop.
-                g.DrawString("(" + Mid(str2, 1, str2.Length - 2) + ")", f, p.Brush, caP, topM + 18)
+                If str2.Length >= 2 Then g.DrawString("(" + Mid(str2, 1, str2.Length - 2) + ")", f, p.Brush, caP, topM + 18)
                 topM = topM + 35 + (count1 * 12)
             Else
 
@@ -272,12 +278,16 @@ Public Class FrmRepoDrs
             ' With HasMorePages set, PrintPage fires again and continues from row i.
             e.HasMorePages = True
             pageno = pageno + 1
+            f.Dispose()
+            p.Dispose()
             Exit Sub
         Else
             str = Format(tr, "0.00").PadLeft(15, " ")
             g.DrawString(str, f, p.Brush, leftM + 500, topM + 2)
             g.DrawLine(p, leftM, topM + 20, ht, topM + 20)
             g.DrawString("Page No:" & pageno & ", END OF REOPRT.", f, p.Brush, leftM, topM)
+            f.Dispose()
+            p.Dispose()
             Exit Sub
         End If
     End Sub
