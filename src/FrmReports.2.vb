@@ -27,13 +27,13 @@ Partial Public Class FrmReports
         ' Index 0 and no selection (-1) both take the all-doctors branch, which groups by dname
         ' instead of listing bills.
         If List1.SelectedIndex > 0 Then
-            ' The end date is pushed one day later because BETWEEN includes both ends and rdate
+            ' The upper bound is the day after the end date, taken as exclusive, because rdate
             ' may carry a time. This keeps the whole last chosen day in range. Single quotes are
             ' doubled so the name stays inside the SQL literal.
-            dt = getDataTable("select prefno ,refno ,rdate,pname,dname,tamt,damt,tamt-damt as namt,pamt,tamt-damt-pamt as bamt from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' order by rdate,prefno")
+            dt = getDataTable("select prefno ,refno ,rdate,pname,dname,tamt,damt,tamt-damt as namt,pamt,tamt-damt-pamt as bamt from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' order by rdate,prefno")
             ' namt is the total less the discount, and bamt is what is still due after payment.
             ' For example, tamt 1000, damt 100, pamt 600 gives namt 900 and bamt 300.
-            dr = getDataRow("select  sum(tamt-damt) as namt, sum(tamt-damt-pamt) as bamt from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "'")
+            dr = getDataRow("select  sum(tamt-damt) as namt, sum(tamt-damt-pamt) as bamt from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "'")
             If dr IsNot Nothing Then
                 ' SUM over no matching rows gives DBNull, so an empty range shows "Error" rather
                 ' than zero.
@@ -54,7 +54,7 @@ Partial Public Class FrmReports
             LabFoot.Text = msg
         Else
             ' Only rows whose can_note is '-' are grouped here.
-            ds = getDataSet("select dname,sum(tamt-damt)as namt,count(refno) as tcount from patients where can_note='-' AND rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#group by dname")
+            ds = getDataSet("select dname,sum(tamt-damt)as namt,count(refno) as tcount from patients where can_note='-' AND rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#group by dname")
             dt1 = ds.Tables(0)
             LabFoot.Text = "Total : 0.0"
             Try
@@ -86,8 +86,8 @@ Partial Public Class FrmReports
         If List1.SelectedIndex > 0 Then
             ' Bills whose patient name ends in "(Cancelled)" are left out of both the grid and the
             ' total.
-            ds = getDataSet("select iname,sum(irate) as namt ,count(iname) as c from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' AND pname not like '%(Cancelled)' group by iname order by iname")
-            dr = getDataRow("select sum(irate) from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' AND pname not like '%(Cancelled)'")
+            ds = getDataSet("select iname,sum(irate) as namt ,count(iname) as c from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' AND pname not like '%(Cancelled)' group by iname order by iname")
+            dr = getDataRow("select sum(irate) from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' AND pname not like '%(Cancelled)'")
             If dr IsNot Nothing Then
                 If dr(0) Is DBNull.Value Then
                     msg = "Total Amount : 0.00"
@@ -103,8 +103,8 @@ Partial Public Class FrmReports
             LabFoot.Text = msg
 
         Else
-            ds = getDataSet("select iname,sum(irate) as namt,count(iname) as c from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# AND pname not like '%(Cancelled)' group by iname order by iname")
-            dr = getDataRow("select sum(irate) from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# AND pname not like '%(Cancelled)'")
+            ds = getDataSet("select iname,sum(irate) as namt,count(iname) as c from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# AND pname not like '%(Cancelled)' group by iname order by iname")
+            dr = getDataRow("select sum(irate) from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# AND pname not like '%(Cancelled)'")
             Try
 
                 If dr IsNot Nothing Then
@@ -196,10 +196,10 @@ Partial Public Class FrmReports
         Dim strRef As String
 
         If List1.SelectedIndex = 0 Then
-            dt1 = getDataTable("select refno,rdate,pname,sum(irate) as namt from QpatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# group by refno,rdate,pname order by rdate,refno")
+            dt1 = getDataTable("select refno,rdate,pname,sum(irate) as namt from QpatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# group by refno,rdate,pname order by rdate,refno")
 
         Else
-            dt1 = getDataTable("select refno,rdate,pname,sum(irate) as namt from QpatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' group by refno,rdate,pname order by rdate,refno")
+            dt1 = getDataTable("select refno,rdate,pname,sum(irate) as namt from QpatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# and dname like '" & Replace(List1.SelectedItem.ToString, "'", "''") & "' group by refno,rdate,pname order by rdate,refno")
         End If
 
         For ct = 0 To dt1.Rows.Count - 1
@@ -242,8 +242,8 @@ Partial Public Class FrmReports
             ' Index 0 ("View All") applies no department filter, as in load_DeptSummary.
             Dim deptFilter As String = ""
             If List1.SelectedIndex <> 0 Then deptFilter = " and idept='" & Replace(List1.Text, "'", "''") & "'"
-            ds = getDataSet("select refno,rdate,iname,irate from QPatientsBill where cdate(rdate) between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#" & deptFilter & " order by refno")
-            dr = getDataRow("select sum(irate),count(idept) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#" & deptFilter)
+            ds = getDataSet("select refno,rdate,iname,irate from QPatientsBill where cdate(rdate) >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and cdate(rdate) < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#" & deptFilter & " order by refno")
+            dr = getDataRow("select sum(irate),count(idept) as tcount from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#" & deptFilter)
             If dr IsNot Nothing Then
                 If dr(0) Is DBNull.Value Then
                     msg = "Total Amount : 0.00"
@@ -268,8 +268,8 @@ Partial Public Class FrmReports
             Lab1.Visible = False
 
 
-            ds = getDataSet("select idept as iname,sum(irate) as irate1,count(idept) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# group by idept order by idept")
-            dr = getDataRow("select sum(irate) from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#")
+            ds = getDataSet("select idept as iname,sum(irate) as irate1,count(idept) as tcount from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "# group by idept order by idept")
+            dr = getDataRow("select sum(irate) from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format((Dtp2.Value.Date).AddDays(1), "dd-MMM-yyyy") & "#")
             If dr IsNot Nothing Then
                 msg = "Total Amount : " & dr(0)
             Else
