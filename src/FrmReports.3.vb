@@ -28,17 +28,17 @@ Partial Public Class FrmReports
         ' Index 0 of the list means all departments, so no idept filter is applied. Any other
         ' entry limits both the grid and the totals to that department.
         If List1.SelectedIndex = 0 Then
-            ' The end date is pushed one day forward because BETWEEN is inclusive and rdate can
-            ' carry a time of day. Picking 01-Jan-2024 to 31-Jan-2024 queries #01-Jan-2024# to
-            ' #01-Feb-2024#, so bills from any hour of 31 Jan match. A row stamped exactly at
-            ' midnight on 01 Feb matches too.
-            tds = getDataSet("select iname,sum(irate) as irate1,count(iname) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# group by iname order by iname")
-            tdr = getDataRow("select sum(irate),count(iname) from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#")
+            ' The end date is pushed one day forward and compared with < because rdate can
+            ' carry a time of day. Picking 01-Jan-2024 to 31-Jan-2024 queries #01-Jan-2024# up to
+            ' but not including #01-Feb-2024#, so bills from any hour of 31 Jan match. A row
+            ' stamped exactly at midnight on 01 Feb does not.
+            tds = getDataSet("select iname,sum(irate) as irate1,count(iname) as tcount from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# group by iname order by iname")
+            tdr = getDataRow("select sum(irate),count(iname) from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#")
         Else
             ' Single quotes are doubled so a department name containing an apostrophe stays inside
             ' the SQL string literal.
-            tds = getDataSet("select iname,sum(irate) as irate1,count(iname) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and idept='" & Replace(List1.Text, "'", "''") & "' group by iname order by iname")
-            tdr = getDataRow("select sum(irate),count(iname) from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and idept='" & Replace(List1.Text, "'", "''") & "'")
+            tds = getDataSet("select iname,sum(irate) as irate1,count(iname) as tcount from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and idept='" & Replace(List1.Text, "'", "''") & "' group by iname order by iname")
+            tdr = getDataRow("select sum(irate),count(iname) from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and idept='" & Replace(List1.Text, "'", "''") & "'")
         End If
         If Not (tdr Is Nothing) Then
             ' A SUM over no rows gives DBNull rather than zero, so an empty range shows a zero
@@ -66,7 +66,7 @@ Partial Public Class FrmReports
         Lab1.Visible = False
         ' Months are grouped by their 'MMM-yyyy' text but ordered through CDATE, so they sort by
         ' date. Sorting the text would put Feb-2024 before Jan-2024.
-        tds = getDataSet("select format(rdate,'MMM-yyyy') as rdate1,sum(tamt) as tamt1,sum(damt) as damt1,sum(tamt-damt) as namt,sum(pamt+bank_amt) as pamt1,sum(tamt-damt-pamt-bank_amt) as bamt from patients WHERE rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#  group by (format(rdate,'MMM-yyyy')) ORDER BY CDATE(format(rdate,'MMM-yyyy')) ")
+        tds = getDataSet("select format(rdate,'MMM-yyyy') as rdate1,sum(tamt) as tamt1,sum(damt) as damt1,sum(tamt-damt) as namt,sum(pamt+bank_amt) as pamt1,sum(tamt-damt-pamt-bank_amt) as bamt from patients WHERE rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#  group by (format(rdate,'MMM-yyyy')) ORDER BY CDATE(format(rdate,'MMM-yyyy')) ")
 
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "monthly"
@@ -85,11 +85,11 @@ Partial Public Class FrmReports
             ' Index 1 keeps bills with any cash paid (pamt>0) and index 2 keeps bills with any
             ' bank payment. Any other index keeps all bills. Due is tamt-(damt+pamt+bank_amt):
             ' tamt 1000, damt 100, pamt 500 and bank_amt 200 give paid_amt 700 and bamt 200.
-            tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and pamt>0 order by rdate,refno")
+            tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and pamt>0 order by rdate,refno")
         ElseIf CmbFilter.SelectedIndex = 2 Then
-            tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and bank_amt>0 order by rdate,refno")
+            tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and bank_amt>0 order by rdate,refno")
         Else
-            tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
+            tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         End If
         If Not (tdt Is Nothing) Then
             Dim ttdt As Object
@@ -145,7 +145,7 @@ Partial Public Class FrmReports
         End If
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
 
-        tdt.TableName = "DrReport"
+        If Not (tdt Is Nothing) Then tdt.TableName = "DrReport"
         DataGrid1.DataSource = tdt
         ' Both grids are bound to the same DataTable.
         DgvBillDetails.DataSource = tdt
@@ -159,8 +159,8 @@ Partial Public Class FrmReports
         Dim tds As DataSet
         Dim mstr As String
         If MyType = FrmRecPayViewType.TestRepots Then
-            tds = getDataSet("select refno,rdate,pname,paddr,dname from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and iname='" & Replace(List1.Text, "'", "''") & "' order by refno")
-            tdr = getDataRow("select count(iname) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and iname ='" & Replace(List1.Text, "'", "''") & "'")
+            tds = getDataSet("select refno,rdate,pname,paddr,dname from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and iname='" & Replace(List1.Text, "'", "''") & "' order by refno")
+            tdr = getDataRow("select count(iname) as tcount from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and iname ='" & Replace(List1.Text, "'", "''") & "'")
             If Not (tdr Is Nothing) Then
                 If tdr(0) Is DBNull.Value Then
                     mstr = "Total Amount : 0.00"
@@ -183,8 +183,8 @@ Partial Public Class FrmReports
 
             ' The department is aliased as iname so this grid has the same column names as the
             ' per-test summary.
-            tdss = getDataSet("select idept as iname,sum(irate) as irate,count(idept) as tcount from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# group by idept order by idept")
-            tdrr = getDataRow("select sum(irate) from QPatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#")
+            tdss = getDataSet("select idept as iname,sum(irate) as irate,count(idept) as tcount from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# group by idept order by idept")
+            tdrr = getDataRow("select sum(irate) from QPatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#")
             If Not (tdrr Is Nothing) Then
                 tstr = "Total Amount : " & tdrr(0)
             Else
@@ -204,7 +204,7 @@ Partial Public Class FrmReports
         Lab1.Visible = False
 
         ' Tests whose ruser is 'Nil' are the ones listed as pending here.
-        tds = getDataSet("select refno,rdate,iname from QpatientsBill where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and ruser='Nil' order by rdate, refno")
+        tds = getDataSet("select refno,rdate,iname from QpatientsBill where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and ruser='Nil' order by rdate, refno")
 
         ' The count stays 0 if reading the table throws.
         iCount = 0
@@ -229,8 +229,8 @@ Partial Public Class FrmReports
         Dim mstr As String
         ' The selected list entry is matched against scode, so only bills under that code are
         ' listed.
-        tds = getDataSet("select refno,rdate,pname,tamt,damt,(tamt-damt) as namt,pamt,namt-pamt-bank_amt as bamt from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "' order by rdate, refno")
-        tdr = getDataRow("select count(refno) from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "'")
+        tds = getDataSet("select refno,rdate,pname,tamt,damt,(tamt-damt) as namt,pamt,namt-pamt-bank_amt as bamt from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "' order by rdate, refno")
+        tdr = getDataRow("select count(refno) from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and scode='" & Replace(List1.Text, "'", "''") & "'")
         If Not (tdr Is Nothing) Then
             mstr = "Total Records : " & tdr(0)
         Else
@@ -247,8 +247,8 @@ Partial Public Class FrmReports
         Dim mstr As String
         ' This report filters on resdate, the result date, rather than the bill date, but it still
         ' sorts by bill date.
-        tds = getDataSet("select refno,rdate,resdate,iname,pname,irate,buser from QpatientsBill where resdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and ruser='" & Replace(List1.Text, "'", "''") & "' order by rdate, refno")
-        tdr = getDataRow("select count(refno) from QpatientsBill where resdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and ruser='" & Replace(List1.Text, "'", "''") & "'")
+        tds = getDataSet("select refno,rdate,resdate,iname,pname,irate,buser from QpatientsBill where resdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and resdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and ruser='" & Replace(List1.Text, "'", "''") & "' order by rdate, refno")
+        tdr = getDataRow("select count(refno) from QpatientsBill where resdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and resdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# and ruser='" & Replace(List1.Text, "'", "''") & "'")
         If Not (tdr Is Nothing) Then
             mstr = "Total Records : " & tdr(0)
         Else
@@ -263,7 +263,7 @@ Partial Public Class FrmReports
         Dim tds As DataSet
         ' rdate goes through CDATE before the range compare. It is also returned a second time as
         ' rdate1.
-        tds = getDataSet("select refno,rdate,iname,pname,ruser,buser,rdate as rdate1,resdate from QPatientsBill where cdate(rdate) between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
+        tds = getDataSet("select refno,rdate,iname,pname,ruser,buser,rdate as rdate1,resdate from QPatientsBill where cdate(rdate) >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and cdate(rdate) < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "DeptReports"
         DataGrid1.SetDataBinding(tds, "DeptReports")
