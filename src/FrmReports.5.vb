@@ -55,8 +55,8 @@ Partial Public Class FrmReports
         width = 550
         height = 700
         Dim cname As String
-        ' The first row of billtext supplies the header. Its cname must hold at least five
-        ' "$"-separated fields, and the fifth must parse as an integer.
+        ' The first row of billtext supplies the header. When its cname holds at least five
+        ' "$"-separated fields, the fifth must parse as an integer and sets the header style.
         dr = getDataRow("select * from billtext")
         If Not dr Is Nothing Then
             cname = dr.Item("cname")
@@ -66,9 +66,9 @@ Partial Public Class FrmReports
         Dim style As FontStyle
         style = FontStyle.Regular
         s1 = cname.Split("$")
-        style = CType(Integer.Parse(s1(4)), FontStyle)
+        If s1.Length > 4 Then style = CType(Integer.Parse(s1(4)), FontStyle)
 
-        font = New Font("Times New Roman", 16, FontStyle.Regular)
+        font = New Font("Times New Roman", 16, style)
 
         g.DrawString(s1(0), font, p.Brush, 50, 20)
         font = New Font("Times New Roman", 12, FontStyle.Regular)
@@ -98,8 +98,8 @@ Partial Public Class FrmReports
         Dim dt As DataTable = CType(DataGrid1.DataSource, DataSet).Tables(0)
 
         font = New Font("Courier New", 12, FontStyle.Regular)
-        ' A row is drawn before any checks, so the table needs at least one row.
-        Do
+        ' Rows are drawn while any remain, so an empty table prints only the totals.
+        Do While i < dt.Rows.Count
             dr = dt.Rows(i)
 
             g.DrawString(i + 1, font, p.Brush, leftX, topX + 2)
@@ -223,10 +223,11 @@ Partial Public Class FrmReports
         ' expected in date order so that a date appears once per run.
         dname = ""
 
-        Do
+        Do While i < dt.Rows.Count
             dr = dt.Rows(i)
             leftX = Me.leftX
-            font = New Font("Ariel", 8, FontStyle.Regular)
+            font.Dispose()
+            font = New Font("Arial", 8, FontStyle.Regular)
 
             g.DrawString(i + 1, font, Brushes.Black, leftX + 2, topX + 2)
             leftX = leftX + 30
@@ -243,6 +244,7 @@ Partial Public Class FrmReports
             leftX = Me.leftX + 135
             g.DrawString(dr.Item("pname").ToString + "," + dr("paddr").ToString, font, Brushes.Black, leftX, topX + 2)
 
+            font.Dispose()
             font = New Font("Courier New", 8, FontStyle.Regular)
 
 
@@ -296,6 +298,7 @@ Partial Public Class FrmReports
             e.HasMorePages = True
             pageno = pageno + 1
         Else
+            font.Dispose()
             font = New Font("Courier New", 11, FontStyle.Bold)
             s = Format(namt, "0.00").PadLeft(12, " ")
             g.DrawString(s, font, Brushes.Black, leftX + 435, topX + 5)
@@ -310,6 +313,8 @@ Partial Public Class FrmReports
             g.DrawLine(Pens.Black, Me.leftX - 5, topX + 30, pagarea.Width - 55, topX + 30)
 
         End If
+        font.Dispose()
+        p.Dispose()
 
     End Sub
 
@@ -396,12 +401,12 @@ Partial Public Class FrmReports
     End Sub
 
     Private Sub ButExp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButExp.Click
-        ' The grid must be bound directly to a DataTable for this cast. Views other than the two
-        ' below export nothing.
-        Dim dt As DataTable = CType(DataGrid1.DataSource, DataTable)
+        ' Only a grid bound to a DataTable is exported; the Net Collection summary is bound to a
+        ' DataSet. Views other than the two below export nothing.
+        Dim dt As DataTable = TryCast(DataGrid1.DataSource, DataTable)
         Select Case MyType
             Case FrmRecPayViewType.DrReport
-                ToExcel.exportToExcel("", dt)
+                If dt IsNot Nothing Then ToExcel.exportToExcel("", dt)
             Case FrmRecPayViewType.BillSummary
                 ToExcel.exportToExcelSMS("", dt)
         End Select
@@ -416,6 +421,7 @@ Partial Public Class FrmReports
         ' With no current row, the results dialog opens without a bill.
         If DataGrid1.CurrentRowIndex < 0 Then
             frm.ShowDialog()
+            frm.Dispose()
             Exit Sub
         End If
 
@@ -428,10 +434,11 @@ Partial Public Class FrmReports
             dt = CType(DataGrid1.DataSource, DataTable)
         Else
             MsgBox("Nothing to show", MsgBoxStyle.Exclamation, "Search")
+            frm.Dispose()
             Exit Sub
         End If
         Dim dr As DataRow
-        dr = dt.Rows(DataGrid1.CurrentRowIndex)
+        dr = CType(DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Current, DataRowView).Row
         Dim refno As String
         ' The grid's data must include a refno column, which identifies the bill whose results are
         ' opened.
@@ -439,6 +446,7 @@ Partial Public Class FrmReports
         frm.flag = True
         frm.fillGridR(refno, "")
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
@@ -464,7 +472,7 @@ Partial Public Class FrmReports
 
         ' A can_note other than "-" strikes the whole row through.
         If DgvBillDetails.Item("can_note", e.RowIndex).Value <> "-" Then
-            Dim f As Font = DgvBillDetails.Rows(e.RowIndex).DefaultCellStyle.Font
+            Dim f As Font = e.CellStyle.Font
             DgvBillDetails.Rows(e.RowIndex).DefaultCellStyle.Font = New Font(f.Name, f.Size, FontStyle.Strikeout)
         End If
 
