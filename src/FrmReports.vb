@@ -294,6 +294,7 @@ Partial Public Class FrmReports
                     Dim pd As New PrintPreviewDialog
                     pd.Document = PDoc
                     pd.ShowDialog()
+                    pd.Dispose()
                 Else
                     MsgBox("Print not available", MsgBoxStyle.Exclamation, "Print")
                 End If
@@ -301,22 +302,27 @@ Partial Public Class FrmReports
                 Dim pd As New PrintPreviewDialog
                 pd.Document = PDoc
                 pd.ShowDialog()
+                pd.Dispose()
             Case FrmRecPayViewType.DrDeptReport
                 Dim pd As New PrintPreviewDialog
                 pd.Document = PDoc
                 pd.ShowDialog()
+                pd.Dispose()
             Case FrmRecPayViewType.DrLabXrayECG
                 Dim pd As New PrintPreviewDialog
                 pd.Document = PDoc
                 pd.ShowDialog()
+                pd.Dispose()
             Case FrmRecPayViewType.DrLabXrayECGRef
                 Dim pd As New PrintPreviewDialog
                 pd.Document = PDoc
                 pd.ShowDialog()
+                pd.Dispose()
             Case FrmRecPayViewType.BillSummary
                 Dim pd As New PrintPreviewDialog
                 pd.Document = PDoc
                 pd.ShowDialog()
+                pd.Dispose()
         End Select
 
     End Sub
