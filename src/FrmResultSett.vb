@@ -49,7 +49,7 @@ Public Class FrmResultSett
         If Not (dr Is Nothing) Then
             Dim txt As String = CStr(dr.Item("item_text"))
             Dim arr As String() = txt.Split(New Char() {CChar("#")})
-            TxtBF.Text = arr(0)
+            TxtBF.Text = txt
             TxtBFLeft.Text = CStr(dr.Item("item_x"))
             TxtBFTop.Text = CStr(dr.Item("item_y"))
         Else
@@ -93,9 +93,10 @@ Public Class FrmResultSett
         ' Each footer is written before the next one is checked, so an invalid later field leaves
         ' the earlier footers already saved.
         Dim str As String = TxtMF1.Text & "#" & TxtMF2.Text & "#" & TxtMF3.Text
-        ' Single quotes are doubled for the string literal. This is an UPDATE only, so a row
-        ' missing from the table gets nothing stored.
-        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & TxtMFLeft.Text & ", item_y=" & TxtMFTop.Text & " where item_name='middle_footer'")
+        ' Single quotes are doubled for the string literal. A row missing from the table is
+        ' created first so the UPDATE has a row to store into.
+        If Not check("select * from result_settings where item_name=?", "middle_footer") Then executeUpdate("insert into result_settings (item_name) values (?)", "middle_footer")
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & CDbl(TxtMFLeft.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtMFTop.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='middle_footer'")
 
         If TxtRF1.Text.Trim = "" Then TxtRF1.Text = " "
         If TxtRF2.Text.Trim = "" Then TxtRF2.Text = " "
@@ -115,7 +116,8 @@ Public Class FrmResultSett
         End If
 
         str = TxtRF1.Text & "#" & TxtRF2.Text & "#" & TxtRF3.Text
-        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & TxtRFLeft.Text & ", item_y=" & TxtRFTop.Text & " where item_name='right_footer'")
+        If Not check("select * from result_settings where item_name=?", "right_footer") Then executeUpdate("insert into result_settings (item_name) values (?)", "right_footer")
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & CDbl(TxtRFLeft.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtRFTop.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='right_footer'")
 
         If TxtBF.Text.Trim = "" Then TxtBF.Text = " "
         If Not IsNumeric(TxtBFTop.Text) Then
@@ -132,7 +134,8 @@ Public Class FrmResultSett
         End If
 
         str = TxtBF.Text
-        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & TxtBFLeft.Text & ", item_y=" & TxtBFTop.Text & " where item_name='bottom_footer'")
+        If Not check("select * from result_settings where item_name=?", "bottom_footer") Then executeUpdate("insert into result_settings (item_name) values (?)", "bottom_footer")
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & CDbl(TxtBFLeft.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtBFTop.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='bottom_footer'")
 
         If Not IsNumeric(TxtHHeight.Text) Then
             errstr = "Invalid Header Height"
@@ -147,7 +150,8 @@ Public Class FrmResultSett
             Exit Sub
         End If
 
-        executeUpdate("update result_settings SET item_x=" & TxtHHeight.Text & ", item_y=" & TxtFHeight.Text & " where item_name='height'")
+        If Not check("select * from result_settings where item_name=?", "height") Then executeUpdate("insert into result_settings (item_name) values (?)", "height")
+        executeUpdate("update result_settings SET item_x=" & CDbl(TxtHHeight.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtFHeight.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='height'")
 
         MsgBox("Changes have been saved", MsgBoxStyle.Information, "Save")
     End Sub
