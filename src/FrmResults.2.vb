@@ -128,6 +128,7 @@ Partial Public Class FrmResults
         ser.Owner = Me
         ser.ShowDialog()
         TxtRefNo.Text = ser.data1
+        ser.Dispose()
         loadPat()
     End Sub
 
