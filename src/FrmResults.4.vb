@@ -188,7 +188,7 @@ Partial Public Class FrmResults
                 ftpstatus = OnlineReports.resultUrl + "/" + fn
 
                 ' Spaces are written as %20 because the text is placed in a URL query string.
-                msg = "Hello%20" + TxtPName.Text + ",%20Your%20Lab%20Report%20is%20Ready%20at%20" + CLayer.CompName + ".Click%20the%20below%20link%20to%20view%20the%20report.%20" + ftpstatus
+                msg = "Hello%20" + Uri.EscapeDataString(TxtPName.Text) + ",%20Your%20Lab%20Report%20is%20Ready%20at%20" + Uri.EscapeDataString(CLayer.CompName) + ".Click%20the%20below%20link%20to%20view%20the%20report.%20" + ftpstatus
 
 
                 Weburl = "https://api.whatsapp.com/send?phone=" & phone & "&text=" & msg
@@ -276,7 +276,7 @@ Partial Public Class FrmResults
         rrange = IIf(r.Cells("rrange").Value Is DBNull.Value, "-", (r.Cells("rrange").Value))
         ' Only Numeric tests with a range other than "-" are checked; every other result passes.
         If rtype = "Numeric" Then
-            If r.Cells("rrange").Value <> "-" Then
+            If rrange <> "-" Then
                 If rrange <> "-" Then
                     If IsNumeric(tresult) Then
                         Dim tmp1 As Single

@@ -266,7 +266,7 @@ Public Class ResultEntryTests
                 Threading.Thread.Sleep(50)
                 waited += 50
             End While
-            Assert.Equal("https://api.whatsapp.com/send?phone=919000000000&text=Hello%20Mr. E6/1,%20Your%20Lab%20Report%20is%20Ready%20at%20Demo Lab.", File.ReadAllText(opened))
+            Assert.Equal("https://api.whatsapp.com/send?phone=919000000000&text=Hello%20Mr.%20E6%2F1,%20Your%20Lab%20Report%20is%20Ready%20at%20Demo%20Lab.", File.ReadAllText(opened))
         Finally
             Environment.SetEnvironmentVariable("PATH", oldPath)
             Environment.SetEnvironmentVariable("BROWSER", Nothing)
