@@ -69,20 +69,26 @@ Partial Public Class FrmResults
       'chol/ hdl
       If Trim(d_r("tname")) = "Total/HDL Ratio" Or Trim(d_r("tname")) = "TC/HDL Ratio" Then
         d_r("tresult") = "-"
-        If tc > 0 And hdl > 0 Then agii = tc / hdl
-        d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+        If tc > 0 And hdl > 0 Then
+          agii = tc / hdl
+          d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+        End If
       End If
 
       If Trim(d_r("tname")) = "LDL/HDL Ratio" Then
         d_r("tresult") = "-"
-        If tc > 0 And hdl > 0 Then agii = ldl / hdl
-        d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+        If tc > 0 And hdl > 0 Then
+          agii = ldl / hdl
+          d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+        End If
       End If
 
       If Trim(d_r("tname")) = "TG/HDL Ratio" Then
         d_r("tresult") = "-"
-        If tc > 0 And hdl > 0 Then agii = tg / hdl
-        d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+        If tc > 0 And hdl > 0 Then
+          agii = tg / hdl
+          d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+        End If
       End If
 
     Next
@@ -283,7 +289,13 @@ Partial Public Class FrmResults
 
         End If
       Next
-    Catch : End Try
+    Catch ex As Exception
+      labmsg1.ForeColor = Color.White
+      labmsg1.BackColor = Color.Red
+      labmsg1.Text = "Incomplete :"
+      LabMsg.Tag = "error"
+      Exit Function
+    End Try
 
     For i = 0 To d_t.Rows.Count - 1
       d_r = d_t.Rows(i)
