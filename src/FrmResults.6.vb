@@ -84,8 +84,9 @@ Partial Public Class FrmResults
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        ' This assumes a list item is selected. SubItems(1) holds the test name used to find the
-        ' bill line.
+        ' Nothing happens unless a list item is selected. SubItems(1) holds the test name used to
+        ' find the bill line.
+        If v1.SelectedItems.Count = 0 Then Exit Sub
         Dim tname As String = v1.SelectedItems(0).SubItems(1).Text
         ' The confirmation appears only when exactly one bill line was updated. Otherwise nothing
         ' is shown.
@@ -95,6 +96,7 @@ Partial Public Class FrmResults
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        If v1.SelectedItems.Count = 0 Then Exit Sub
         Dim tname As String = v1.SelectedItems(0).SubItems(1).Text
         Dim rs As Object
 
@@ -250,8 +252,8 @@ NextBill:
         pdfUrl = "https://www.reports.example/reports/data/abc1.pdf"
 
         ' Only the fixed words are pre-encoded with %20. The patient and company names are
-        ' inserted as typed.
-        mess = "Hello%20" + TxtPName.Text + ",%20Your%20Lab%20Report%20is%20Ready%20at%20" + ODBCCLayer.CLayer.CompName + "."
+        ' escaped as they are inserted.
+        mess = "Hello%20" + Uri.EscapeDataString(TxtPName.Text) + ",%20Your%20Lab%20Report%20is%20Ready%20at%20" + Uri.EscapeDataString(ODBCCLayer.CLayer.CompName) + "."
         wplace = "https://api.whatsapp.com/send?phone=" + mobile_no + "&text=" + mess
         openLink(wplace)
     End Sub
@@ -395,7 +397,7 @@ NextBill:
         End If
 
         If LabLink.Tag = "" Then
-            System.Diagnostics.Process.Start(LabLink.Tag)
+            MsgBox("No report link found ")
             BtnUpload.Enabled = True
             Exit Sub
         End If
@@ -411,7 +413,7 @@ NextBill:
         dr = ODBCCLayer.CLayer.getDataRow("select * from patients where refno='" & SqlText(refno) & "'")
         If dr IsNot Nothing Then
 
-            ldet = "refno=" + OnlineReports.generateUserId(dr!refno) + "&pname=" & dr!pname & "&ppwd=" & dr!ppass & "&dcode=" & dr!dname & "&lcode=" & lcode & "&pmob=" & dr!paddr
+            ldet = "refno=" + OnlineReports.generateUserId(dr!refno) + "&pname=" & OnlineReports.formValue(dr!pname) & "&ppwd=" & OnlineReports.formValue(dr!ppass) & "&dcode=" & OnlineReports.formValue(dr!dname) & "&lcode=" & OnlineReports.formValue(lcode) & "&pmob=" & OnlineReports.formValue(dr!paddr)
             tmp = OnlineReports.upladPatient(ldet)
             If tmp Is Nothing Then
                 MsgBox("Empty response from server")

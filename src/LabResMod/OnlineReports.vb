@@ -110,7 +110,7 @@ Namespace Global.LabResMod
         ''' <summary>
         ''' A value escaped for form data, e.g. "A&amp;B" gives "A%26B"; Nothing gives "".
         ''' </summary>
-        Friend Shared Function formValue(ByVal value As String) As String
+        Friend Shared Function formValue(ByVal value As Object) As String
             Return Uri.EscapeDataString(Convert.ToString(value))
         End Function
     End Class
