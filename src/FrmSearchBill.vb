@@ -19,7 +19,7 @@ Public Class FrmSearchBill
         Lb2.Text = "Search On Mobile No"
         ' The upper bound is the day after Dtp2, so visits later on the end date still match. For
         ' example, an end date of 10-Mar-yyyy gives the bound #11-Mar-yyyy#.
-        Dim strSQL As String = "select " & semp & " from patients where rdate between #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# " & strOrderBy
+        Dim strSQL As String = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# " & strOrderBy
         dt = CLayer.getDataTable(strSQL)
         Dgv1.DataSource = dt
         If dt IsNot Nothing Then LabMsg.Text = dt.Rows.Count & " Rows Found"
@@ -51,13 +51,13 @@ Public Class FrmSearchBill
                 Lb2.Text = "Search On Mobile No"
                 ' Single quotes are doubled so a name such as an apostrophe surname does not end
                 ' the SQL literal.
-                strSQL = "select " & semp & " from patients where rdate between #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and paddr like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
+                strSQL = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and paddr like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
             Case 1
                 Lb2.Text = "Search On Ref No"
-                strSQL = "select " & semp & " from patients where rdate between #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and refno like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
+                strSQL = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and refno like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
             Case 2
                 Lb2.Text = "Search On Patient Name"
-                strSQL = "select " & semp & " from patients where rdate between #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and pname like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
+                strSQL = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and pname like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
             Case Else
                 MsgBox("Error")
                 Exit Sub
