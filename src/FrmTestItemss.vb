@@ -67,7 +67,7 @@ Public Class FrmTestItemss
             End If
         End If
 
-        If TxtTName.Text = "" Then
+        If TxtTName.Text = "" And CmbTType.Text <> "Page Break" Then
             MsgBox("Enter a test name", MsgBoxStyle.Exclamation, "Save")
             TxtTName.Focus()
         ElseIf CmbTType.Text.Trim = "" Then
@@ -285,7 +285,7 @@ Public Class FrmTestItemss
     End Sub
 
     Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
-        If LabIName.Text.Trim = "" Then
+        If TxtTName.Text.Trim = "" Then
             MsgBox("Enter a test name", MsgBoxStyle.Exclamation, "Save")
             TxtTName.Focus()
         ElseIf TxtOp.Text.Trim = "" Then
