@@ -6,8 +6,8 @@ Public Class xFrmAdvOptions
     End Sub
     Sub load_BillSummary()
         ' The end date is moved one day forward so visits during the whole last day fall inside
-        ' BETWEEN; picking 5 Mar gives an upper bound of 6 Mar 00:00.
-        Dim dt As DataTable = ODBCCLayer.CLayer.getDataTable("select refno,rdate,pname,dname,paddr,tamt-damt-pamt as bamt from patients where rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,prefno")
+        ' the range; picking 5 Mar gives an exclusive upper bound of 6 Mar 00:00.
+        Dim dt As DataTable = ODBCCLayer.CLayer.getDataTable("select refno,rdate,pname,dname,paddr,tamt-damt-pamt as bamt from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,prefno")
         Dgv1.DataSource = dt
     End Sub
 
