@@ -5,11 +5,10 @@ Partial Public Class FrmMain
         Dim dt, dtx As DataTable
         Dim obj As Object
         ' Loads the day's referrals for the day picked in Dtp1. The window runs from that day's
-        ' midnight to the next midnight, and both ends count because BETWEEN includes them. bamt
+        ' midnight up to, not including, the next midnight. bamt
         ' is the balance still owed. For example, tamt 1000, damt 100, pamt 500 and bank_amt 200
         ' give namt 900 and bamt 200.
-        dt = ODBCCLayer.CLayer.getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-(damt+pamt+bank_amt)  as bamt from patients where rdate between #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and #" & Format(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
-        GVRef.DataSource = dt
+        dt = ODBCCLayer.CLayer.getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-(damt+pamt+bank_amt)  as bamt from patients where rdate >= #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         LabTotBill.Text = dt.Rows.Count
         ' The detail grid still holds the bill of the last patient clicked. Its rows and the
         ' patient fields are cleared so they cannot show a bill from another day. It is Nothing
@@ -25,6 +24,7 @@ Partial Public Class FrmMain
             LabBal.Text = ""
             LabStaff.Text = ""
         End If
+        GVRef.DataSource = dt
         obj = ODBCCLayer.CLayer.getValue("select count(refno) from QpatientsBill where (rdate between #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy 00:00:00 tt") & "# and #" & Format(Dtp1.SelectionRange.Start, "dd-MMM-yyyy 23:59:59 tt") & "#)")
         If Not obj Is Nothing Then
             LabTotTest.Text = Format(Val(obj), "#0")
