@@ -5,11 +5,11 @@ Partial Public Class FrmMainUser
 
 #Region "patients summary"
     Public Sub loadpatients()
-        ' Lists the picked day's bills, from midnight of that day to midnight of the next; BETWEEN
-        ' includes both ends. The month is written as a name so the # date literal cannot be read
+        ' Lists the picked day's bills, from midnight of that day up to, not including, midnight of
+        ' the next. The month is written as a name so the # date literal cannot be read
         ' with day and month swapped. Example: tamt 500, damt 50, pamt 300, bank_amt 100 gives
         ' namt 450 and bamt 50.
-        Dim gvrefDT As DataTable = getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-(damt+pamt+bank_amt)  as bamt from patients where rdate between #" & Format$(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and #" & Format$(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
+        Dim gvrefDT As DataTable = getDataTable("select refno,rdate,pname & '('& page & ',' & left(psex,1) &')' as pnamet,dname,scode,tamt-damt as namt,pamt,tamt-(damt+pamt+bank_amt)  as bamt from patients where rdate >= #" & Format$(Dtp1.SelectionRange.Start, "dd-MMM-yyyy") & "# and rdate < #" & Format$(Dtp1.SelectionRange.Start.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         GVRef.DataSource = gvrefDT
         ' One row per bill, so the row count is the day's bill count.
         LabTotBill.Text = gvrefDT.Rows.Count

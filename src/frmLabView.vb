@@ -64,9 +64,9 @@ Public Class FrmLabView
         Dim flds As String = "billno,patients.rdate, pname+','+psex+','+cstr(page) As pdet,iname,icost as dueamt,col_lab,dname"
         Dim tabs As String = "patients, bill_det"
         Dim link As String = "patients.refno=bill_det.billno"
-        ' BETWEEN includes both ends, so the upper bound is midnight at the start of the day after
-        ' Dtp2. A range ending on day D therefore covers all of day D.
-        Dim datecheck As String = "patients.rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#"
+        ' The upper bound, left out, is midnight at the start of the day after Dtp2. A range
+        ' ending on day D therefore covers all of day D.
+        Dim datecheck As String = "patients.rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and patients.rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#"
         Dim clabcheck As String
         Dim strcheck As String
         ' Index 0 is "View All", inserted ahead of the lab codes. It lists only rows sent out,
@@ -171,7 +171,7 @@ Public Class FrmLabView
         ' Only bills with something still owed are listed. Example: tamt 1000, damt 100, pamt 500,
         ' bank_amt 200 gives net 900, paid 700 and balance 200.
         Dim cond As String = "tamt-damt-pamt-bank_amt>0"
-        Dim datecheck As String = "rdate between #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#"
+        Dim datecheck As String = "rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "#"
         Dim qry As String = "select " & flds & " from " & tabs & " where  (" & cond & ") AND (" & datecheck & ") order by rdate,refno"
         Dim dt As DataTable = getDataTable(qry)
 
