@@ -134,6 +134,25 @@ Public Class BillingTests
                 Assert.Contains(refno, CType(main.GVRef.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("refno").ToString()))
                 Assert.Equal(cash + 300, Val(main.LabBillCash.Text))
                 Assert.Equal(bank + 500, Val(main.LabBillBank.Text))
+                ' Reloading the day keeps the details of the bill the list opens on.
+                main.Button8.PerformClick()
+                Assert.Equal(Format(Val(CType(main.GVRef.CurrentRow.DataBoundItem, DataRowView)("namt")), "#0.00"), main.LabBillTotal.Text)
+            Finally
+                main.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ARemovedTestTakesItsRateOffItsOwnDepartment()
+        Using boxes As New MsgBoxes(), dialogs As New Dialogs()
+            Dim main As FrmMain = Start()
+            Try
+                Dim f As FrmNewPatient = Billing(main)
+                TypeBill(f, "T4 Removed", dialogs)
+                f.Dg.CurrentRowIndex = 0
+                f.BtnRemove.PerformClick()
+                Assert.Equal({"400.00", "0", "400"}, {f.LabTotal.Text, f.Lablamt.Text, f.LabXAmt.Text})
             Finally
                 main.Dispose()
             End Try
@@ -339,8 +358,11 @@ Public Class BillingTests
                 Dim f As FrmReceiptEntry = main.MdiChildren.OfType(Of FrmReceiptEntry).Single()
                 Assert.Equal({"550", "300", "250"}, {f.LabTotal.Text, f.TxtPAid.Text, f.LabBal.Text})
                 f.CmbPMode.SelectedItem = mode
+                f.TxtAmt.Text = "-250"
                 f.BtnSave.PerformClick()
-                Assert.Equal("Save: Do you want to save ?", boxes.Text)
+                f.TxtAmt.Text = "250"
+                f.BtnSave.PerformClick()
+                Assert.Equal("Error: Invalid Entry" & vbLf & "Save: Do you want to save ?", boxes.Text)
                 Dim p As DataRow = Row("select * from patients where refno=?", refno)
                 Assert.Equal(0.0, p("tamt") - p("damt") - p("pamt") - p("bank_amt"))
                 Assert.Equal(If(mode = "CASH", 450.0, 350.0), CDbl(p(column)))

@@ -322,7 +322,7 @@ Public Class MastersTests
                         f.TxtMF1.Text = "M8 Technician"
                         f.TxtMF2.Text = ""
                         f.TxtRF3.Text = "M8 MD"
-                        f.TxtBF.Text = "M8 End"
+                        f.TxtBF.Text = "M8 End # Page"
                         f.TxtBFLeft.Text = "4000"
                         f.TxtHHeight.Text = "2000"
                         f.Button1.PerformClick()
@@ -330,7 +330,7 @@ Public Class MastersTests
                     End Using
                     Using f As New FrmResultSett
                         f.Show()
-                        Assert.Equal({"M8 Technician", " ", "M8 MD", "M8 End", "4000", "2000"}, {f.TxtMF1.Text, f.TxtMF2.Text, f.TxtRF3.Text, f.TxtBF.Text, f.TxtBFLeft.Text, f.TxtHHeight.Text})
+                        Assert.Equal({"M8 Technician", " ", "M8 MD", "M8 End # Page", "4000", "2000"}, {f.TxtMF1.Text, f.TxtMF2.Text, f.TxtRF3.Text, f.TxtBF.Text, f.TxtBFLeft.Text, f.TxtHHeight.Text})
                     End Using
                 End Using
             End Sub)

@@ -386,6 +386,8 @@ Public Class ReportsTests
         Assert.Equal({"41/1402"}, Col(f.DgvDrStmt.DataSource, "refno"))
         f.List1.SelectedIndex = 0
         Assert.Equal({"300"}, Col(f.DgvDrSumm.DataSource, "namt"))
+        f.TxtSearch.Text = "R14"
+        Assert.Equal({"Net Collection", "Dr. R14"}, f.List1.Items.Cast(Of String)())
         f.Button1.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub

@@ -296,14 +296,18 @@ Public Class ResultEntryTests
                 Item("Lipid Profile", "Triglycerides", 2, "Numeric", "mg/dl", "< 150"),
                 Item("Lipid Profile", "HDL Cholesterol", 3, "Numeric", "mg/dl", "> 40"),
                 Item("Lipid Profile", "VLDL Cholesterol", 4, "Numeric", "mg/dl", "< 30"),
-                Item("Lipid Profile", "LDL Cholesterol", 5, "Numeric", "mg/dl", "< 100"))
+                Item("Lipid Profile", "LDL Cholesterol", 5, "Numeric", "mg/dl", "< 100"),
+                Item("Lipid Profile", "LDL/HDL Ratio", 6, "Numeric", "-", "< 3.5"))
         Using f As FrmResults = Open("E8/1")
             Type(f, 0, "200")
             Type(f, 1, "150")
-            Type(f, 2, "50")
             f.ChkAuto.Checked = True
+            ' Without HDL the ratio can't be worked out.
+            Assert.Equal("-", f.Dgv("tresult", 5).Value)
+            Type(f, 2, "50")
             Assert.Equal("30.0", f.Dgv("tresult", 3).Value)
             Assert.Equal("120.0", f.Dgv("tresult", 4).Value)
+            Assert.Equal("2.4", f.Dgv("tresult", 5).Value)
             f.BtnSave.PerformClick()
         End Using
         Assert.Equal("120.0", CLayer.getValue("select tresult from QTestResult where refno='E8/1' and tname='LDL Cholesterol'"))

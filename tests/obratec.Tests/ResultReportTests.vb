@@ -158,6 +158,7 @@ Public Class ResultReportTests
         Dim refno As String = "P4/1"
         TestData.Bill(refno, Today.AddHours(8), 0, 200, 0, "RE Sugar", 200)
         ResultEntryTests.Results(refno, 1, ResultEntryTests.Item("RE Sugar", "Glucose (Fasting)", 1, "Numeric", "mg/dl", "70 - 110"))
+        TestData.Bill("P4/2", Today.AddHours(9), 0, 200, 0, "RE Sugar", 200)
         Dim name As String = Nothing, rows As Integer = -1
         Using r As New FrmReports
             r.MyType = FrmReports.FrmRecPayViewType.PendingResults
@@ -172,8 +173,22 @@ Public Class ResultReportTests
                                                             End Sub)
                 ResultEntryTests.Raise(r.DataGrid1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 10, 10, 0))
             End Using
+            Assert.Equal("Mr. " & refno, name)
+            ' Filtered and sorted, the grid's rows no longer stand in the table's order: the later
+            ' bill comes first.
+            Dim v As DataView = CType(CType(r.DataGrid1.BindingContext(r.DataGrid1.DataSource, r.DataGrid1.DataMember), CurrencyManager).List, DataView)
+            v.RowFilter = "refno like 'P4/%'"
+            v.Sort = "refno DESC"
+            r.DataGrid1.CurrentRowIndex = 0
+            name = Nothing
+            Using ResultEntryTests.WhenShown(Of FrmResults)(Sub(f)
+                                                                name = f.TxtPName.Text
+                                                                f.Close()
+                                                            End Sub)
+                ResultEntryTests.Raise(r.DataGrid1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 10, 10, 0))
+            End Using
         End Using
-        Assert.Equal("Mr. " & refno, name)
+        Assert.Equal("Mr. P4/2", name)
         Assert.Equal(1, rows)
     End Sub
 End Class
