@@ -425,14 +425,9 @@ Partial Public Class FrmReports
             Exit Sub
         End If
 
-        Dim dt As DataTable
         ' The grid may be bound either to a DataSet or to a DataTable, depending on the report
         ' that filled it.
-        If TypeOf DataGrid1.DataSource Is DataSet Then
-            dt = CType(DataGrid1.DataSource, DataSet).Tables(0)
-        ElseIf TypeOf DataGrid1.DataSource Is DataTable Then
-            dt = CType(DataGrid1.DataSource, DataTable)
-        Else
+        If Not TypeOf DataGrid1.DataSource Is DataSet AndAlso Not TypeOf DataGrid1.DataSource Is DataTable Then
             MsgBox("Nothing to show", MsgBoxStyle.Exclamation, "Search")
             frm.Dispose()
             Exit Sub
