@@ -28,9 +28,7 @@ Partial Public Class FrmReports
         Dim lblfont As New System.Drawing.Font("Arial", 10, FontStyle.Regular)
         Dim gx As Integer = leftX
         Dim gy As Integer = topX
-        Dim vx As Integer = 550
-        ' vy is the right-hand x end of every horizontal rule, not a y coordinate.
-        Dim vy As Integer = 700
+        Dim rightX As Integer = 700
         Dim x As String
         dr = CLayer.getDataRow("select * from billtext")
         If Not dr Is Nothing Then
@@ -60,14 +58,14 @@ Partial Public Class FrmReports
         gy = topX
         gx = leftX
         pn.DashStyle = Drawing2D.DashStyle.Dot
-        g.DrawLine(pn, gx, gy - 5, vy, gy - 5)
+        g.DrawLine(pn, gx, gy - 5, rightX, gy - 5)
         lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Sl.No.", lblfont, pn.Brush, gx, gy + 2)
         g.DrawString("Test Name", lblfont, pn.Brush, gx + 55, gy + 2)
         g.DrawString("Net Amount", lblfont, pn.Brush, gx + 500, gy + 2)
 
         gy += 20
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         gy = gy + 1
         gx = leftX + 3
         Dim dt As DataTable
@@ -107,7 +105,7 @@ Partial Public Class FrmReports
             End If
         End While
         gy = gy + 1
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         ' HasMorePages makes the print document call the page handler again. pageno is bumped
         ' after drawing, so the label shows this page's number.
         If nextpage = True Then
@@ -121,7 +119,7 @@ Partial Public Class FrmReports
             str = Format(tp, "0.00")
             g.DrawString("Total Test :" & str, lblfont, pn.Brush, gx + 350, gy + 2)
 
-            g.DrawLine(pn, gx, gy + 22, vy, gy + 22)
+            g.DrawLine(pn, gx, gy + 22, rightX, gy + 22)
             g.DrawString("Page :" & pageno & ",END.", lblfont, pn.Brush, gx, gy)
         End If
     End Sub
@@ -134,8 +132,7 @@ Partial Public Class FrmReports
         Dim lblfont As New System.Drawing.Font("Arial", 10, FontStyle.Regular)
         Dim gx As Integer = leftX
         Dim gy As Integer = topX
-        Dim vx As Integer = 550
-        Dim vy As Integer = 720
+        Dim rightX As Integer = 720
         dr = CLayer.getDataRow("select * from billtext")
         If Not dr Is Nothing Then
             x = dr("cname")
@@ -156,7 +153,7 @@ Partial Public Class FrmReports
         gy = topX
         gx = leftX
         pn.DashStyle = Drawing2D.DashStyle.Dot
-        g.DrawLine(pn, gx, gy - 5, vy, gy - 5)
+        g.DrawLine(pn, gx, gy - 5, rightX, gy - 5)
         lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Sl.No.", lblfont, pn.Brush, gx, gy + 2)
         g.DrawString("Ref.No", lblfont, pn.Brush, gx + 50, gy + 2)
@@ -166,7 +163,7 @@ Partial Public Class FrmReports
         g.DrawString("Paid Amt", lblfont, pn.Brush, gx + 500, gy + 2)
         g.DrawString("Balance", lblfont, pn.Brush, gx + 580, gy + 2)
         gy += 20
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         gy = gy + 1
         gx = leftX + 3
         Dim dt As DataTable
@@ -206,7 +203,7 @@ Partial Public Class FrmReports
             End If
         End While
         gy = gy + 1
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         If nextpage = True Then
             g.DrawString("Page No:" & pageno & ", Cont...", lblfont, pn.Brush, gx, gy + 1)
             e.HasMorePages = True
@@ -221,7 +218,7 @@ Partial Public Class FrmReports
             g.DrawString(str, lblfont, pn.Brush, gx + 550, gy + 2)
 
 
-            g.DrawLine(pn, gx, gy + 20, vy, gy + 20)
+            g.DrawLine(pn, gx, gy + 20, rightX, gy + 20)
             g.DrawString("Page No:" & pageno & ", END OF REOPRT.", lblfont, pn.Brush, gx, gy)
         End If
     End Sub
@@ -234,8 +231,7 @@ Partial Public Class FrmReports
         Dim lblfont As New System.Drawing.Font("Arial", 10, FontStyle.Regular)
         Dim gx As Integer = leftX
         Dim gy As Integer = topX
-        Dim vx As Integer = 550
-        Dim vy As Integer = 775
+        Dim rightX As Integer = 775
 
 
         dr = CLayer.getDataRow("select * from billtext")
@@ -259,7 +255,7 @@ Partial Public Class FrmReports
         gy = topX
         gx = leftX
         pn.DashStyle = Drawing2D.DashStyle.Dot
-        g.DrawLine(pn, gx, gy - 5, vy, gy - 5)
+        g.DrawLine(pn, gx, gy - 5, rightX, gy - 5)
         lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Ref Date", lblfont, pn.Brush, gx + 5, gy + 2)
         g.DrawString("Patient", lblfont, pn.Brush, gx + 100, gy + 2)
@@ -270,7 +266,7 @@ Partial Public Class FrmReports
         g.DrawString("Total ", lblfont, pn.Brush, gx + 660, gy + 2)
 
         gy += 20
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         gy = gy + 1
         gx = leftX + 3
         Dim dt As DataTable
@@ -320,7 +316,7 @@ Partial Public Class FrmReports
             End If
         End While
         gy = gy + 1
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         If nextpage = True Then
             g.DrawString("Page No:" & pageno & ", Cont...", lblfont, pn.Brush, gx, gy + 1)
             e.HasMorePages = True
@@ -337,7 +333,7 @@ Partial Public Class FrmReports
             g.DrawString(str, lblfont, pn.Brush, gx + 520, gy + 2)
             str = Format(namt, "0.00").PadLeft(10, " ")
             g.DrawString(str, lblfont, pn.Brush, gx + 620, gy + 2)
-            g.DrawLine(pn, gx, gy + 20, vy, gy + 20)
+            g.DrawLine(pn, gx, gy + 20, rightX, gy + 20)
             g.DrawString("Page No:" & pageno & ", END OF REOPRT.", lblfont, pn.Brush, gx, gy)
         End If
 
@@ -351,8 +347,7 @@ Partial Public Class FrmReports
         Dim lblfont As New System.Drawing.Font("Arial", 10, FontStyle.Regular)
         Dim gx As Integer = leftX
         Dim gy As Integer = topX
-        Dim vx As Integer = 550
-        Dim vy As Integer = 720
+        Dim rightX As Integer = 720
         dr = CLayer.getDataRow("select * from billtext")
         If Not dr Is Nothing Then
             x = dr("cname")
@@ -372,7 +367,7 @@ Partial Public Class FrmReports
         gy = topX
         gx = leftX
         pn.DashStyle = Drawing2D.DashStyle.Dot
-        g.DrawLine(pn, gx, gy - 5, vy, gy - 5)
+        g.DrawLine(pn, gx, gy - 5, rightX, gy - 5)
         lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Ref Date", lblfont, pn.Brush, gx + 5, gy + 2)
         g.DrawString("Patient", lblfont, pn.Brush, gx + 100, gy + 2)
@@ -383,7 +378,7 @@ Partial Public Class FrmReports
 
 
         gy += 20
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         gy = gy + 1
         gx = leftX + 3
         Dim dt As DataTable
@@ -422,7 +417,7 @@ Partial Public Class FrmReports
             End If
         End While
         gy = gy + 1
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         If nextpage = True Then
             g.DrawString("Page No:" & pageno & ", Cont...", lblfont, pn.Brush, gx, gy + 1)
             e.HasMorePages = True
@@ -438,7 +433,7 @@ Partial Public Class FrmReports
             str = Format(namt, "0.00").PadLeft(10, " ")
             g.DrawString(str, lblfont, pn.Brush, gx + 545, gy + 2)
 
-            g.DrawLine(pn, gx, gy + 20, vy, gy + 20)
+            g.DrawLine(pn, gx, gy + 20, rightX, gy + 20)
             g.DrawString("Page No:" & pageno & ", END OF REOPRT.", lblfont, pn.Brush, gx, gy)
         End If
 

@@ -40,7 +40,7 @@ Partial Public Class FrmReports
         Dim g As Graphics = e.Graphics
         Dim p As Pen
         Dim font As Font
-        Dim width, height As Integer
+        Dim rightX As Integer
         Dim leftX, topX As Integer
         Dim s As String
         Dim s1() As String
@@ -52,8 +52,7 @@ Partial Public Class FrmReports
         p = New Pen(Color.Black)
         font = New Font("Arial", 10, FontStyle.Regular)
 
-        width = 550
-        height = 700
+        rightX = 700
         Dim cname As String
         ' The first row of billtext supplies the header. When its cname holds at least five
         ' "$"-separated fields, the fifth must parse as an integer and sets the header style.
@@ -79,8 +78,7 @@ Partial Public Class FrmReports
 
         p.DashStyle = DashStyle.Dot
 
-        ' Lines run from leftX to x = 700. The local named height is used as the right edge.
-        g.DrawLine(p, leftX, topX - 5, height, topX - 5)
+        g.DrawLine(p, leftX, topX - 5, rightX, topX - 5)
 
         font = New Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Sl.No.", font, p.Brush, leftX, topX + 2)
@@ -90,7 +88,7 @@ Partial Public Class FrmReports
 
         topX = topX + 20
 
-        g.DrawLine(p, leftX, topX, height, topX)
+        g.DrawLine(p, leftX, topX, rightX, topX)
         topX = topX + 1
 
         leftX = Me.leftX + 3
@@ -131,7 +129,7 @@ Partial Public Class FrmReports
         Loop
 
         topX = topX + 1
-        g.DrawLine(p, leftX, topX, height, topX)
+        g.DrawLine(p, leftX, topX, rightX, topX)
 
         If nextpage Then
             g.DrawString("Page No:" & pageno & ", Cont...", font, p.Brush, leftX, topX + 1)
@@ -144,7 +142,7 @@ Partial Public Class FrmReports
             s = Format(tp, "0").PadLeft(10, " ")
             g.DrawString(s, font, p.Brush, leftX + 500, topX + 2)
 
-            g.DrawLine(p, leftX, topX + 20, height, topX + 20)
+            g.DrawLine(p, leftX, topX + 20, rightX, topX + 20)
 
             g.DrawString("Page No:" & pageno & ", END OF REOPRT.", font, p.Brush, leftX, topX)
         End If
@@ -218,10 +216,10 @@ Partial Public Class FrmReports
 
         Dim dt As DataTable = DataGrid1.DataSource
 
-        Dim dname As String
+        Dim lastDate As String
         ' Local to each page, so the first row on every page always shows its date. Rows are
         ' expected in date order so that a date appears once per run.
-        dname = ""
+        lastDate = ""
 
         Do While i < dt.Rows.Count
             dr = dt.Rows(i)
@@ -237,9 +235,9 @@ Partial Public Class FrmReports
 
             leftX = Me.leftX + 75
 
-            If dname <> Format(dr.Item("rdate"), "dd/MM/yy") Then
-                dname = Format(dr.Item("rdate"), "dd/MM/yy")
-                g.DrawString(dname, font, Brushes.Black, leftX, topX + 2)
+            If lastDate <> Format(dr.Item("rdate"), "dd/MM/yy") Then
+                lastDate = Format(dr.Item("rdate"), "dd/MM/yy")
+                g.DrawString(lastDate, font, Brushes.Black, leftX, topX + 2)
             End If
             leftX = Me.leftX + 135
             g.DrawString(dr.Item("pname").ToString + "," + dr("paddr").ToString, font, Brushes.Black, leftX, topX + 2)

@@ -92,51 +92,51 @@ Partial Public Class FrmReports
             tdt = getDataTable("select refno,rdate,pname,paddr,dname,tamt,damt,tamt-damt as namt,pamt,bank_amt,(pamt+bank_amt) as paid_amt,tamt-(damt+pamt+bank_amt) as bamt,page,psex,can_note,scode from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,refno")
         End If
         If Not (tdt Is Nothing) Then
-            Dim ttdt As Object
+            Dim total As Object
             Try
                 ' Compute returns DBNull when no rows match, so each footer piece is skipped for
                 ' an empty range, which starts from zero totals instead.
                 If tdt.Rows.Count = 0 Then LabFoot.Text = "Total : 0.00  |  Discount : 0.00  |  Net Amt : 0.00" & vbCrLf & "Received : 0.00(Bank: 0.00 | Cash: 0.00)  |  Due Amt : 0.00"
-                ttdt = tdt.Compute("sum(tamt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
+                total = tdt.Compute("sum(tamt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
                     ' The first total replaces the footer and every later one appends to it. The
                     ' pieces must stay in this order, because "(Bank:" is opened here and its ")"
                     ' comes only with the due amount.
-                    LabFoot.Text = "Total : " & ttdt
+                    LabFoot.Text = "Total : " & total
                 End If
-                ttdt = tdt.Compute("sum(damt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
-                    LabFoot.Text += "  |  Discount : " & ttdt
+                total = tdt.Compute("sum(damt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
+                    LabFoot.Text += "  |  Discount : " & total
                 End If
-                ttdt = tdt.Compute("sum(namt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
-                    LabFoot.Text += "  |  Net Amt : " & ttdt
+                total = tdt.Compute("sum(namt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
+                    LabFoot.Text += "  |  Net Amt : " & total
                 End If
-                ttdt = tdt.Compute("sum(paid_amt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
+                total = tdt.Compute("sum(paid_amt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
                     ' Received is cash plus bank. The bank and cash shares follow in parentheses.
-                    LabFoot.Text += vbCrLf & "Received : " & ttdt
+                    LabFoot.Text += vbCrLf & "Received : " & total
                 End If
-                ttdt = tdt.Compute("sum(bank_amt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
-                    LabFoot.Text += "(Bank: " & ttdt
+                total = tdt.Compute("sum(bank_amt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
+                    LabFoot.Text += "(Bank: " & total
                 End If
 
 
-                ttdt = tdt.Compute("sum(pamt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
-                    LabFoot.Text += " | Cash: " & ttdt
+                total = tdt.Compute("sum(pamt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
+                    LabFoot.Text += " | Cash: " & total
                 End If
-                ttdt = tdt.Compute("sum(bamt)", "")
-                If Not (ttdt Is DBNull.Value) Then
-                    ttdt = Format(Val(ttdt), "##,##0.00")
-                    LabFoot.Text += ")  |  Due Amt : " & ttdt
+                total = tdt.Compute("sum(bamt)", "")
+                If Not (total Is DBNull.Value) Then
+                    total = Format(Val(total), "##,##0.00")
+                    LabFoot.Text += ")  |  Due Amt : " & total
                 End If
 
             Catch ex As Exception
@@ -316,7 +316,7 @@ Partial Public Class FrmReports
         Dim lblfont As System.Drawing.Font
         Dim gx As Integer = leftX
         Dim gy As Integer = topX
-        Dim vy As Integer = 700
+        Dim rightX As Integer = 700
         Dim x As String
         dr = getDataRow("select * from billtext")
         If Not dr Is Nothing Then
@@ -330,14 +330,14 @@ Partial Public Class FrmReports
         lblfont = New System.Drawing.Font("Times New Roman", 12, FontStyle.Regular)
         g.DrawString("Department wise Test Summary from " & Format(Dtp1.Value, "dd-MM-yy") & " to " & Format(Dtp2.Value, "dd-MM-yy"), lblfont, pn.Brush, 50, 45)
         pn.DashStyle = Drawing2D.DashStyle.Dot
-        g.DrawLine(pn, gx, gy - 5, vy, gy - 5)
+        g.DrawLine(pn, gx, gy - 5, rightX, gy - 5)
         lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
         g.DrawString("Sl.No.", lblfont, pn.Brush, gx, gy + 2)
         g.DrawString("Test Name", lblfont, pn.Brush, gx + 55, gy + 2)
         g.DrawString("Amount", lblfont, pn.Brush, gx + 420, gy + 2)
         g.DrawString("No. of Tests", lblfont, pn.Brush, gx + 520, gy + 2)
         gy += 20
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         gy = gy + 1
         gx = leftX + 3
         Dim dt As DataTable = CType(DataGrid1.DataSource, DataSet).Tables(0)
@@ -364,7 +364,7 @@ Partial Public Class FrmReports
             End If
         End While
         gy = gy + 1
-        g.DrawLine(pn, gx, gy, vy, gy)
+        g.DrawLine(pn, gx, gy, rightX, gy)
         If nextpage = True Then
             g.DrawString("Page :" & pageno & ", Cont...", lblfont, pn.Brush, gx, gy + 1)
             e.HasMorePages = True
@@ -373,7 +373,7 @@ Partial Public Class FrmReports
             lblfont = New System.Drawing.Font("Arial", 11, FontStyle.Regular)
             g.DrawString("Total Amount:" & Format(tr, "0.00"), lblfont, pn.Brush, gx + 150, gy + 2)
             g.DrawString("Total Test :" & Format(tp, "0"), lblfont, pn.Brush, gx + 400, gy + 2)
-            g.DrawLine(pn, gx, gy + 22, vy, gy + 22)
+            g.DrawLine(pn, gx, gy + 22, rightX, gy + 22)
             g.DrawString("Page :" & pageno & ",END.", lblfont, pn.Brush, gx, gy + 2)
         End If
     End Sub

@@ -18,7 +18,7 @@ Partial Public Class FrmResults
     'ldl
     Dim ldl As Single
     Dim hdl As Single
-    Dim agii As Single
+    Dim ratio As Single
     Dim vldl As Single
     Dim tg As Single
     Try
@@ -70,24 +70,24 @@ Partial Public Class FrmResults
       If Trim(d_r("tname")) = "Total/HDL Ratio" Or Trim(d_r("tname")) = "TC/HDL Ratio" Then
         d_r("tresult") = "-"
         If tc > 0 And hdl > 0 Then
-          agii = tc / hdl
-          d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+          ratio = tc / hdl
+          d_r("tresult") = Format(Math.Round(ratio, 2), "#0.0#")
         End If
       End If
 
       If Trim(d_r("tname")) = "LDL/HDL Ratio" Then
         d_r("tresult") = "-"
         If tc > 0 And hdl > 0 Then
-          agii = ldl / hdl
-          d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+          ratio = ldl / hdl
+          d_r("tresult") = Format(Math.Round(ratio, 2), "#0.0#")
         End If
       End If
 
       If Trim(d_r("tname")) = "TG/HDL Ratio" Then
         d_r("tresult") = "-"
         If tc > 0 And hdl > 0 Then
-          agii = tg / hdl
-          d_r("tresult") = Format(Math.Round(agii, 2), "#0.0#")
+          ratio = tg / hdl
+          d_r("tresult") = Format(Math.Round(ratio, 2), "#0.0#")
         End If
       End If
 
@@ -343,7 +343,7 @@ Partial Public Class FrmResults
     Dim d_r As DataRow
     'protein , volume
     Dim pro, vol As Single
-    Dim pppp As Single
+    Dim urineProtein24h As Single
     Try
 
       For i = 0 To d_t.Rows.Count - 1
@@ -369,14 +369,14 @@ Partial Public Class FrmResults
     ' With volume 1500 and protein 20 this gives 0.3. If either value is missing or zero, the
     ' result row gets "0.0".
     If pro > 0 And vol > 0 Then
-      pppp = vol * pro / (100 * 1000)
+      urineProtein24h = vol * pro / (100 * 1000)
     End If
 
     For i = 0 To d_t.Rows.Count - 1
       d_r = d_t.Rows(i)
 
       If Trim(d_r("tname")).ToUpper = "24 Hr Urine Protein".ToUpper Then
-        d_r("tresult") = Format(Math.Round(pppp, 2), "#0.0#")
+        d_r("tresult") = Format(Math.Round(urineProtein24h, 2), "#0.0#")
       End If
 
     Next

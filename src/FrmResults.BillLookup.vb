@@ -8,7 +8,7 @@ Partial Public Class FrmResults
     Dim dt As New DataTable
     Dim dtc1 As New DataTable
     Dim nextpage As Boolean = False
-    Dim fff As Boolean = False
+    Dim labPickedByClick As Boolean = False
 
     Public Sub New()
         InitializeComponent()

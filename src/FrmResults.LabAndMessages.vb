@@ -17,12 +17,12 @@ Partial Public Class FrmResults
     Private Sub CmbLabName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbLabName.Click
         ' Setting this flag means only a selection that follows a click on the list can prompt and
         ' update the bill. Selection changes made in code without a click do nothing.
-        fff = True
+        labPickedByClick = True
 
     End Sub
 
     Private Sub CmbLabName_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbLabName.SelectedIndexChanged
-        If fff AndAlso v1.SelectedItems.Count > 0 Then
+        If labPickedByClick AndAlso v1.SelectedItems.Count > 0 Then
             ' The selected row must have a second column, which holds the test name.
             Dim iname As String = v1.SelectedItems(0).SubItems(1).Text
             If MsgBox("Are you sure to send " & iname & " to " & CmbLabName.Text & " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Outsite Test") = MsgBoxResult.Yes Then
@@ -34,7 +34,7 @@ Partial Public Class FrmResults
                 End If
                 ' The flag clears only after a Yes, whatever the update returns. After a No it
                 ' stays set, so the next pick prompts again.
-                fff = False
+                labPickedByClick = False
             End If
         End If
     End Sub

@@ -10,7 +10,7 @@ Public Class FrmSearchBill
         CmbSearchOn.SelectedIndex = 0
         Tb2.Focus()
 
-        Dim semp As String = "refno,pname,paddr,format(rdate,'dd-MMM-yyyy')+' Dr.'+ dname as det, pid"
+        Dim selectList As String = "refno,pname,paddr,format(rdate,'dd-MMM-yyyy')+' Dr.'+ dname as det, pid"
         Dim dt As DataTable
         Dim strOrderBy As String = "order by rdate desc, refno desc"
         With Tb2
@@ -19,7 +19,7 @@ Public Class FrmSearchBill
         Lb2.Text = "Search On Mobile No"
         ' The upper bound is the day after Dtp2, so visits later on the end date still match. For
         ' example, an end date of 10-Mar-yyyy gives the bound #11-Mar-yyyy#.
-        Dim strSQL As String = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# " & strOrderBy
+        Dim strSQL As String = "select " & selectList & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# " & strOrderBy
         dt = CLayer.getDataTable(strSQL)
         Dgv1.DataSource = dt
         If dt IsNot Nothing Then LabMsg.Text = dt.Rows.Count & " Rows Found"
@@ -40,7 +40,7 @@ Public Class FrmSearchBill
     ''' the search field alone does not reload it.
     ''' </summary>
     Private Sub Tb2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb2.TextChanged
-        Dim semp As String = "refno,pname,paddr,format(rdate,'dd-MMM-yyyy')+' Dr.'+ dname as det, pid"
+        Dim selectList As String = "refno,pname,paddr,format(rdate,'dd-MMM-yyyy')+' Dr.'+ dname as det, pid"
         Dim dt As DataTable
         Dim strSQL As String
         Dim strOrderBy As String = "order by rdate desc, refno desc"
@@ -51,13 +51,13 @@ Public Class FrmSearchBill
                 Lb2.Text = "Search On Mobile No"
                 ' Single quotes are doubled so a name such as an apostrophe surname does not end
                 ' the SQL literal.
-                strSQL = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and paddr like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
+                strSQL = "select " & selectList & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and paddr like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
             Case 1
                 Lb2.Text = "Search On Ref No"
-                strSQL = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and refno like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
+                strSQL = "select " & selectList & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and refno like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
             Case 2
                 Lb2.Text = "Search On Patient Name"
-                strSQL = "select " & semp & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and pname like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
+                strSQL = "select " & selectList & " from patients where rdate >= #" + Format(Dtp1.Value, "dd-MMM-yyyy") + "# and rdate < #" + Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") + "# and pname like '%" & Tb2.Text.Replace("'", "''") & "%'" & strOrderBy
             Case Else
                 MsgBox("Error")
                 Exit Sub

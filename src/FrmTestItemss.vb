@@ -160,35 +160,33 @@ Public Class FrmTestItemss
     End Sub
 
     Sub saveData()
-        Dim s1, s2 As String
-        ' s1 goes to hrange (highlight range) and s2 to rrange (allowed range). Keep this pairing
-        ' the same here, in editData and in find.
+        Dim highlightRange, allowedRange As String
         If CmbResultType.Text = "List" Then
-            s1 = "-"
-            s2 = "-"
+            highlightRange = "-"
+            allowedRange = "-"
         ElseIf CmbResultType.Text = "Text" Then
-            s1 = "-"
-            s2 = "-"
+            highlightRange = "-"
+            allowedRange = "-"
         ElseIf CmbResultType.Text = "Numeric" Then
             If ChkAllowedRange.Checked Then
-                s2 = TxtAllowedFrom.Text & "#" & TxtAllowedTo.Text
+                allowedRange = TxtAllowedFrom.Text & "#" & TxtAllowedTo.Text
             Else
-                s2 = "-"
+                allowedRange = "-"
             End If
             If ChkHighlight.Checked Then
-                s1 = TxtHighFrom.Text & "#" & TxtHighTo.Text
+                highlightRange = TxtHighFrom.Text & "#" & TxtHighTo.Text
             Else
-                s1 = "-"
+                highlightRange = "-"
             End If
         Else
-            s1 = "-"
-            s2 = "-"
+            highlightRange = "-"
+            allowedRange = "-"
         End If
         If MsgBox("Do you want to save new test details ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Save") = MsgBoxResult.Yes Then
             Try
                 ' SqlText doubles single quotes, so a value such as it's is sent as it''s inside
                 ' the quoted literal.
-                executeUpdate("insert into test_report(tname,slno,icateg,iname,nvalue,nunit,tnote,ttype,idept,rtype,hrange,rrange)values('" & SqlText(TxtTName.Text) & "'," & Val(TxtSlNo.Text) & ",'" & SqlText(LabICateg.Text) & "','" & SqlText(LabIName.Text) & "','" & SqlText(TxtNValue.Text) & "','" & SqlText(TxtUnit.Text) & "','" & SqlText(TxtINote.Text) & "','" & SqlText(CmbTType.Text) & "','" & SqlText(LabIDept.Text) & "','" & SqlText(CmbResultType.Text) & "','" & SqlText(s1) & "','" & SqlText(s2) & "')")
+                executeUpdate("insert into test_report(tname,slno,icateg,iname,nvalue,nunit,tnote,ttype,idept,rtype,hrange,rrange)values('" & SqlText(TxtTName.Text) & "'," & Val(TxtSlNo.Text) & ",'" & SqlText(LabICateg.Text) & "','" & SqlText(LabIName.Text) & "','" & SqlText(TxtNValue.Text) & "','" & SqlText(TxtUnit.Text) & "','" & SqlText(TxtINote.Text) & "','" & SqlText(CmbTType.Text) & "','" & SqlText(LabIDept.Text) & "','" & SqlText(CmbResultType.Text) & "','" & SqlText(highlightRange) & "','" & SqlText(allowedRange) & "')")
                 Dim t, c As Integer
                 ' The new row's code is read back as the largest tcode, and the options are stored
                 ' under that code.
@@ -211,31 +209,31 @@ Public Class FrmTestItemss
         End If
     End Sub
     Sub editData()
-        Dim s1, s2 As String
+        Dim highlightRange, allowedRange As String
         If CmbResultType.Text = "List" Then
-            s1 = "-"
-            s2 = "-"
+            highlightRange = "-"
+            allowedRange = "-"
         ElseIf CmbResultType.Text = "Text" Then
-            s1 = "-"
-            s2 = "-"
+            highlightRange = "-"
+            allowedRange = "-"
         ElseIf CmbResultType.Text = "Numeric" Then
             If ChkAllowedRange.Checked Then
-                s2 = TxtAllowedFrom.Text & "#" & TxtAllowedTo.Text
+                allowedRange = TxtAllowedFrom.Text & "#" & TxtAllowedTo.Text
             Else
-                s2 = "-"
+                allowedRange = "-"
             End If
             If ChkHighlight.Checked Then
-                s1 = TxtHighFrom.Text & "#" & TxtHighTo.Text
+                highlightRange = TxtHighFrom.Text & "#" & TxtHighTo.Text
             Else
-                s1 = "-"
+                highlightRange = "-"
             End If
         Else
-            s1 = "-"
-            s2 = "-"
+            highlightRange = "-"
+            allowedRange = "-"
         End If
         If MsgBox("Do you want to save changes in result details ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Save") = MsgBoxResult.Yes Then
             Try
-                executeUpdate("update test_report set slno='" & Val(TxtSlNo.Text) & "',tname='" & SqlText(TxtTName.Text) & "',nvalue='" & SqlText(TxtNValue.Text) & "',nunit='" & SqlText(TxtUnit.Text) & "',tnote='" & SqlText(TxtINote.Text) & "',ttype='" & SqlText(CmbTType.Text.Trim) & "',rtype='" & SqlText(CmbResultType.Text) & "',rrange='" & SqlText(s2) & "',hrange='" & SqlText(s1) & "' where tcode=" & Me.Tag)
+                executeUpdate("update test_report set slno='" & Val(TxtSlNo.Text) & "',tname='" & SqlText(TxtTName.Text) & "',nvalue='" & SqlText(TxtNValue.Text) & "',nunit='" & SqlText(TxtUnit.Text) & "',tnote='" & SqlText(TxtINote.Text) & "',ttype='" & SqlText(CmbTType.Text.Trim) & "',rtype='" & SqlText(CmbResultType.Text) & "',rrange='" & SqlText(allowedRange) & "',hrange='" & SqlText(highlightRange) & "' where tcode=" & Me.Tag)
                 ' Numeric and Multiline results keep no options, so their stored rows and the
                 ' on-screen list are cleared. The form stays open on this path.
                 If CmbResultType.Text = "Numeric" Or CmbResultType.Text = "Multiline" Then
