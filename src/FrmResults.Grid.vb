@@ -16,8 +16,6 @@ Partial Public Class FrmResults
         Dim CompName, Cabout, caddr1, caddr2, caddr3, caddr4, tin, cstno, fnote, logo1 As String
         Dim dr1 As DataRow
         Dim st2() As String
-        Dim caddr As String
-        Dim exportString, FileName As String
         Dim resultmsg As String = "FAIL"
 
         ' When result_text has no row, the header falls back to these placeholder texts.
@@ -29,7 +27,7 @@ Partial Public Class FrmResults
             caddr2 = dr1.Item("caddr2")
             caddr3 = dr1.Item("caddr3")
             caddr4 = dr1.Item("caddr4")
-            caddr = dr1.Item("tinno")
+            tin = dr1.Item("tinno")
             cstno = dr1.Item("cst")
             fnote = dr1.Item("fnote")
             logo1 = dr1.Item("logo1")
@@ -40,7 +38,7 @@ Partial Public Class FrmResults
             caddr2 = "MAIN ROAD P.O. SAMPLETOWN-01"
             caddr3 = "Ph: 0000 0000000"
             caddr4 = "Mob:0000000000"
-            caddr = "Tin: 000TIN000"
+            tin = "Tin: 000TIN000"
             cstno = "CST: 000CST000"
             fnote = "Some Footer Notes Here"
             logo1 = "."
@@ -107,10 +105,9 @@ Partial Public Class FrmResults
         mytextobject = CType(crd.Section5.ReportObjects("TxtBF"), CrystalDecisions.CrystalReports.Engine.TextObject)
         mytextobject.Text = bf
 
-        Dim START_DIR = ""
         Me.DlgSave.AddExtension = True
         Me.DlgSave.Filter = "PDF Files(*.pdf)|*.pdf"
-        Me.DlgSave.InitialDirectory = START_DIR
+        Me.DlgSave.InitialDirectory = ""
         Me.DlgSave.Title = "Export to PDF"
         Me.DlgSave.FilterIndex = 0
         Me.DlgSave.RestoreDirectory = True
@@ -259,7 +256,6 @@ Partial Public Class FrmResults
 #End Region
     Private Sub Dgv_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgv.CellEndEdit
 
-        Dim tdesc As String = IIf(Me.Dgv.CurrentRow.Cells("tresult").Value Is DBNull.Value, "-", Me.Dgv.CurrentRow.Cells("tresult").Value)
         ' Auto calculation only runs for a valid entry and only while ChkAuto is checked.
         If validateResult(Dgv.CurrentRow) Then
             If Me.ChkAuto.Checked Then auto_calc()
@@ -277,32 +273,30 @@ Partial Public Class FrmResults
         ' Only Numeric tests with a range other than "-" are checked; every other result passes.
         If rtype = "Numeric" Then
             If rrange <> "-" Then
-                If rrange <> "-" Then
-                    If IsNumeric(tresult) Then
-                        Dim tmp1 As Single
-                        tmp1 = Val((tresult))
-                        Try
-                            Dim ar() As String = rrange.Split("#")
-                            ' rrange is "min#max", e.g. "70#110" rejects 65 and 120; a range
-                            ' without '#' throws on ar(1), is caught, and the entry counts as
-                            ' invalid.
-                            If tmp1 < Val(ar(0)) Or tmp1 > Val(ar(1)) Then
+                If IsNumeric(tresult) Then
+                    Dim tmp1 As Single
+                    tmp1 = Val((tresult))
+                    Try
+                        Dim ar() As String = rrange.Split("#")
+                        ' rrange is "min#max", e.g. "70#110" rejects 65 and 120; a range
+                        ' without '#' throws on ar(1), is caught, and the entry counts as
+                        ' invalid.
+                        If tmp1 < Val(ar(0)) Or tmp1 > Val(ar(1)) Then
 
 
-                                MsgBox("Enter a numeric value between " & ar(0) & " and " & ar(1), MsgBoxStyle.Exclamation, "Invalid Result Entry")
-                                r.Cells("tresult").Style.ForeColor = Color.Red
-                                Return False
-                            End If
-                        Catch ex As System.Exception
-                            MsgBox(ex.ToString)
+                            MsgBox("Enter a numeric value between " & ar(0) & " and " & ar(1), MsgBoxStyle.Exclamation, "Invalid Result Entry")
+                            r.Cells("tresult").Style.ForeColor = Color.Red
                             Return False
-                        End Try
-
-                    Else
-                        MsgBox("Enter only numeric value", MsgBoxStyle.Exclamation, "Invalid Result Entry")
-                        r.Cells("tresult").Style.ForeColor = Color.Red
+                        End If
+                    Catch ex As System.Exception
+                        MsgBox(ex.ToString)
                         Return False
-                    End If
+                    End Try
+
+                Else
+                    MsgBox("Enter only numeric value", MsgBoxStyle.Exclamation, "Invalid Result Entry")
+                    r.Cells("tresult").Style.ForeColor = Color.Red
+                    Return False
                 End If
             End If
 
