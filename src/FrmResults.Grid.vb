@@ -451,8 +451,8 @@ Partial Public Class FrmResults
             ' 7.0 and albumin 4.2 gives globulin 2.8 and A/G ratio 4.2 / 2.8 = 1.5.
             bi_indirect = bi_total - bi_direct
             ag_f = t_protein - t_alb
-            ' The ratio is left at 0 when globulin is not positive or albumin is zero, so no
-            ' division by zero happens and the row shows "0.0".
+            ' The ratio is worked out only when globulin is positive and albumin is not zero, so no
+            ' division by zero happens; otherwise the row shows "-".
             If ag_f > 0 And t_alb > 0 Then
                 ag_ratio = t_alb / ag_f
             End If
@@ -465,7 +465,7 @@ Partial Public Class FrmResults
                 End If
                 If Trim(r.Item("tname")) = "A/G Ratio" Then
                     r("tresult") = "-"
-                    r("tresult") = Format(Math.Round(ag_ratio, 2), "#0.0#")
+                    If ag_f > 0 And t_alb > 0 Then r("tresult") = Format(Math.Round(ag_ratio, 2), "#0.0#")
                 End If
                 If Trim(r.Item("tname")) = "Bilirubin (Indirect)" Then
                     r("tresult") = "-"
