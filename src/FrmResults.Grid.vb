@@ -388,20 +388,20 @@ Partial Public Class FrmResults
         If testName = "CBC" Then
             validate_cbc()
         End If
-        If Trim(testName) = Trim("Lipid Profile") Then
+        If Trim(testName) = "Lipid Profile" Then
             validate_lipid()
         End If
-        If Trim(testName) = Trim("Liver Function Test") Then
+        If Trim(testName) = "Liver Function Test" Then
             validate_lft()
         End If
-        If Trim(testName) = Trim("Bilirubin (Total & Direct)") Then
+        If Trim(testName) = "Bilirubin (Total & Direct)" Then
             validate_biliru()
         End If
         ' The last two names are compared without regard to case.
-        If Trim(testName).ToUpper() = Trim("24HOUR URINE PROTEIN").ToUpper() Then
+        If Trim(testName).ToUpper() = "24HOUR URINE PROTEIN" Then
             validate_24Urine()
         End If
-        If Trim(testName).ToUpper() = Trim("HbA1C").ToUpper() Then
+        If Trim(testName).ToUpper() = "HBA1C" Then
             validate_hba1c()
         End If
 
@@ -468,7 +468,6 @@ Partial Public Class FrmResults
                     If ag_f > 0 And t_alb > 0 Then r("tresult") = Format(Math.Round(ag_ratio, 2), "#0.0#")
                 End If
                 If Trim(r.Item("tname")) = "Bilirubin (Indirect)" Then
-                    r("tresult") = "-"
                     r("tresult") = Format(Math.Round(bi_indirect, 2), "#0.0#")
                 End If
             Next i
@@ -515,7 +514,6 @@ Partial Public Class FrmResults
             For i = 0 To dt.Rows.Count - 1
                 r = dt.Rows(i)
                 If Trim(r.Item("tname")) = "Bilirubin (Indirect)" Then
-                    r("tresult") = "-"
                     r("tresult") = Format(Math.Round(bi_indirect, 2), "#0.0#")
                 End If
             Next i
