@@ -72,7 +72,7 @@ Partial Class FrmReports
         Me.TextBoxLabAmt = New System.Windows.Forms.DataGridTextBoxColumn()
         Me.TextBoxXRay = New System.Windows.Forms.DataGridTextBoxColumn()
         Me.TextBoxECG = New System.Windows.Forms.DataGridTextBoxColumn()
-        Me.DatgTsSCAN = New System.Windows.Forms.DataGridTextBoxColumn()
+        Me.TextBoxUSG = New System.Windows.Forms.DataGridTextBoxColumn()
         Me.TextBoxTot = New System.Windows.Forms.DataGridTextBoxColumn()
         Me.MonthlyStyle1 = New System.Windows.Forms.DataGridTableStyle()
         Me.DataGridTextBoxColumn28 = New System.Windows.Forms.DataGridTextBoxColumn()
@@ -538,7 +538,7 @@ Partial Class FrmReports
         'DataGriddrlxe
         '
         Me.DataGriddrlxe.DataGrid = Me.DataGrid1
-        Me.DataGriddrlxe.GridColumnStyles.AddRange(New System.Windows.Forms.DataGridColumnStyle() {Me.TextBoxRefNo, Me.dTextbdate, Me.TextBoxpname, Me.TextBoxLabAmt, Me.TextBoxXRay, Me.TextBoxECG, Me.DatgTsSCAN, Me.TextBoxTot})
+        Me.DataGriddrlxe.GridColumnStyles.AddRange(New System.Windows.Forms.DataGridColumnStyle() {Me.TextBoxRefNo, Me.dTextbdate, Me.TextBoxpname, Me.TextBoxLabAmt, Me.TextBoxXRay, Me.TextBoxECG, Me.TextBoxUSG, Me.TextBoxTot})
         Me.DataGriddrlxe.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DataGriddrlxe.MappingName = "drlxe"
         '
@@ -596,14 +596,14 @@ Partial Class FrmReports
         Me.TextBoxECG.NullText = "0"
         Me.TextBoxECG.Width = 75
         '
-        'DatgTsSCAN
+        'TextBoxUSG
         '
-        Me.DatgTsSCAN.Alignment = System.Windows.Forms.HorizontalAlignment.Right
-        Me.DatgTsSCAN.Format = "#0.00"
-        Me.DatgTsSCAN.FormatInfo = Nothing
-        Me.DatgTsSCAN.HeaderText = "USG"
-        Me.DatgTsSCAN.MappingName = "scamt"
-        Me.DatgTsSCAN.Width = 75
+        Me.TextBoxUSG.Alignment = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TextBoxUSG.Format = "#0.00"
+        Me.TextBoxUSG.FormatInfo = Nothing
+        Me.TextBoxUSG.HeaderText = "USG"
+        Me.TextBoxUSG.MappingName = "scamt"
+        Me.TextBoxUSG.Width = 75
         '
         'TextBoxTot
         '

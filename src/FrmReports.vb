@@ -18,7 +18,7 @@ Partial Public Class FrmReports
     Friend WithEvents ButExp As System.Windows.Forms.Button
     Friend WithEvents DataGridTextBoxColumn30 As System.Windows.Forms.DataGridTextBoxColumn
     Friend WithEvents key As System.Windows.Forms.DataGridTextBoxColumn
-    Friend WithEvents DatgTsSCAN As System.Windows.Forms.DataGridTextBoxColumn
+    Friend WithEvents TextBoxUSG As System.Windows.Forms.DataGridTextBoxColumn
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label26 As System.Windows.Forms.Label

@@ -489,7 +489,7 @@ Partial Public Class FrmResults
 
 #End Region
 
-  Private Sub ChkAutoOff_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkAuto.CheckedChanged
+  Private Sub ChkAuto_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkAuto.CheckedChanged
     ' The label reflects the box state. Calculation runs only when the box is switched on, not
     ' when it is switched off.
     If ChkAuto.Checked Then

@@ -40,7 +40,7 @@ Partial Class FrmResults
         Me.CmbSex = New System.Windows.Forms.Label
         Me.TxtAge = New System.Windows.Forms.Label
         Me.CmbDName = New System.Windows.Forms.Label
-        Me.BtnNBew = New System.Windows.Forms.Button
+        Me.BtnNew = New System.Windows.Forms.Button
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader
@@ -102,7 +102,7 @@ Partial Class FrmResults
         Me.TxtCanNote = New System.Windows.Forms.Label
         Me.Button11 = New System.Windows.Forms.Button
         Me.Button8 = New System.Windows.Forms.Button
-        Me.BtnEMail = New System.Windows.Forms.Button
+        Me.BtnLinkWhatsapp = New System.Windows.Forms.Button
         Me.ChkRepeated = New System.Windows.Forms.CheckBox
         Me.Panel3 = New System.Windows.Forms.Panel
         Me.Label26 = New System.Windows.Forms.Label
@@ -450,16 +450,16 @@ Partial Class FrmResults
         Me.CmbDName.TabIndex = 88
         Me.CmbDName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'BtnNBew
+        'BtnNew
         '
-        Me.BtnNBew.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BtnNBew.Location = New System.Drawing.Point(194, 241)
-        Me.BtnNBew.Name = "BtnNBew"
-        Me.BtnNBew.Size = New System.Drawing.Size(63, 27)
-        Me.BtnNBew.TabIndex = 93
-        Me.BtnNBew.Text = "New"
-        Me.BtnNBew.UseVisualStyleBackColor = True
-        Me.BtnNBew.Visible = False
+        Me.BtnNew.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnNew.Location = New System.Drawing.Point(194, 241)
+        Me.BtnNew.Name = "BtnNew"
+        Me.BtnNew.Size = New System.Drawing.Size(63, 27)
+        Me.BtnNew.TabIndex = 93
+        Me.BtnNew.Text = "New"
+        Me.BtnNew.UseVisualStyleBackColor = True
+        Me.BtnNew.Visible = False
         '
         'ColumnHeader1
         '
@@ -964,7 +964,7 @@ Partial Class FrmResults
         Me.Panel2.Controls.Add(Me.Label7)
         Me.Panel2.Controls.Add(Me.Label14)
         Me.Panel2.Controls.Add(Me.LabPRefNo)
-        Me.Panel2.Controls.Add(Me.BtnNBew)
+        Me.Panel2.Controls.Add(Me.BtnNew)
         Me.Panel2.Controls.Add(Me.TxtEMail)
         Me.Panel2.Controls.Add(Me.TxtAddr)
         Me.Panel2.Controls.Add(Me.TxtPAid)
@@ -1247,20 +1247,20 @@ Partial Class FrmResults
         Me.Button8.Text = "More Options"
         Me.Button8.UseVisualStyleBackColor = False
         '
-        'BtnEMail
+        'BtnLinkWhatsapp
         '
-        Me.BtnEMail.BackColor = System.Drawing.Color.SteelBlue
-        Me.BtnEMail.Enabled = False
-        Me.BtnEMail.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.BtnEMail.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BtnEMail.ForeColor = System.Drawing.Color.White
-        Me.BtnEMail.Location = New System.Drawing.Point(30, 305)
-        Me.BtnEMail.Name = "BtnEMail"
-        Me.BtnEMail.Size = New System.Drawing.Size(208, 38)
-        Me.BtnEMail.TabIndex = 132
-        Me.BtnEMail.Text = "Send link of Report on WhatsApp"
-        Me.BtnEMail.UseVisualStyleBackColor = False
-        Me.BtnEMail.Visible = False
+        Me.BtnLinkWhatsapp.BackColor = System.Drawing.Color.SteelBlue
+        Me.BtnLinkWhatsapp.Enabled = False
+        Me.BtnLinkWhatsapp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnLinkWhatsapp.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnLinkWhatsapp.ForeColor = System.Drawing.Color.White
+        Me.BtnLinkWhatsapp.Location = New System.Drawing.Point(30, 305)
+        Me.BtnLinkWhatsapp.Name = "BtnLinkWhatsapp"
+        Me.BtnLinkWhatsapp.Size = New System.Drawing.Size(208, 38)
+        Me.BtnLinkWhatsapp.TabIndex = 132
+        Me.BtnLinkWhatsapp.Text = "Send link of Report on WhatsApp"
+        Me.BtnLinkWhatsapp.UseVisualStyleBackColor = False
+        Me.BtnLinkWhatsapp.Visible = False
         '
         'ChkRepeated
         '
@@ -1449,7 +1449,7 @@ Partial Class FrmResults
         Me.P1.Controls.Add(Me.Button11)
         Me.P1.Controls.Add(Me.Button4)
         Me.P1.Controls.Add(Me.Button8)
-        Me.P1.Controls.Add(Me.BtnEMail)
+        Me.P1.Controls.Add(Me.BtnLinkWhatsapp)
         Me.P1.Location = New System.Drawing.Point(810, 584)
         Me.P1.Name = "P1"
         Me.P1.Size = New System.Drawing.Size(152, 130)

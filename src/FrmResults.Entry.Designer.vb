@@ -27,7 +27,7 @@ Partial Class FrmResults
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents BtnNBew As System.Windows.Forms.Button
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
     Friend WithEvents CmbDName As System.Windows.Forms.Label
     Friend WithEvents TxtAge As System.Windows.Forms.Label
     Friend WithEvents CmbSex As System.Windows.Forms.Label

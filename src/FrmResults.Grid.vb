@@ -149,7 +149,7 @@ Partial Public Class FrmResults
 
     End Function
 
-    Private Sub BtnLinkWhatsapp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEMail.Click
+    Private Sub BtnLinkWhatsapp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLinkWhatsapp.Click
 
         ' Val reads an empty label as 0, so a blank total never blocks sending.
         If Val(LabTotal.Text) > Val(TxtPAid.Text) Then
@@ -204,7 +204,7 @@ Partial Public Class FrmResults
         Me.TxtUnit.Focus()
     End Sub
 
-    Private Sub DataGridView1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dgv.CurrentCellChanged
+    Private Sub Dgv_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dgv.CurrentCellChanged
         ' The editors are cleared before the null check so no values from the previous row remain.
         Me.LabTest.Text = ""
         Me.CmbResult.Text = ""
@@ -303,7 +303,7 @@ Partial Public Class FrmResults
         End If
         Return True
     End Function
-    Private Sub DataGridView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Dgv.KeyDown
+    Private Sub Dgv_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Dgv.KeyDown
 
         ' Any key pressed on the grid itself, not inside a cell editor, moves focus to BtnSave.
         Me.BtnSave.Focus()

@@ -6,7 +6,7 @@ Partial Public Class FrmResults
     Private Sub Dgv_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgv.CellValueChanged
     End Sub
 
-    Private Sub Button18_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Panel1.Top = Panel2.Top
         Panel1.Left = Panel2.Left
         Panel1.Visible = True

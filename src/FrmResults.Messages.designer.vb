@@ -7,7 +7,7 @@ Partial Class FrmResults
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents ChkRepeated As System.Windows.Forms.CheckBox
     Friend WithEvents ChkMiddle As System.Windows.Forms.CheckBox
-    Friend WithEvents BtnEMail As System.Windows.Forms.Button
+    Friend WithEvents BtnLinkWhatsapp As System.Windows.Forms.Button
     Friend WithEvents TxtEMail As System.Windows.Forms.Label
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents LabMsg As System.Windows.Forms.Label

@@ -414,7 +414,7 @@ NextBill:
         If dr IsNot Nothing Then
 
             ldet = "refno=" + OnlineReports.generateUserId(dr!refno) + "&pname=" & OnlineReports.formValue(dr!pname) & "&ppwd=" & OnlineReports.formValue(dr!ppass) & "&dcode=" & OnlineReports.formValue(dr!dname) & "&lcode=" & OnlineReports.formValue(lcode) & "&pmob=" & OnlineReports.formValue(dr!paddr)
-            tmp = OnlineReports.upladPatient(ldet)
+            tmp = OnlineReports.uploadPatient(ldet)
             If tmp Is Nothing Then
                 MsgBox("Empty response from server")
                 Exit Sub
@@ -561,7 +561,7 @@ NextBill:
         Panel2.Visible = Not Panel2.Visible
     End Sub
 
-    Private Sub Button18_Click(sender As Object, e As EventArgs) Handles BtnRepStatus.Click
+    Private Sub BtnRepStatus_Click(sender As Object, e As EventArgs) Handles BtnRepStatus.Click
         Panel5.Visible = Not Panel5.Visible
     End Sub
 

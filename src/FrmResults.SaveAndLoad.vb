@@ -155,7 +155,7 @@ Partial Public Class FrmResults
         End If
     End Sub
 
-    Private Sub BtnNBew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNBew.Click
+    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         newClick()
         TxtRefNo.Text = ""
         TxtRefNo.Focus()
@@ -219,7 +219,7 @@ Partial Public Class FrmResults
 #Region "ROW EDITORS"
     ''' <summary>
     ''' Marks the unit of the current row as repeated, or takes the mark off. The mark is what
-    ''' DataGridView1_CurrentCellChanged looks for ("Repe") to tick the box.
+    ''' Dgv_CurrentCellChanged looks for ("Repe") to tick the box.
     ''' </summary>
     Private Sub ChkRepeated_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkRepeated.CheckedChanged
         If Dgv.CurrentRow Is Nothing Then Exit Sub

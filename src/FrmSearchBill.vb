@@ -3,7 +3,7 @@ Imports ODBCCLayer
 Public Class FrmSearchBill
     Public sql, data1, data2 As String
 
-    Private Sub FrmSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmSearchBill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dtp2.Value = Date.Today
         ' The default range is ten days back, for example the 10th to the 20th.
         Dtp1.Value = DateAdd(DateInterval.Day, -10, Dtp2.Value)
@@ -25,7 +25,7 @@ Public Class FrmSearchBill
         If dt IsNot Nothing Then LabMsg.Text = dt.Rows.Count & " Rows Found"
     End Sub
 
-    Private Sub Tb1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tb2.KeyDown
+    Private Sub Tb2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tb2.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves into the grid only when there are rows to select.
             Dim dt As DataTable = CType(Dgv1.DataSource(), DataTable)

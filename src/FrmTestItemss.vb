@@ -262,7 +262,7 @@ Public Class FrmTestItemss
         End If
     End Sub
 
-    Private Sub FtmTests_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTestItemss_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
     Private Sub CmbTType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTType.SelectedIndexChanged

@@ -24,7 +24,7 @@ Public Class xFrmAdvOptions
             Dim dr As DataRow = CLayer.getDataRow("select * from patients where refno='" & Replace(refno, "'", "''") & "'")
             If dr IsNot Nothing Then
                 Dim params As String = "refno=" & FormValue(OnlineReports.generateUserId(dr("refno"))) & "&pname=" & FormValue(dr("pname")) & "&ppwd=" & FormValue(dr("ppass")) & "&dcode=" & FormValue(dr("dname")) & "&lcode=" & FormValue(lcode)
-                Dim msg As String = OnlineReports.upladPatient(params)
+                Dim msg As String = OnlineReports.uploadPatient(params)
                 MsgBox(msg)
             End If
         End If

@@ -51,7 +51,7 @@ Namespace Global.LabResMod
         ''' "INS#..." for a new patient, "UPD#..." for one it had, "ERR#&lt;why&gt;" when it refused;
         ''' "ERR#&lt;why&gt;" too when the portal could not be reached.
         ''' </summary>
-        Public Shared Function upladPatient(ByVal formData As String) As String
+        Public Shared Function uploadPatient(ByVal formData As String) As String
             Try
                 Return postForm("portalUrl", "/patients", formData).Trim()
             Catch ex As Exception When TypeOf ex Is WebException OrElse TypeOf ex Is UriFormatException
