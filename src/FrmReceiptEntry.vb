@@ -45,7 +45,6 @@ Public Class FrmReceiptEntry
 
     End Sub
     Public Sub newClick()
-        LabTotal.Text = "0.00"
         TxtPName.Text = ""
         CmbDName.Text = ""
         LabTotal.Text = ""

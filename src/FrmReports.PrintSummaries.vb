@@ -180,11 +180,9 @@ Partial Public Class FrmReports
             cname = "THE COMPANY NAME "
         End If
 
-        Dim cn As String
-        cn = cname
 
         ' Only field 0, the company name, is used here.
-        strArr = cn.Split("$")
+        strArr = cname.Split("$")
 
         font = New Font("Times New Roman", 13, FontStyle.Regular)
         g.DrawString(strArr(0), font, Brushes.Black, leftX, topX)

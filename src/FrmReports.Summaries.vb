@@ -60,8 +60,6 @@ Partial Public Class FrmReports
     End Sub
     Public Sub load_MonthlySummary()
         Dim tds As DataSet
-        Dim mstr As String
-        mstr = ""
         List1.Visible = False
         Lab1.Visible = False
         ' Months are grouped by their 'MMM-yyyy' text but ordered through CDATE, so they sort by
@@ -71,7 +69,7 @@ Partial Public Class FrmReports
         DataGrid1.CaptionText = "Tests Between " & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & " and " & Format(Dtp2.Value.Date, "dd-MMM-yyyy") & ", " & List1.Text
         tds.Tables(0).TableName = "monthly"
         DataGrid1.SetDataBinding(tds, "monthly")
-        LabFoot.Text = mstr
+        LabFoot.Text = ""
     End Sub
     ''' <summary>
     ''' Lists the bills in the range, filtered by the payment type chosen in CmbFilter, and totals

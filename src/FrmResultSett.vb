@@ -12,7 +12,7 @@ Public Class FrmResultSett
             Dim txt As String = CStr(dr.Item("item_text"))
             ' Expects item_text to hold three parts joined by '#', as written on save; a '#' typed
             ' inside a line becomes an extra separator when reloaded.
-            Dim arr As String() = txt.Split(New Char() {CChar("#")})
+            Dim arr As String() = txt.Split("#"c)
             TxtMF1.Text = arr(0)
             TxtMF2.Text = arr(1)
             TxtMF3.Text = arr(2)
@@ -31,7 +31,7 @@ Public Class FrmResultSett
         dr = getDataRow("select * from result_settings where item_name='right_footer'")
         If Not (dr Is Nothing) Then
             Dim txt As String = CStr(dr.Item("item_text"))
-            Dim arr As String() = txt.Split(New Char() {CChar("#")})
+            Dim arr As String() = txt.Split("#"c)
             TxtRF1.Text = arr(0)
             TxtRF2.Text = arr(1)
             TxtRF3.Text = arr(2)
@@ -47,9 +47,7 @@ Public Class FrmResultSett
 
         dr = getDataRow("select * from result_settings where item_name='bottom_footer'")
         If Not (dr Is Nothing) Then
-            Dim txt As String = CStr(dr.Item("item_text"))
-            Dim arr As String() = txt.Split(New Char() {CChar("#")})
-            TxtBF.Text = txt
+            TxtBF.Text = CStr(dr.Item("item_text"))
             TxtBFLeft.Text = CStr(dr.Item("item_x"))
             TxtBFTop.Text = CStr(dr.Item("item_y"))
         Else

@@ -170,8 +170,7 @@ Partial Public Class FrmResults
         ' iname is placed inside IN(...) exactly as passed, so the caller must supply an already
         ' quoted, comma-separated list such as 'CBC','ESR'. Only the reference number has its
         ' quotes doubled here. Results stored as "-" are skipped, even with leading spaces.
-        Dim str = "select * from QTestResult where refno='" & TxtRefNo.Text.Replace("'", "''") & "' and ltrim(tresult)<>'-' and iname in(" & iname & ") order by bslno,iname,slno"
-        dt = CLayer.getDataTable(str)
+        dt = CLayer.getDataTable("select * from QTestResult where refno='" & TxtRefNo.Text.Replace("'", "''") & "' and ltrim(tresult)<>'-' and iname in(" & iname & ") order by bslno,iname,slno")
         If dt.Rows.Count = 0 Then
             MsgBox("Nothing to print ....", MsgBoxStyle.Exclamation)
             Exit Sub

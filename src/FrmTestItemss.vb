@@ -136,7 +136,7 @@ Public Class FrmTestItemss
                 If drw("rrange") <> "-" Then
                     ChkAllowedRange.Checked = True
                     Try
-                        Dim ls() As String = drw("rrange").ToString.Split(CChar("#"))
+                        Dim ls() As String = drw("rrange").ToString.Split("#"c)
                         TxtAllowedFrom.Text = ls(0)
                         TxtAllowedTo.Text = ls(1)
                     Catch ex As Exception
@@ -146,7 +146,7 @@ Public Class FrmTestItemss
                 If drw("hrange") <> "-" Then
                     ChkHighlight.Checked = True
                     Try
-                        Dim ls() As String = drw("hrange").ToString.Split(CChar("#"))
+                        Dim ls() As String = drw("hrange").ToString.Split("#"c)
                         TxtHighFrom.Text = ls(0)
                         TxtHighTo.Text = ls(1)
                     Catch ex As Exception

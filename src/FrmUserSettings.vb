@@ -78,8 +78,7 @@ Public Class FrmUserSettings
             End If
 
             If (MsgBox("Do you want to save ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Save") = MsgBoxResult.Yes) Then
-                Dim s = "update user_mas set upass='" & TxtNew.Text.Replace("'", "''") & "' where uname='" & TxtUName.Text.Replace("'", "''") & "'"
-                executeUpdate(s)
+                executeUpdate("update user_mas set upass='" & TxtNew.Text.Replace("'", "''") & "' where uname='" & TxtUName.Text.Replace("'", "''") & "'")
             End If
         End If
 

@@ -71,7 +71,7 @@ Public Class FrmLabView
         Dim strcheck As String
         ' Index 0 is "View All", inserted ahead of the lab codes. It lists only rows sent out,
         ' i.e. col_lab other than 'Nil'.
-        If Cmb1.SelectedIndex = "0" Then
+        If Cmb1.SelectedIndex = 0 Then
             clabcheck = "col_lab<>'Nil'"
         Else
             ' Quotes are doubled so a lab code containing an apostrophe stays inside the SQL

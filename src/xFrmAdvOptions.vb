@@ -7,8 +7,7 @@ Public Class xFrmAdvOptions
     Sub load_BillSummary()
         ' The end date is moved one day forward so visits during the whole last day fall inside
         ' the range; picking 5 Mar gives an exclusive upper bound of 6 Mar 00:00.
-        Dim dt As DataTable = ODBCCLayer.CLayer.getDataTable("select refno,rdate,pname,dname,paddr,tamt-damt-pamt as bamt from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,prefno")
-        Dgv1.DataSource = dt
+        Dgv1.DataSource = ODBCCLayer.CLayer.getDataTable("select refno,rdate,pname,dname,paddr,tamt-damt-pamt as bamt from patients where rdate >= #" & Format(Dtp1.Value.Date, "dd-MMM-yyyy") & "# and rdate < #" & Format(Dtp2.Value.Date.AddDays(1), "dd-MMM-yyyy") & "# order by rdate,prefno")
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -24,8 +23,7 @@ Public Class xFrmAdvOptions
             Dim dr As DataRow = CLayer.getDataRow("select * from patients where refno='" & Replace(refno, "'", "''") & "'")
             If dr IsNot Nothing Then
                 Dim params As String = "refno=" & FormValue(OnlineReports.generateUserId(dr("refno"))) & "&pname=" & FormValue(dr("pname")) & "&ppwd=" & FormValue(dr("ppass")) & "&dcode=" & FormValue(dr("dname")) & "&lcode=" & FormValue(lcode)
-                Dim msg As String = OnlineReports.uploadPatient(params)
-                MsgBox(msg)
+                MsgBox(OnlineReports.uploadPatient(params))
             End If
         End If
     End Sub

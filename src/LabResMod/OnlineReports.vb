@@ -95,7 +95,7 @@ Namespace Global.LabResMod
             request.Method = "POST"
             request.ContentType = "application/x-www-form-urlencoded"
             request.Timeout = 30000
-            Dim body() As Byte = Encoding.UTF8.GetBytes(Convert.ToString(formData))
+            Dim body() As Byte = Encoding.UTF8.GetBytes(formData)
             request.ContentLength = body.Length
             Using stream As Stream = request.GetRequestStream()
                 stream.Write(body, 0, body.Length)
