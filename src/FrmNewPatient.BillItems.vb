@@ -381,7 +381,7 @@ Partial Public Class FrmNewPatient
 
     Private Sub TxtPaid_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPaid.KeyPress
         ' Enter (13) moves to the bank amount when it is enabled, otherwise to Save.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             If TxtPaidBank.Enabled Then
                 TxtPaidBank.Focus()
             Else

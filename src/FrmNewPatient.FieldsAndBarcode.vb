@@ -9,7 +9,7 @@ Partial Public Class FrmNewPatient
 
 
     Private Sub CmbDName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             BtnSearchG.Focus()
         End If
     End Sub
@@ -26,7 +26,7 @@ Partial Public Class FrmNewPatient
     End Sub
 
     Private Sub TxtAddr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMobile.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             CmbSuffix.Focus()
 
         End If
@@ -48,7 +48,7 @@ Partial Public Class FrmNewPatient
     End Sub
 
     Private Sub CmbSuffix_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbSuffix.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtPName.Focus()
         End If
     End Sub
@@ -127,7 +127,7 @@ Partial Public Class FrmNewPatient
     End Sub
 
     Private Sub LstDName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles LstDName.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtDName.Text = LstDName.Text
             gettooltip()
             LstDName.Visible = False
@@ -136,7 +136,7 @@ Partial Public Class FrmNewPatient
             If BtnSearchG.Enabled Then
                 selectTest()
             End If
-        ElseIf Asc(e.KeyChar) = 27 Then
+        ElseIf Asc(e.KeyChar) = Keys.Escape Then
             TxtDName.Text = ""
             TxtDName.Focus()
         End If
@@ -183,7 +183,7 @@ Partial Public Class FrmNewPatient
 
     Private Sub TxtEmail_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtEmail.KeyPress
         ' Focus ends on TxtDName so that its GotFocus hint appears when the box is empty.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             BtnSearchG.Focus()
             TxtDName.Focus()
         End If
@@ -382,7 +382,7 @@ Partial Public Class FrmNewPatient
     End Sub
 
     Private Sub TxtDAmt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtDAmt.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             CmbPMode.Focus()
 
         End If
@@ -390,7 +390,7 @@ Partial Public Class FrmNewPatient
 
     Private Sub TxtTender_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtTender.KeyPress
         ' Enter in the tender box saves the bill at once.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             BtnSave_Click(sender, e)
         End If
     End Sub
@@ -450,7 +450,7 @@ Partial Public Class FrmNewPatient
     End Sub
 
     Private Sub CmbPMode_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbPMode.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtPaid.Focus()
         End If
     End Sub
@@ -581,7 +581,7 @@ Partial Public Class FrmNewPatient
     End Sub
 
     Private Sub TxtPaidBank_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPaidBank.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtTender.Focus()
         End If
 

@@ -528,19 +528,19 @@ Partial Public Class FrmNewPatient
 
     Private Sub TxtPName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtPName.KeyPress
         ' Enter moves focus through the patient fields in this order: name, sex, age, email.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             CmbSex.Focus()
         End If
     End Sub
 
     Private Sub CmbSex_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbSex.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtAge.Focus()
         End If
     End Sub
 
     Private Sub TxtAge_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtAge.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtEmail.Focus()
         End If
     End Sub

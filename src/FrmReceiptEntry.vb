@@ -73,7 +73,7 @@ Public Class FrmReceiptEntry
 
     Private Sub TxtAmt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             If Not IsNumeric(TxtAmt.Text) And TxtAmt.Text <> "" Then
                 MsgBox("Invalid Entry", MsgBoxStyle.Exclamation, "Error")
                 TxtAmt.Focus()

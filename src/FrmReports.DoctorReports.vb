@@ -148,7 +148,7 @@ Partial Public Class FrmReports
             LabFoot.Text = "Total :"
             ' The breakdown starts on a second footer line. Null sums from an empty range are
             ' shown as 0.
-            LabFoot.Text &= Chr(13) & Chr(10) & "Lab Amount :" & Format(IIf(dt1.Rows(0)("l") Is DBNull.Value, 0, dt1.Rows(0)("l")), "#0.00")
+            LabFoot.Text &= vbCrLf & "Lab Amount :" & Format(IIf(dt1.Rows(0)("l") Is DBNull.Value, 0, dt1.Rows(0)("l")), "#0.00")
 
             LabFoot.Text &= " ,  Radiology  :" & Format(IIf(dt1.Rows(0)("x") Is DBNull.Value, 0, dt1.Rows(0)("x")), "#0.00")
             LabFoot.Text &= " ,  Cardiology :" & Format(IIf(dt1.Rows(0)("e") Is DBNull.Value, 0, dt1.Rows(0)("e")), "#0.00")

@@ -78,7 +78,7 @@ Partial Public Class FrmReports
         lblfont = New System.Drawing.Font("Courier New", 12, FontStyle.Regular)
         ' The row is read before the count is checked. So the table must hold at least one row and
         ' i must be below Rows.Count on entry, or Rows(i) throws.
-        While 1
+        While True
             dr = dt.Rows(i)
             ' The serial number comes from the shared row index, so numbering continues across
             ' pages.
@@ -172,7 +172,7 @@ Partial Public Class FrmReports
         ' This is assigned without a cast, so only a DataTable source works here.
         dt = DataGrid1.DataSource
         lblfont = New System.Drawing.Font("Courier New", 10, FontStyle.Regular)
-        While 1
+        While True
             dr = dt.Rows(i)
 
             g.DrawString(i + 1, lblfont, pn.Brush, gx, gy + 2)
@@ -275,7 +275,7 @@ Partial Public Class FrmReports
         ' This expects a DataTable bound directly, unlike PrintDrLabXrayECG, which reads the first
         ' table of a DataSet.
         dt = CType(DataGrid1.DataSource, DataTable)
-        While 1
+        While True
             dr = dt.Rows(i)
             lblfont = New System.Drawing.Font("Arial", 10, FontStyle.Regular)
             ' bdate is printed with its default string conversion, not the dd-MM-yy format used in
@@ -385,7 +385,7 @@ Partial Public Class FrmReports
         Dim str As String
 
         dt = CType(DataGrid1.DataSource, DataSet).Tables(0)
-        While 1
+        While True
             dr = dt.Rows(i)
             lblfont = New System.Drawing.Font("Arial", 11, FontStyle.Regular)
             g.DrawString(dr("bdate"), lblfont, pn.Brush, gx, gy + 2)

@@ -450,9 +450,9 @@ Partial Public Class FrmReports
     End Sub
 
     Private Sub DgvBillDetails_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DgvBillDetails.CellFormatting
-        ' Row styling is done once per row, when column 11 is formatted, rather than for every
-        ' cell.
-        If e.ColumnIndex <> 11 Then
+        ' Row styling is done once per row, when the BAmt1 column is formatted, rather than for
+        ' every cell.
+        If e.ColumnIndex <> BAmt1.Index Then
             Return
         End If
 

@@ -341,7 +341,7 @@ Partial Public Class FrmReports
         Dim dt As DataTable = CType(DataGrid1.DataSource, DataSet).Tables(0)
         Dim str As String
         lblfont = New System.Drawing.Font("Courier New", 12, FontStyle.Regular)
-        While 1
+        While True
             dr = dt.Rows(i)
             g.DrawString(i + 1, lblfont, pn.Brush, gx, gy + 2)
             g.DrawString(dr("iname"), lblfont, pn.Brush, gx + 50, gy + 2)

@@ -311,9 +311,8 @@ Partial Public Class FrmResults
 
     Private Overloads Sub Dgv_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles Dgv.EditingControlShowing
 
-        ' Only the editor of column index 8 gets the key handler; reordering columns changes which
-        ' column that is.
-        If Dgv.CurrentCell.ColumnIndex <> 8 Then Exit Sub
+        ' Only the editor of the tnote column gets the key handler.
+        If Dgv.CurrentCell.ColumnIndex <> tnote.Index Then Exit Sub
         If TypeOf (e.Control) Is TextBox Then
             Me.Label26.Text = "F1-> List Results, F2-> Edit Normal Values, ENTER(Down Arrow)-> Next Row"
             With DirectCast(e.Control, TextBox)

@@ -544,9 +544,9 @@ NextBill:
     End Function
 
     Private Sub ListBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ListBox1.KeyPress
-        ' Enter (13) copies the selected hint into the current grid cell and returns focus to the
+        ' Enter copies the selected hint into the current grid cell and returns focus to the
         ' grid.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Dgv.CurrentCell.Value = ListBox1.Text
             PanResHint.Visible = False
             Dgv.Focus()

@@ -68,9 +68,9 @@ Public Class FrmSearchBill
     End Sub
 
     Private Sub Tb2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tb2.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             OKClick()
-        ElseIf Asc(e.KeyChar) = 27 Then
+        ElseIf Asc(e.KeyChar) = Keys.Escape Then
             CancelClick()
         End If
     End Sub

@@ -85,7 +85,7 @@ Namespace LabServer
                     If request.HttpMethod = "GET" AndAlso path.StartsWith("/reports/") Then
                         SendReport(context, path.Substring("/reports/".Length))
                     Else
-                        Answer(context, "not found", 404)
+                        Answer(context, "not found", HttpStatusCode.NotFound)
                     End If
             End Select
         End Sub
@@ -115,7 +115,7 @@ Namespace LabServer
         Private Sub SendReport(ByVal context As HttpListenerContext, ByVal name As String)
             Dim file As String = System.IO.Path.Combine(reportsFolder, System.IO.Path.GetFileName(Uri.UnescapeDataString(name)))
             If Not System.IO.File.Exists(file) Then
-                Answer(context, "not found", 404)
+                Answer(context, "not found", HttpStatusCode.NotFound)
                 Return
             End If
             Dim data() As Byte = System.IO.File.ReadAllBytes(file)
@@ -125,7 +125,7 @@ Namespace LabServer
             context.Response.Close()
         End Sub
 
-        Private Sub Answer(ByVal context As HttpListenerContext, ByVal text As String, Optional ByVal status As Integer = 200)
+        Private Sub Answer(ByVal context As HttpListenerContext, ByVal text As String, Optional ByVal status As HttpStatusCode = HttpStatusCode.OK)
             Dim data() As Byte = Encoding.UTF8.GetBytes(text)
             context.Response.StatusCode = status
             context.Response.ContentType = "text/plain; charset=utf-8"
