@@ -1,7 +1,7 @@
 Imports ODBCCLayer.CLayer
 
 Public Class FrmAccHeads
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         Me.Dispose()
     End Sub
 

@@ -39,7 +39,7 @@ Public Class FrmLabs
             TxtConName.Text = dr.Item("lab_cname")
             TxtContTele.Text = dr.Item("lab_mob")
             ' Set this after TxtLabName.Text, because changing that box fires
-            ' TxtLabame_TextChanged, which switches the button back to "Add".
+            ' TxtLabName_TextChanged, which switches the button back to "Add".
             BtnSave.Text = "Edit"
             BtnDel.Enabled = True
             dr = Nothing
@@ -65,7 +65,7 @@ Public Class FrmLabs
     ''' Any change to the lab code means a different record, so the form drops back to Add mode and
     ''' Delete is turned off.
     ''' </summary>
-    Private Sub TxtLabame_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtLabName.TextChanged
+    Private Sub TxtLabName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtLabName.TextChanged
         BtnSave.Text = "Add"
         BtnDel.Enabled = False
     End Sub

@@ -53,11 +53,11 @@ Partial Class FrmMain
     Friend WithEvents Button20 As System.Windows.Forms.Button
     Friend WithEvents NameTitlesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuAnaDoctorWise As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LabResPending12 As System.Windows.Forms.Label
+    Friend WithEvents LabResPendingCaption As System.Windows.Forms.Label
     Friend WithEvents LabResPending As System.Windows.Forms.Label
     Friend WithEvents LabTotTest As System.Windows.Forms.Label
-    Friend WithEvents LabTotTestssssd As System.Windows.Forms.Label
+    Friend WithEvents LabTotTestCaption As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents LabGrossDue As System.Windows.Forms.Label
-    Friend WithEvents LabNetDuexx As System.Windows.Forms.Label
+    Friend WithEvents LabGrossDueCaption As System.Windows.Forms.Label
 End Class

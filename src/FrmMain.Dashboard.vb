@@ -126,7 +126,7 @@ Partial Public Class FrmMain
         frmres.ShowDialog()
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim f As New FrmResults
         ' With no patient or no test selected, the form still opens, but empty and with flag left
         ' unset. The jump skips only the fill.
@@ -143,7 +143,7 @@ x:
 
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         ' This check runs before anything else, even with no row selected. If CLayer.check reports
         ' true for any bill_set row whose ncurr is past nupto, End stops the whole application at
         ' once, without the normal form-closing events.
@@ -346,7 +346,7 @@ x:
         FrmBill.Show()
     End Sub
 
-    Private Sub LabCashRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabTotRColl.Click
+    Private Sub LabTotRColl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabTotRColl.Click
 
     End Sub
 
@@ -540,7 +540,7 @@ x:
 
     End Sub
 
-    Private Sub Label44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabNetDuexx.Click
+    Private Sub LabGrossDueCaption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabGrossDueCaption.Click
 
     End Sub
 

@@ -505,7 +505,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub XXDoctorReferenceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoctorReferenceToolStripMenuItem.Click
+    Private Sub DoctorReferenceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoctorReferenceToolStripMenuItem.Click
         Dim ff As New FrmReports
         ff.MyType = FrmReports.FrmRecPayViewType.DrReport
         ff.setup_Form()

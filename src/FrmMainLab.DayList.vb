@@ -90,13 +90,13 @@ Partial Public Class FrmMainLab
             End
         End If
     End Sub
-    Private Sub FrmMain_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmMainLab_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         ' Refreshed on every activation, so a user switch through FrmLogin shows here once the
         ' main window regains focus.
         Label8.Text = CLayer.UserName & "(" & CLayer.UserMode & ")"
     End Sub
 
-    Private Sub FrmMain_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmMainLab_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
     ''' <summary>
@@ -187,7 +187,7 @@ Partial Public Class FrmMainLab
         FrmU.Show()
     End Sub
 
-    Private Sub FrmMain_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMainLab_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Account heads are set up before setup runs the first patient and cash load.
         AccData.initHeads()
         setup()
@@ -508,7 +508,7 @@ Partial Public Class FrmMainLab
     ''' only when the value changes. That handler toggles Panel2 whenever no child is active, so the
     ''' final visibility depends on the previous check state.
     ''' </summary>
-    Private Sub FrmMain_MdiChildActivate(sender As System.Object, e As System.EventArgs) Handles Me.MdiChildActivate
+    Private Sub FrmMainLab_MdiChildActivate(sender As System.Object, e As System.EventArgs) Handles Me.MdiChildActivate
         Panel2.Visible = False
 
         CheckBox1.Checked = False
@@ -576,7 +576,7 @@ Partial Public Class FrmMainLab
     ''' <summary>
     ''' Without a selected patient and test, the results form opens empty as an MDI child.
     ''' </summary>
-    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button15.Click
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         Dim FrmR As New FrmResults()
         ' flag is set before fillGridR, in the same order as the print button.
         If (GVRef.CurrentRow IsNot Nothing) AndAlso (DgvBill.CurrentRow IsNot Nothing) Then

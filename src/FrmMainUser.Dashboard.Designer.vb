@@ -10,11 +10,11 @@ Partial Class FrmMainUser
     Friend WithEvents LabTotBill As System.Windows.Forms.Label
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents LabGrossDue As System.Windows.Forms.Label
-    Friend WithEvents LabNetDuexx As System.Windows.Forms.Label
-    Friend WithEvents LabResPending12 As System.Windows.Forms.Label
+    Friend WithEvents LabGrossDueCaption As System.Windows.Forms.Label
+    Friend WithEvents LabResPendingCaption As System.Windows.Forms.Label
     Friend WithEvents LabResPending As System.Windows.Forms.Label
     Friend WithEvents LabTotTest As System.Windows.Forms.Label
-    Friend WithEvents LabTotTestssssd As System.Windows.Forms.Label
+    Friend WithEvents LabTotTestCaption As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents LabRecBank As System.Windows.Forms.Label

@@ -198,7 +198,7 @@ Partial Public Class FrmMainUser
     ''' both cases the home panel is hidden and the box is cleared, so the user has to show it
     ''' again.
     ''' </summary>
-    Private Sub FrmMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+    Private Sub FrmMainUser_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         Panel2.Visible = False
         ' Clearing the box raises CheckedChanged. That handler only acts when no child is active,
         ' so here it changes nothing while a child is open.

@@ -181,13 +181,13 @@ Partial Public Class FrmMainUser
         End If
     End Sub
 
-    Private Sub FrmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmMainUser_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' This runs every time the form regains focus, so the user label updates after a
         ' switch-user dialog closes.
         Me.Label8.Text = UserName & "(" & UserMode & ")"
     End Sub
 
-    Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmMainUser_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
 
@@ -288,7 +288,7 @@ Partial Public Class FrmMainUser
     ''' <summary>
     ''' initHeads runs before setup, and setup ends by loading the day's summary.
     ''' </summary>
-    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMainUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         initHeads()
         setup()
     End Sub

@@ -123,11 +123,11 @@ Partial Class FrmMainUser
         Me.LabTotBill = New System.Windows.Forms.Label()
         Me.Label46 = New System.Windows.Forms.Label()
         Me.LabGrossDue = New System.Windows.Forms.Label()
-        Me.LabNetDuexx = New System.Windows.Forms.Label()
-        Me.LabResPending12 = New System.Windows.Forms.Label()
+        Me.LabGrossDueCaption = New System.Windows.Forms.Label()
+        Me.LabResPendingCaption = New System.Windows.Forms.Label()
         Me.LabResPending = New System.Windows.Forms.Label()
         Me.LabTotTest = New System.Windows.Forms.Label()
-        Me.LabTotTestssssd = New System.Windows.Forms.Label()
+        Me.LabTotTestCaption = New System.Windows.Forms.Label()
         Me.Label39 = New System.Windows.Forms.Label()
         Me.Label38 = New System.Windows.Forms.Label()
         Me.LabRecBank = New System.Windows.Forms.Label()
@@ -1154,11 +1154,11 @@ Partial Class FrmMainUser
         Me.Panel5.Controls.Add(Me.LabTotBill)
         Me.Panel5.Controls.Add(Me.Label46)
         Me.Panel5.Controls.Add(Me.LabGrossDue)
-        Me.Panel5.Controls.Add(Me.LabNetDuexx)
-        Me.Panel5.Controls.Add(Me.LabResPending12)
+        Me.Panel5.Controls.Add(Me.LabGrossDueCaption)
+        Me.Panel5.Controls.Add(Me.LabResPendingCaption)
         Me.Panel5.Controls.Add(Me.LabResPending)
         Me.Panel5.Controls.Add(Me.LabTotTest)
-        Me.Panel5.Controls.Add(Me.LabTotTestssssd)
+        Me.Panel5.Controls.Add(Me.LabTotTestCaption)
         Me.Panel5.Controls.Add(Me.Label39)
         Me.Panel5.Controls.Add(Me.Label38)
         Me.Panel5.Controls.Add(Me.LabRecBank)
@@ -1245,29 +1245,29 @@ Partial Class FrmMainUser
         Me.LabGrossDue.Text = "425.00"
         Me.LabGrossDue.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'LabNetDuexx
+        'LabGrossDueCaption
         '
-        Me.LabNetDuexx.AutoSize = True
-        Me.LabNetDuexx.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.LabNetDuexx.Font = New System.Drawing.Font("Arial", 10.0!)
-        Me.LabNetDuexx.ForeColor = System.Drawing.Color.Black
-        Me.LabNetDuexx.Location = New System.Drawing.Point(404, 22)
-        Me.LabNetDuexx.Name = "LabNetDuexx"
-        Me.LabNetDuexx.Size = New System.Drawing.Size(76, 16)
-        Me.LabNetDuexx.TabIndex = 188
-        Me.LabNetDuexx.Text = "Gross Due"
+        Me.LabGrossDueCaption.AutoSize = True
+        Me.LabGrossDueCaption.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.LabGrossDueCaption.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.LabGrossDueCaption.ForeColor = System.Drawing.Color.Black
+        Me.LabGrossDueCaption.Location = New System.Drawing.Point(404, 22)
+        Me.LabGrossDueCaption.Name = "LabGrossDueCaption"
+        Me.LabGrossDueCaption.Size = New System.Drawing.Size(76, 16)
+        Me.LabGrossDueCaption.TabIndex = 188
+        Me.LabGrossDueCaption.Text = "Gross Due"
         '
-        'LabResPending12
+        'LabResPendingCaption
         '
-        Me.LabResPending12.AutoSize = True
-        Me.LabResPending12.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.LabResPending12.Font = New System.Drawing.Font("Arial", 10.0!)
-        Me.LabResPending12.ForeColor = System.Drawing.Color.Black
-        Me.LabResPending12.Location = New System.Drawing.Point(179, 22)
-        Me.LabResPending12.Name = "LabResPending12"
-        Me.LabResPending12.Size = New System.Drawing.Size(60, 16)
-        Me.LabResPending12.TabIndex = 187
-        Me.LabResPending12.Text = "Pending"
+        Me.LabResPendingCaption.AutoSize = True
+        Me.LabResPendingCaption.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.LabResPendingCaption.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.LabResPendingCaption.ForeColor = System.Drawing.Color.Black
+        Me.LabResPendingCaption.Location = New System.Drawing.Point(179, 22)
+        Me.LabResPendingCaption.Name = "LabResPendingCaption"
+        Me.LabResPendingCaption.Size = New System.Drawing.Size(60, 16)
+        Me.LabResPendingCaption.TabIndex = 187
+        Me.LabResPendingCaption.Text = "Pending"
         '
         'LabResPending
         '
@@ -1293,17 +1293,17 @@ Partial Class FrmMainUser
         Me.LabTotTest.Text = "206"
         Me.LabTotTest.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'LabTotTestssssd
+        'LabTotTestCaption
         '
-        Me.LabTotTestssssd.AutoSize = True
-        Me.LabTotTestssssd.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.LabTotTestssssd.Font = New System.Drawing.Font("Arial", 10.0!)
-        Me.LabTotTestssssd.ForeColor = System.Drawing.Color.Black
-        Me.LabTotTestssssd.Location = New System.Drawing.Point(91, 22)
-        Me.LabTotTestssssd.Name = "LabTotTestssssd"
-        Me.LabTotTestssssd.Size = New System.Drawing.Size(41, 16)
-        Me.LabTotTestssssd.TabIndex = 184
-        Me.LabTotTestssssd.Text = "Tests"
+        Me.LabTotTestCaption.AutoSize = True
+        Me.LabTotTestCaption.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.LabTotTestCaption.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.LabTotTestCaption.ForeColor = System.Drawing.Color.Black
+        Me.LabTotTestCaption.Location = New System.Drawing.Point(91, 22)
+        Me.LabTotTestCaption.Name = "LabTotTestCaption"
+        Me.LabTotTestCaption.Size = New System.Drawing.Size(41, 16)
+        Me.LabTotTestCaption.TabIndex = 184
+        Me.LabTotTestCaption.Text = "Tests"
         '
         'Label39
         '

@@ -14,7 +14,7 @@ Partial Public Class FrmNewPatient
         End If
     End Sub
 
-    Private Sub TxtAddr_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMobile.GotFocus
+    Private Sub TxtMobile_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMobile.GotFocus
         TxtPId.Text = "0"
         ' The hint is hidden on focus only at 10 or more digits. While typing it hides after 5,
         ' and the phone icon shows only at exactly 10.
@@ -25,14 +25,14 @@ Partial Public Class FrmNewPatient
         End If
     End Sub
 
-    Private Sub TxtAddr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMobile.KeyPress
+    Private Sub TxtMobile_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMobile.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             CmbSuffix.Focus()
 
         End If
     End Sub
 
-    Private Sub TxtAddr_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMobile.TextChanged
+    Private Sub TxtMobile_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMobile.TextChanged
         If TxtMobile.Text.Length > 5 Then
             MsgMobile.Visible = False
         Else
@@ -247,7 +247,7 @@ Partial Public Class FrmNewPatient
 
     End Sub
 
-    Private Sub TxtAddr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtMobile.KeyDown
+    Private Sub TxtMobile_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtMobile.KeyDown
         If e.KeyCode = Keys.F1 Then
             selectpatient()
         End If
@@ -297,7 +297,7 @@ Partial Public Class FrmNewPatient
         End If
     End Sub
 
-    Private Sub TxtAddr_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMobile.LostFocus
+    Private Sub TxtMobile_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMobile.LostFocus
         LabMsg1.Visible = False
 
 
@@ -308,7 +308,7 @@ Partial Public Class FrmNewPatient
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSMS.Click
+    Private Sub BtnSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSMS.Click
         If ChkSMSAlert.Enabled Then
             ' Sending is allowed only when SENDID is exactly six characters and already all upper
             ' case.

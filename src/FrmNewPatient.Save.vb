@@ -285,7 +285,7 @@ Partial Public Class FrmNewPatient
         PDoc.PrinterSettings.Copies = 1
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
         PDoc.Print()
-        Button4_Click(sender, e)
+        BtnSMS_Click(sender, e)
         newClick()
 
       ElseIf ObratecGlobals.billShowPreview = res Then
@@ -295,7 +295,7 @@ Partial Public Class FrmNewPatient
         newclass.ShowDialog()
         ' Mono's preview keeps its own controller on the document; restore a printing one.
         PDoc.PrintController = New StandardPrintController
-        Button4_Click(sender, e)
+        BtnSMS_Click(sender, e)
         newClick()
 
       End If
