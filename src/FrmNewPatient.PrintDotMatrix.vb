@@ -16,8 +16,8 @@ Partial Public Class FrmNewPatient
         Dim cname, caddr1, caddr2, caddr3, caddr4, cabout, ctax, cst, fnote, logo As String
         Dim x = leftX
         Dim y = topx
-        Dim foreColor As System.Drawing.Pen
-        foreColor = New Pen(Color.Black)
+        Dim blackPen As System.Drawing.Pen
+        blackPen = New Pen(Color.Black)
         Dim fnt As New Font("Arial", 10, FontStyle.Regular)
 
         Dim billinfo As DataRow = CLayer.getDataRow("select * from billtext")
@@ -53,37 +53,37 @@ Partial Public Class FrmNewPatient
         Dim values As String() = cname.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = cabout.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr1.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr2.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr3.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr4.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = ctax.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         ' Only the text part of cst is printed, near the bottom of the bill. Its stored position
         ' and size are not used there.
@@ -97,9 +97,9 @@ Partial Public Class FrmNewPatient
 
         'Code for Testing only (Prints lines to check alignment)
         If values(0) = "TEST" Then
-            g.DrawLine(foreColor, pWidth \ 2, 0, pWidth \ 2, pHeight)
-            g.DrawLine(foreColor, pWidth \ 4, 0, pWidth \ 4, pHeight)
-            g.DrawLine(foreColor, 3 * pWidth \ 4, 0, 3 * pWidth \ 4, pHeight)
+            g.DrawLine(blackPen, pWidth \ 2, 0, pWidth \ 2, pHeight)
+            g.DrawLine(blackPen, pWidth \ 4, 0, pWidth \ 4, pHeight)
+            g.DrawLine(blackPen, 3 * pWidth \ 4, 0, 3 * pWidth \ 4, pHeight)
         End If
 
         values = logo.Split("$")
@@ -116,32 +116,32 @@ Partial Public Class FrmNewPatient
         'Draw Bill No, Date and Name
         y = topx
         x = leftX
-        foreColor.DashStyle = Drawing2D.DashStyle.Solid
-        g.DrawLine(foreColor, x, y - 5, pWidth - leftX, y - 5)
+        blackPen.DashStyle = Drawing2D.DashStyle.Solid
+        g.DrawLine(blackPen, x, y - 5, pWidth - leftX, y - 5)
         y += 5
         fnt = New Font("Arial", 10, FontStyle.Regular)
-        g.DrawString("Bill.No:", fnt, foreColor.Brush, x + 5, y)
-        g.DrawString("Date:", fnt, foreColor.Brush, x + 240, y)
-        g.DrawString("Name:", fnt, foreColor.Brush, x + 5, y + 23)
-        g.DrawString("Age/Sex:", fnt, foreColor.Brush, x + 240, y + 23)
+        g.DrawString("Bill.No:", fnt, blackPen.Brush, x + 5, y)
+        g.DrawString("Date:", fnt, blackPen.Brush, x + 240, y)
+        g.DrawString("Name:", fnt, blackPen.Brush, x + 5, y + 23)
+        g.DrawString("Age/Sex:", fnt, blackPen.Brush, x + 240, y + 23)
         fnt = New Font("Arial", 10, FontStyle.Bold)
         ' The bill number is taken from the Tag of TxtRefNo, not its Text.
-        g.DrawString(TxtRefNo.Tag, fnt, foreColor.Brush, x + 58, y)
-        g.DrawString(CmbSuffix.Text & " " & TxtPName.Text, fnt, foreColor.Brush, x + 58, y + 23)
+        g.DrawString(TxtRefNo.Tag, fnt, blackPen.Brush, x + 58, y)
+        g.DrawString(CmbSuffix.Text & " " & TxtPName.Text, fnt, blackPen.Brush, x + 58, y + 23)
         ' 12-hour time with an AM/PM marker, written after a comma with no space.
-        g.DrawString(Format(Dtp.Value, "dd/MM/yy,hh:mm:tt"), fnt, foreColor.Brush, x + 280, y)
+        g.DrawString(Format(Dtp.Value, "dd/MM/yy,hh:mm:tt"), fnt, blackPen.Brush, x + 280, y)
         ' Only the first character of the sex is printed, so an empty CmbSex.Text throws here.
-        g.DrawString(TxtAge.Text & "/" & CmbSex.Text(0), fnt, foreColor.Brush, x + 300, y + 23)
+        g.DrawString(TxtAge.Text & "/" & CmbSex.Text(0), fnt, blackPen.Brush, x + 300, y + 23)
 
         'Draw Column Headings
         y += 40
-        foreColor.DashStyle = Drawing2D.DashStyle.Dot
+        blackPen.DashStyle = Drawing2D.DashStyle.Dot
         fnt = New Font("Arial", 10, FontStyle.Bold)
-        g.DrawString("Sl.No", fnt, foreColor.Brush, x + 5, y + 5)
-        g.DrawString("Test Details", fnt, foreColor.Brush, x + 90, y + 5)
-        g.DrawString("Rate", fnt, foreColor.Brush, x + 340, y + 5)
+        g.DrawString("Sl.No", fnt, blackPen.Brush, x + 5, y + 5)
+        g.DrawString("Test Details", fnt, blackPen.Brush, x + 90, y + 5)
+        g.DrawString("Rate", fnt, blackPen.Brush, x + 340, y + 5)
         y += 23
-        g.DrawLine(foreColor, x, y, pWidth - leftX, y)
+        g.DrawLine(blackPen, x, y, pWidth - leftX, y)
 
         y += 4
 
@@ -153,45 +153,45 @@ Partial Public Class FrmNewPatient
         ' makes CStr throw.
         For i As Integer = 0 To dt.Rows.Count - 1
             Dim dr As DataRow = dt.Rows(i)
-            g.DrawString(i + 1, fnt, foreColor.Brush, x, y + 2)
-            g.DrawString(CStr(dr.Item("iname")), fnt, foreColor.Brush, x + 40, y + 2)
+            g.DrawString(i + 1, fnt, blackPen.Brush, x, y + 2)
+            g.DrawString(CStr(dr.Item("iname")), fnt, blackPen.Brush, x + 40, y + 2)
             ' Val turns non-numeric text into 0, so a bad rate prints as 0.00. PadLeft(10)
             ' right-aligns the figure in the fixed-width Courier New, e.g. 150 becomes "
             ' 150.00".
             sline = Format(Val(dr.Item("irate")), "0.00").PadLeft(10)
-            g.DrawString(sline, fnt, foreColor.Brush, x + 280, y + 2)
+            g.DrawString(sline, fnt, blackPen.Brush, x + 280, y + 2)
             y += 25
 
         Next
         y += 0
-        g.DrawLine(foreColor, x - 8, y, pWidth - leftX, y)
+        g.DrawLine(blackPen, x - 8, y, pWidth - leftX, y)
 
         fnt = New Font("Arial", 10, FontStyle.Bold)
-        g.DrawString("Total:", fnt, foreColor.Brush, x + 240, y + 2)
-        g.DrawString("Paid:", fnt, foreColor.Brush, x + 240, y + 23)
-        g.DrawString("Balance:", fnt, foreColor.Brush, x + 240, y + 45)
+        g.DrawString("Total:", fnt, blackPen.Brush, x + 240, y + 2)
+        g.DrawString("Paid:", fnt, blackPen.Brush, x + 240, y + 23)
+        g.DrawString("Balance:", fnt, blackPen.Brush, x + 240, y + 45)
         fnt = New Font("Courier New", 12, FontStyle.Bold)
-        g.DrawString(Format(Val(LabTotal.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 270, y + 2)
-        g.DrawString(Format(Val(TxtPaid.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 270, y + 21)
-        g.DrawString(Format(Val(LabBal.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 270, y + 41)
+        g.DrawString(Format(Val(LabTotal.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 270, y + 2)
+        g.DrawString(Format(Val(TxtPaid.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 270, y + 21)
+        g.DrawString(Format(Val(LabBal.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 270, y + 41)
         ' Discount and net amount are printed only when a discount was entered; otherwise the left
         ' side under the rows stays blank.
         If Val(TxtDAmt.Text) > 0 Then
             fnt = New Font("Arial", 10, FontStyle.Bold)
-            g.DrawString("Discount:", fnt, foreColor.Brush, x + 5, y + 2)
-            g.DrawString("Net Amt :", fnt, foreColor.Brush, x + 5, y + 23)
+            g.DrawString("Discount:", fnt, blackPen.Brush, x + 5, y + 2)
+            g.DrawString("Net Amt :", fnt, blackPen.Brush, x + 5, y + 23)
             fnt = New Font("Courier New", 12, FontStyle.Bold)
-            g.DrawString(Format(Val(TxtDAmt.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 50, y + 2)
-            g.DrawString(Format(Val(LabNAmt.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 50, y + 21)
+            g.DrawString(Format(Val(TxtDAmt.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 50, y + 2)
+            g.DrawString(Format(Val(LabNAmt.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 50, y + 21)
         End If
 
         fnt = New Font("Arial", 10, FontStyle.Bold)
-        g.DrawString(cst.Split("$")(0), fnt, foreColor.Brush, x + 90, y + 63)
+        g.DrawString(cst.Split("$")(0), fnt, blackPen.Brush, x + 90, y + 63)
 
 
         y += 80
-        foreColor.DashStyle = Drawing2D.DashStyle.Solid
-        g.DrawLine(foreColor, x - 8, y, pWidth - leftX, y)
+        blackPen.DashStyle = Drawing2D.DashStyle.Solid
+        g.DrawLine(blackPen, x - 8, y, pWidth - leftX, y)
         values = fnote.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Arial", Integer.Parse(values(3)), fstyle)
@@ -199,7 +199,7 @@ Partial Public Class FrmNewPatient
         ' The footer uses only its text, x, size and style from the setting. Its y is the running
         ' position below the totals, not the stored y.
         If values(0) <> "TEST" And values(0) <> "." Then
-            g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), y)
+            g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), y)
         End If
 
 
@@ -216,8 +216,8 @@ Partial Public Class FrmNewPatient
         Dim cname, caddr1, caddr2, caddr3, caddr4, cabout, ctax, cst, fnote, logo As String
         Dim x = leftX
         Dim y = topx
-        Dim foreColor As System.Drawing.Pen
-        foreColor = New Pen(Color.Black)
+        Dim blackPen As System.Drawing.Pen
+        blackPen = New Pen(Color.Black)
         Dim fnt As New Font("Arial", 10, FontStyle.Regular)
 
         Dim billinfo As DataRow = CLayer.getDataRow("select * from billtext")
@@ -249,37 +249,37 @@ Partial Public Class FrmNewPatient
         Dim values As String() = cname.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = cabout.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr1.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr2.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr3.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = caddr4.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = ctax.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
-        g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
+        g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), Integer.Parse(values(2)))
 
         values = cst.Split("$")
         fstyle = Integer.Parse(values(4))
@@ -291,9 +291,9 @@ Partial Public Class FrmNewPatient
 
         'Code for Testing only (Prints lines to check alignment)
         If values(0) = "TEST" Then
-            g.DrawLine(foreColor, pWidth \ 2, 0, pWidth \ 2, pHeight)
-            g.DrawLine(foreColor, pWidth \ 4, 0, pWidth \ 4, pHeight)
-            g.DrawLine(foreColor, 3 * pWidth \ 4, 0, 3 * pWidth \ 4, pHeight)
+            g.DrawLine(blackPen, pWidth \ 2, 0, pWidth \ 2, pHeight)
+            g.DrawLine(blackPen, pWidth \ 4, 0, pWidth \ 4, pHeight)
+            g.DrawLine(blackPen, 3 * pWidth \ 4, 0, 3 * pWidth \ 4, pHeight)
         End If
 
         values = logo.Split("$")
@@ -307,29 +307,29 @@ Partial Public Class FrmNewPatient
         'Draw Bill No, Date and Name
         y = headTopX
         x = headLeftX
-        foreColor.DashStyle = Drawing2D.DashStyle.Solid
-        g.DrawLine(foreColor, x, y + 5, pWidth - leftX, y + 5)
+        blackPen.DashStyle = Drawing2D.DashStyle.Solid
+        g.DrawLine(blackPen, x, y + 5, pWidth - leftX, y + 5)
         y += 10
         fnt = New Font("Arial", 8, FontStyle.Regular)
-        g.DrawString("Rf.No:", fnt, foreColor.Brush, x, y)
-        g.DrawString("Date:", fnt, foreColor.Brush, x + 120, y)
-        g.DrawString("Name:", fnt, foreColor.Brush, x, y + 15)
-        g.DrawString("Dr.:", fnt, foreColor.Brush, x, y + 30)
+        g.DrawString("Rf.No:", fnt, blackPen.Brush, x, y)
+        g.DrawString("Date:", fnt, blackPen.Brush, x + 120, y)
+        g.DrawString("Name:", fnt, blackPen.Brush, x, y + 15)
+        g.DrawString("Dr.:", fnt, blackPen.Brush, x, y + 30)
         fnt = New Font("Arial", 8, FontStyle.Bold)
-        g.DrawString(TxtRefNo.Tag, fnt, foreColor.Brush, x + 35, y)
-        g.DrawString(CmbSuffix.Text & " " & TxtPName.Text & "(" & TxtAge.Text & "/" & CmbSex.Text(0) & ")", fnt, foreColor.Brush, x + 35, y + 15)
-        g.DrawString(TxtDName.Text, fnt, foreColor.Brush, x + 35, y + 30)
-        g.DrawString(Format(Dtp.Value, "dd/MM/yy,hh:mm:tt"), fnt, foreColor.Brush, x + 150, y)
+        g.DrawString(TxtRefNo.Tag, fnt, blackPen.Brush, x + 35, y)
+        g.DrawString(CmbSuffix.Text & " " & TxtPName.Text & "(" & TxtAge.Text & "/" & CmbSex.Text(0) & ")", fnt, blackPen.Brush, x + 35, y + 15)
+        g.DrawString(TxtDName.Text, fnt, blackPen.Brush, x + 35, y + 30)
+        g.DrawString(Format(Dtp.Value, "dd/MM/yy,hh:mm:tt"), fnt, blackPen.Brush, x + 150, y)
 
         'Draw Column Headings
         y += 45
-        foreColor.DashStyle = Drawing2D.DashStyle.Dot
+        blackPen.DashStyle = Drawing2D.DashStyle.Dot
         fnt = New Font("Arial", 8, FontStyle.Bold)
-        g.DrawString("SNo", fnt, foreColor.Brush, x, y + 5)
-        g.DrawString("Test Details", fnt, foreColor.Brush, x + 30, y + 5)
-        g.DrawString("Rate", fnt, foreColor.Brush, x + 220, y + 5)
+        g.DrawString("SNo", fnt, blackPen.Brush, x, y + 5)
+        g.DrawString("Test Details", fnt, blackPen.Brush, x + 30, y + 5)
+        g.DrawString("Rate", fnt, blackPen.Brush, x + 220, y + 5)
         y += 18
-        g.DrawLine(foreColor, x, y, pWidth - leftX, y)
+        g.DrawLine(blackPen, x, y, pWidth - leftX, y)
 
         y += 4
 
@@ -341,10 +341,10 @@ Partial Public Class FrmNewPatient
         Dim sline As String
         For i = 0 To dt.Rows.Count - 1
             Dim dr As DataRow = dt.Rows(i)
-            g.DrawString(i + 1, fnt, foreColor.Brush, x, y + 2)
-            g.DrawString(CStr(dr.Item("iname")), fnt, foreColor.Brush, x + 20, y + 2)
+            g.DrawString(i + 1, fnt, blackPen.Brush, x, y + 2)
+            g.DrawString(CStr(dr.Item("iname")), fnt, blackPen.Brush, x + 20, y + 2)
             sline = Format(Val(dr.Item("irate")), "0.00").PadLeft(10)
-            g.DrawString(sline, fnt, foreColor.Brush, x + 200, y + 2)
+            g.DrawString(sline, fnt, blackPen.Brush, x + 200, y + 2)
             y += 18
 
         Next
@@ -355,41 +355,41 @@ Partial Public Class FrmNewPatient
             y += 15
         Next
         y += 0
-        g.DrawLine(foreColor, x, y, pWidth - leftX, y)
+        g.DrawLine(blackPen, x, y, pWidth - leftX, y)
         fnt = New Font("Arial", 9, FontStyle.Bold)
 
-        g.DrawString("Net Amt:", fnt, foreColor.Brush, x + 140, y + 2)
-        g.DrawString("Paid:", fnt, foreColor.Brush, x + 140, y + 18)
-        g.DrawString("Bal:", fnt, foreColor.Brush, x + 140, y + 32)
+        g.DrawString("Net Amt:", fnt, blackPen.Brush, x + 140, y + 2)
+        g.DrawString("Paid:", fnt, blackPen.Brush, x + 140, y + 18)
+        g.DrawString("Bal:", fnt, blackPen.Brush, x + 140, y + 32)
         fnt = New Font("Courier New", 10, FontStyle.Bold)
-        g.DrawString(Format(Val(LabNAmt.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 170, y + 2)
+        g.DrawString(Format(Val(LabNAmt.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 170, y + 2)
 
-        g.DrawString(Format(Val(TxtPaid.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 170, y + 18)
-        g.DrawString(Format(Val(LabBal.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 170, y + 32)
+        g.DrawString(Format(Val(TxtPaid.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 170, y + 18)
+        g.DrawString(Format(Val(LabBal.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 170, y + 32)
 
         ' Net amount is already on the right in this layout, so the left side shows the gross
         ' total beside the discount. Both appear only when a discount was entered.
         If Val(TxtDAmt.Text) > 0 Then
             fnt = New Font("Arial", 8, FontStyle.Bold)
-            g.DrawString("Total:", fnt, foreColor.Brush, x, y + 2)
-            g.DrawString("Discount :", fnt, foreColor.Brush, x, y + 18)
+            g.DrawString("Total:", fnt, blackPen.Brush, x, y + 2)
+            g.DrawString("Discount :", fnt, blackPen.Brush, x, y + 18)
             fnt = New Font("Courier New", 10, FontStyle.Bold)
 
 
-            g.DrawString(Format(Val(LabTotal.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 40, y + 2)
-            g.DrawString(Format(Val(TxtDAmt.Text), "0.00").PadLeft(10), fnt, foreColor.Brush, x + 40, y + 18)
+            g.DrawString(Format(Val(LabTotal.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 40, y + 2)
+            g.DrawString(Format(Val(TxtDAmt.Text), "0.00").PadLeft(10), fnt, blackPen.Brush, x + 40, y + 18)
         End If
         fnt = New Font("Arial", 8, FontStyle.Bold)
         ' The text part of cst is printed after "For" as the sign-off line.
-        g.DrawString("For " & cst.Split("$")(0), fnt, foreColor.Brush, x + 50, y + 50)
+        g.DrawString("For " & cst.Split("$")(0), fnt, blackPen.Brush, x + 50, y + 50)
         y += 65
-        foreColor.DashStyle = Drawing2D.DashStyle.Solid
-        g.DrawLine(foreColor, x, y, pWidth, y)
+        blackPen.DashStyle = Drawing2D.DashStyle.Solid
+        g.DrawLine(blackPen, x, y, pWidth, y)
         values = fnote.Split("$")
         fstyle = Integer.Parse(values(4))
         fnt = New Font("Times New Roman", Integer.Parse(values(3)), fstyle)
         If values(0) <> "TEST" And values(0) <> "." Then
-            g.DrawString(values(0), fnt, foreColor.Brush, Integer.Parse(values(1)), y)
+            g.DrawString(values(0), fnt, blackPen.Brush, Integer.Parse(values(1)), y)
         End If
 
     End Sub

@@ -289,10 +289,10 @@ Partial Public Class FrmNewPatient
         newClick()
 
       ElseIf ObratecGlobals.billShowPreview = res Then
-        Dim newclass As New System.Windows.Forms.PrintPreviewDialog
+        Dim preview As New System.Windows.Forms.PrintPreviewDialog
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
-        newclass.Document = PDoc
-        newclass.ShowDialog()
+        preview.Document = PDoc
+        preview.ShowDialog()
         ' Mono's preview keeps its own controller on the document; restore a printing one.
         PDoc.PrintController = New StandardPrintController
         BtnSMS_Click(sender, e)
@@ -310,10 +310,10 @@ Partial Public Class FrmNewPatient
       If ObratecGlobals.billShowPreview = False Then
 
       ElseIf ObratecGlobals.billShowPreview = res Then
-        Dim newclass As New System.Windows.Forms.PrintPreviewDialog
+        Dim preview As New System.Windows.Forms.PrintPreviewDialog
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
-        newclass.Document = PDoc
-        newclass.ShowDialog()
+        preview.Document = PDoc
+        preview.ShowDialog()
         ' Mono's preview keeps its own controller on the document; restore a printing one.
         PDoc.PrintController = New StandardPrintController
         Exit Sub

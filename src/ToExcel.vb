@@ -19,35 +19,35 @@ Friend Class ToExcel
         xrow = 10
         xcol = 2
 
-        Dim interity As Excel.Range = sheet.Range("B10", "G10")
-        interity.Font.Bold = True
-        interity.Font.Size = 12
+        Dim cellRange As Excel.Range = sheet.Range("B10", "G10")
+        cellRange.Font.Bold = True
+        cellRange.Font.Size = 12
         ' ToOle gives the colour as the OLE integer Excel takes, the same form VB's RGB returns.
-        interity.Font.Color = ColorTranslator.ToOle(Color.Red)
-        interity.Interior.Color = RGB(220, 220, 250)
-        interity.Borders.Color = RGB(0, 0, 0)
-        interity.RowHeight = 30
-        interity.HorizontalAlignment = 3
-        interity.VerticalAlignment = 3
-        interity.WrapText = True
+        cellRange.Font.Color = ColorTranslator.ToOle(Color.Red)
+        cellRange.Interior.Color = RGB(220, 220, 250)
+        cellRange.Borders.Color = RGB(0, 0, 0)
+        cellRange.RowHeight = 30
+        cellRange.HorizontalAlignment = 3
+        cellRange.VerticalAlignment = 3
+        cellRange.WrapText = True
 
-        interity = sheet.Range("B10", "B10")
-        interity.ColumnWidth = 12
+        cellRange = sheet.Range("B10", "B10")
+        cellRange.ColumnWidth = 12
         sheet.Cells(10, 2) = "Ref.No"
-        interity = sheet.Range("C10", "C10")
-        interity.ColumnWidth = 12
+        cellRange = sheet.Range("C10", "C10")
+        cellRange.ColumnWidth = 12
         sheet.Cells(10, 3) = "Date"
-        interity = sheet.Range("D10", "D10")
-        interity.ColumnWidth = 35
+        cellRange = sheet.Range("D10", "D10")
+        cellRange.ColumnWidth = 35
         sheet.Cells(10, 4) = "Name "
-        interity = sheet.Range("E10", "E10")
-        interity.ColumnWidth = 15
+        cellRange = sheet.Range("E10", "E10")
+        cellRange.ColumnWidth = 15
         sheet.Cells(10, 5) = "ID "
-        interity = sheet.Range("F10", "F10")
-        interity.ColumnWidth = 40
+        cellRange = sheet.Range("F10", "F10")
+        cellRange.ColumnWidth = 40
         sheet.Cells(10, 6) = "Test"
-        interity = sheet.Range("G10", "G10")
-        interity.ColumnWidth = 10
+        cellRange = sheet.Range("G10", "G10")
+        cellRange.ColumnWidth = 10
         sheet.Cells(10, 7) = "Amount."
 
         xrow = 11
@@ -93,19 +93,19 @@ Friend Class ToExcel
         Next
         ' With no data rows, xrow is still 11, so this range becomes B10:G11. The header row then
         ' also gets black font and height 25.
-        interity = sheet.Range("B11", "G" & xrow - 1)
-        interity.Font.Size = 12
-        interity.Font.Color = RGB(0, 0, 0)
-        interity.Borders.Color = RGB(0, 0, 0)
-        interity.RowHeight = 25
+        cellRange = sheet.Range("B11", "G" & xrow - 1)
+        cellRange.Font.Size = 12
+        cellRange.Font.Color = RGB(0, 0, 0)
+        cellRange.Borders.Color = RGB(0, 0, 0)
+        cellRange.RowHeight = 25
         ' Columns B to E merge into one "Total" label. The sum goes in G, the Amount column.
-        interity = sheet.Range("B" & xrow, "E" & xrow)
-        interity.Merge()
+        cellRange = sheet.Range("B" & xrow, "E" & xrow)
+        cellRange.Merge()
         sheet.Cells(xrow, 2) = "Total"
-        interity = sheet.Range("B" & xrow, "G" & xrow)
-        interity.Font.Bold = True
-        interity.Font.Size = 12
-        interity.Borders.Color = RGB(0, 0, 0)
+        cellRange = sheet.Range("B" & xrow, "G" & xrow)
+        cellRange.Font.Bold = True
+        cellRange.Font.Size = 12
+        cellRange.Borders.Color = RGB(0, 0, 0)
         sheet.Cells(xrow, xcol + 5) = Tot
 
     End Sub
@@ -123,37 +123,37 @@ Friend Class ToExcel
         xrow = 10
         xcol = 2
 
-        Dim interity As Excel.Range = sheet.Range("B10", "H10")
-        interity.Font.Bold = True
-        interity.Font.Size = 12
-        interity.Font.Color = ColorTranslator.ToOle(Color.Red)
-        interity.Interior.Color = RGB(220, 220, 250)
-        interity.Borders.Color = RGB(0, 0, 0)
-        interity.RowHeight = 30
-        interity.HorizontalAlignment = 3
-        interity.VerticalAlignment = 3
-        interity.WrapText = True
+        Dim cellRange As Excel.Range = sheet.Range("B10", "H10")
+        cellRange.Font.Bold = True
+        cellRange.Font.Size = 12
+        cellRange.Font.Color = ColorTranslator.ToOle(Color.Red)
+        cellRange.Interior.Color = RGB(220, 220, 250)
+        cellRange.Borders.Color = RGB(0, 0, 0)
+        cellRange.RowHeight = 30
+        cellRange.HorizontalAlignment = 3
+        cellRange.VerticalAlignment = 3
+        cellRange.WrapText = True
 
-        interity = sheet.Range("B10", "B10")
-        interity.ColumnWidth = 12
+        cellRange = sheet.Range("B10", "B10")
+        cellRange.ColumnWidth = 12
         sheet.Cells(10, 2) = "Ref.No"
-        interity = sheet.Range("C10", "C10")
-        interity.ColumnWidth = 12
+        cellRange = sheet.Range("C10", "C10")
+        cellRange.ColumnWidth = 12
         sheet.Cells(10, 3) = "Date"
-        interity = sheet.Range("D10", "D10")
-        interity.ColumnWidth = 35
+        cellRange = sheet.Range("D10", "D10")
+        cellRange.ColumnWidth = 35
         sheet.Cells(10, 4) = "Name "
-        interity = sheet.Range("E10", "E10")
-        interity.ColumnWidth = 15
+        cellRange = sheet.Range("E10", "E10")
+        cellRange.ColumnWidth = 15
         sheet.Cells(10, 5) = "Mob No "
-        interity = sheet.Range("F10", "F10")
-        interity.ColumnWidth = 40
+        cellRange = sheet.Range("F10", "F10")
+        cellRange.ColumnWidth = 40
         sheet.Cells(10, 6) = "Test"
-        interity = sheet.Range("G10", "G10")
-        interity.ColumnWidth = 10
+        cellRange = sheet.Range("G10", "G10")
+        cellRange.ColumnWidth = 10
         sheet.Cells(10, 7) = "Amount."
-        interity = sheet.Range("H10", "H10")
-        interity.ColumnWidth = 40
+        cellRange = sheet.Range("H10", "H10")
+        cellRange.ColumnWidth = 40
         sheet.Cells(10, 8) = "Ref.By"
 
         xrow = 11
@@ -190,18 +190,18 @@ Friend Class ToExcel
         Next
         ' With no data rows this range becomes B10:H11, which restyles the header row in the same
         ' way.
-        interity = sheet.Range("B11", "H" & xrow - 1)
-        interity.Font.Size = 12
-        interity.Font.Color = RGB(0, 0, 0)
-        interity.Borders.Color = RGB(0, 0, 0)
-        interity.RowHeight = 25
-        interity = sheet.Range("B" & xrow, "E" & xrow)
-        interity.Merge()
+        cellRange = sheet.Range("B11", "H" & xrow - 1)
+        cellRange.Font.Size = 12
+        cellRange.Font.Color = RGB(0, 0, 0)
+        cellRange.Borders.Color = RGB(0, 0, 0)
+        cellRange.RowHeight = 25
+        cellRange = sheet.Range("B" & xrow, "E" & xrow)
+        cellRange.Merge()
         sheet.Cells(xrow, 2) = "Total"
-        interity = sheet.Range("B" & xrow, "H" & xrow)
-        interity.Font.Bold = True
-        interity.Font.Size = 12
-        interity.Borders.Color = RGB(0, 0, 0)
+        cellRange = sheet.Range("B" & xrow, "H" & xrow)
+        cellRange.Font.Bold = True
+        cellRange.Font.Size = 12
+        cellRange.Borders.Color = RGB(0, 0, 0)
         sheet.Cells(xrow, xcol + 5) = Tot
 
     End Sub
@@ -219,43 +219,43 @@ Friend Class ToExcel
         xrow = 10
         xcol = 2
 
-        Dim interity As Excel.Range = sheet.Range("B10", "J10")
-        interity.Font.Bold = True
-        interity.Font.Size = 12
-        interity.Font.Color = ColorTranslator.ToOle(Color.Black)
-        interity.Interior.Color = RGB(230, 230, 230)
-        interity.Borders.Color = RGB(0, 0, 0)
-        interity.RowHeight = 30
-        interity.HorizontalAlignment = 3
-        interity.VerticalAlignment = 3
-        interity.WrapText = True
+        Dim cellRange As Excel.Range = sheet.Range("B10", "J10")
+        cellRange.Font.Bold = True
+        cellRange.Font.Size = 12
+        cellRange.Font.Color = ColorTranslator.ToOle(Color.Black)
+        cellRange.Interior.Color = RGB(230, 230, 230)
+        cellRange.Borders.Color = RGB(0, 0, 0)
+        cellRange.RowHeight = 30
+        cellRange.HorizontalAlignment = 3
+        cellRange.VerticalAlignment = 3
+        cellRange.WrapText = True
 
-        interity = sheet.Range("B10", "B10")
-        interity.ColumnWidth = 5
+        cellRange = sheet.Range("B10", "B10")
+        cellRange.ColumnWidth = 5
         sheet.Cells(10, 2) = "Sl. No"
-        interity = sheet.Range("C10", "C10")
-        interity.ColumnWidth = 20
+        cellRange = sheet.Range("C10", "C10")
+        cellRange.ColumnWidth = 20
         sheet.Cells(10, 3) = "Bill No"
-        interity = sheet.Range("D10", "D10")
-        interity.ColumnWidth = 20
+        cellRange = sheet.Range("D10", "D10")
+        cellRange.ColumnWidth = 20
         sheet.Cells(10, 4) = "Bill Date"
-        interity = sheet.Range("E10", "E10")
-        interity.ColumnWidth = 30
+        cellRange = sheet.Range("E10", "E10")
+        cellRange.ColumnWidth = 30
         sheet.Cells(10, 5) = "Party Name"
-        interity = sheet.Range("F10", "F10")
-        interity.ColumnWidth = 20
+        cellRange = sheet.Range("F10", "F10")
+        cellRange.ColumnWidth = 20
         sheet.Cells(10, 6) = "Place."
-        interity = sheet.Range("G10", "G10")
-        interity.ColumnWidth = 15
+        cellRange = sheet.Range("G10", "G10")
+        cellRange.ColumnWidth = 15
         sheet.Cells(10, 7) = "Tin"
-        interity = sheet.Range("H10", "H10")
-        interity.ColumnWidth = 15
+        cellRange = sheet.Range("H10", "H10")
+        cellRange.ColumnWidth = 15
         sheet.Cells(10, 8) = "Net Taxable"
-        interity = sheet.Range("I10", "I10")
-        interity.ColumnWidth = 15
+        cellRange = sheet.Range("I10", "I10")
+        cellRange.ColumnWidth = 15
         sheet.Cells(10, 9) = "Tax Amount"
-        interity = sheet.Range("J10", "J10")
-        interity.ColumnWidth = 15
+        cellRange = sheet.Range("J10", "J10")
+        cellRange.ColumnWidth = 15
         sheet.Cells(10, 10) = "Total Amount"
 
         xrow = 11
@@ -281,19 +281,19 @@ Friend Class ToExcel
 
             xrow = xrow + 1
         Next
-        interity = sheet.Range("B11", "J" & xrow - 1)
-        interity.Font.Size = 12
-        interity.Font.Color = RGB(0, 0, 0)
-        interity.Borders.Color = RGB(0, 0, 0)
-        interity.RowHeight = 20
+        cellRange = sheet.Range("B11", "J" & xrow - 1)
+        cellRange.Font.Size = 12
+        cellRange.Font.Color = RGB(0, 0, 0)
+        cellRange.Borders.Color = RGB(0, 0, 0)
+        cellRange.RowHeight = 20
         ' Only the label is written on this total row; columns H to J get no sums.
-        interity = sheet.Range("B" & xrow, "E" & xrow)
-        interity.Merge()
+        cellRange = sheet.Range("B" & xrow, "E" & xrow)
+        cellRange.Merge()
         sheet.Cells(xrow, 2) = "Total"
-        interity = sheet.Range("B" & xrow, "J" & xrow)
-        interity.Font.Bold = True
-        interity.Font.Size = 12
-        interity.Borders.Color = RGB(0, 0, 0)
+        cellRange = sheet.Range("B" & xrow, "J" & xrow)
+        cellRange.Font.Bold = True
+        cellRange.Font.Size = 12
+        cellRange.Borders.Color = RGB(0, 0, 0)
         xrow = xrow + 1
     End Sub
 End Class
