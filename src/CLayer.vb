@@ -126,14 +126,13 @@ Public Class CLayer
 
 
 
-#Region "Doller Amount in Words"
+#Region "Amount in Words"
     Public Shared Function AmountInWords(ByVal amt As Double) As String
         amt = Math.Round(amt, 2)
         ' Amounts past the Integer range throw here.
         Dim intamt As String = Integer.Parse(Math.Truncate(amt))
         ' The fraction is scaled to paise, so 12.5 gives 50.
         Dim flamt As String = (Math.Round(amt - Integer.Parse(Math.Truncate(amt)), 2) * 100)
-        Dim wrd As String = ""
 
         intamt = Trim(getWords(intamt))
         flamt = Trim(getWords(flamt))
@@ -144,8 +143,7 @@ Public Class CLayer
         If flamt <> "" Then
             flamt = flamt & " Paise "
         End If
-        wrd = intamt & flamt & " Only."
-        Return wrd
+        Return intamt & flamt & " Only."
     End Function
 
     Private Shared Function getWords(ByVal amt As String) As String

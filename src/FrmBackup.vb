@@ -7,9 +7,6 @@ Public Class FrmBackup
     ''' open.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim Res As Boolean = True
-        Dim rr As Integer
-
         Try
 
             If Txt1.Text.Trim = "" Then
@@ -23,11 +20,9 @@ Public Class FrmBackup
             srcFile = Application.StartupPath + "\labdb2017.mdb"
 
 
-            Dim pp As String
             ' Day and month are unpadded and time is padded: day 5, month 3 at 09:07:03 gives
             ' "dbup5_3_<year>_090703".
-            pp = "dbup" + DateTime.Today.Day.ToString + "_" + DateTime.Today.Month.ToString + "_" + DateTime.Today.Year.ToString + "_" + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
-            destFile = pp
+            destFile = "dbup" + DateTime.Today.Day.ToString + "_" + DateTime.Today.Month.ToString + "_" + DateTime.Today.Year.ToString + "_" + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
 
 
             ' Txt1 is joined straight to the file name, so it must end with a backslash, which
@@ -35,9 +30,9 @@ Public Class FrmBackup
             FileCopy(srcFile, Txt1.Text & destFile & ".mdb")
 
 
-            rr = ODBCCLayer.CLayer.executeUpdate("update datetable set date_value=Now() where date_type='last_backup'")
+            ODBCCLayer.CLayer.executeUpdate("update datetable set date_value=Now() where date_type='last_backup'")
             ' Doubled single quotes keep a folder name with an apostrophe inside the SQL literal.
-            rr = ODBCCLayer.CLayer.executeUpdate("update datatable set datavalue='" & Replace(Txt1.Text, "'", "''") & "' where datakey='back_up_path'")
+            ODBCCLayer.CLayer.executeUpdate("update datatable set datavalue='" & Replace(Txt1.Text, "'", "''") & "' where datakey='back_up_path'")
             Me.Close()
             Exit Sub
 
@@ -64,8 +59,8 @@ Public Class FrmBackup
         res = ODBCCLayer.CLayer.getValue("select datavalue from datatable where datakey='back_up_path'")
 
         ' Three characters or fewer count as unset, so a drive root such as "C:\" is not restored.
-        If res.ToString.Length > 3 Then
-            Txt1.Text = res.ToString
+        If res.Length > 3 Then
+            Txt1.Text = res
         Else
             Txt1.Text = ""
         End If
@@ -74,7 +69,6 @@ Public Class FrmBackup
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim Res As Boolean = True
-        Dim rr As Integer
         Dim Fstream As FileStream
         Dim NewFile As FileStream
 
@@ -84,9 +78,7 @@ Public Class FrmBackup
         srcFile = Application.StartupPath + "\labdb2017.mdb"
 
 
-        Dim pp As String
-        pp = "dbup" + DateTime.Today.Day.ToString + "_" + DateTime.Today.Month.ToString + "_" + DateTime.Today.Year.ToString + "_" + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
-        destFile = pp
+        destFile = "dbup" + DateTime.Today.Day.ToString + "_" + DateTime.Today.Month.ToString + "_" + DateTime.Today.Year.ToString + "_" + Format(Now.Hour, "00") + Format(Now.Minute, "00") + Format(Now.Second, "00")
 
 
         Try

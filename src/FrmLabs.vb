@@ -29,7 +29,7 @@ Public Class FrmLabs
     End Function
 
     Private Sub LstIName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LstIName.SelectedIndexChanged
-        Dim dt As New DataTable, dr As DataRow
+        Dim dt As DataTable, dr As DataRow
         dt = CLayer.getDataTable("select * from col_labs where lab_code='" & SqlText(CStr(LstIName.SelectedItem)) & "'")
         ' If no row matches, the fields and mode stay as they were.
         If dt.Rows.Count > 0 Then

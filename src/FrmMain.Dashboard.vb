@@ -52,9 +52,8 @@ Partial Public Class FrmMain
     Private Sub FrmMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         Panel2.Visible = False
         CheckBox1.Checked = False
-        ' Both IIf branches give the same text, so this always replaces the caption set by
-        ' CheckedChanged with "Home Page".
-        CheckBox1.Text = IIf(Panel2.Visible, "Home Page", "Home Page")
+        ' This always replaces the caption set by CheckedChanged with "Home Page".
+        CheckBox1.Text = "Home Page"
 
     End Sub
 

@@ -3,7 +3,7 @@ Partial Public Class FrmMainLab
     Inherits System.Windows.Forms.Form
 
     Public Sub loadpatients()
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dtBill As DataTable
         ' The day's list runs from midnight of the chosen day up to, not including, midnight of the
         ' next, so a patient registered at exactly midnight appears on one day only. Derived
@@ -49,9 +49,8 @@ Partial Public Class FrmMainLab
         LabCashTotal.Text = Val(LabCashBill.Text) + Val(LabCashRec.Text)
     End Sub
     Public Sub loadtest()
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dtBill As DataTable
-        Dim r As DataTableReader
         ' Callers must make sure GVRef has a current row. Appending "" turns an empty cell into an
         ' empty string, and doubling single quotes keeps the value inside the SQL literal.
         dt = CLayer.getDataTable("select * from patients where refno='" & Replace(GVRef.CurrentRow.Cells("RefNo").Value & "", "'", "''") & "'")
@@ -512,7 +511,7 @@ Partial Public Class FrmMainLab
         Panel2.Visible = False
 
         CheckBox1.Checked = False
-        CheckBox1.Text = IIf(Panel2.Visible, "Home Page", "Home Page")
+        CheckBox1.Text = "Home Page"
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged

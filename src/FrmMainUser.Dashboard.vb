@@ -203,7 +203,7 @@ Partial Public Class FrmMainUser
         ' Clearing the box raises CheckedChanged. That handler only acts when no child is active,
         ' so here it changes nothing while a child is open.
         CheckBox1.Checked = False
-        CheckBox1.Text = IIf(Panel2.Visible, "Home Page", "Home Page")
+        CheckBox1.Text = "Home Page"
     End Sub
 
     ''' <summary>
@@ -213,7 +213,7 @@ Partial Public Class FrmMainUser
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If ActiveMdiChild Is Nothing Then
             Panel2.Visible = CheckBox1.Checked
-            CheckBox1.Text = IIf(Panel2.Visible, "Home Page", "Home Page")
+            CheckBox1.Text = "Home Page"
         End If
     End Sub
 

@@ -175,8 +175,7 @@ Partial Public Class FrmMainUser
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim result As Integer = MsgBox("Do you want exit ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit")
-        If result = MsgBoxResult.Yes Then
+        If MsgBox("Do you want exit ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit") = MsgBoxResult.Yes Then
             End
         End If
     End Sub
@@ -194,8 +193,7 @@ Partial Public Class FrmMainUser
     Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' End stops the process at once, so FormClosing is not raised again and the prompt is not
         ' shown twice. Answering No cancels the close.
-        Dim result As Integer = MsgBox("Do you want exit ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit")
-        If result = MsgBoxResult.Yes Then
+        If MsgBox("Do you want exit ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit") = MsgBoxResult.Yes Then
             End
         Else
             e.Cancel = True

@@ -322,7 +322,6 @@ Partial Public Class FrmNewPatient
                 Dim msg As String
                 x = CLayer.getValue("select datavalue from datatable where datakey='billsms'")
 
-                msg = "-"
                 If x IsNot Nothing Then
                     msg = x.ToString
                 Else
@@ -493,9 +492,7 @@ Partial Public Class FrmNewPatient
         ' Admin users skip this check. Others are blocked once any bill_det row for this bill has
         ' a scode other than 'Nil'.
         If CLayer.UserMode <> "Admin" Then
-            Dim r As Boolean
-            r = CLayer.check("select * from bill_det where scode<>'Nil' and billno='" & TxtRefNo.Text.Replace("'", "''") & "'")
-            If r Then
+            If CLayer.check("select * from bill_det where scode<>'Nil' and billno='" & TxtRefNo.Text.Replace("'", "''") & "'") Then
                 MsgBox("Cancell Not allowed. Some results are already saved." & vbCrLf & "Please contact Admin user", MsgBoxStyle.Exclamation, "Sorry")
                 Exit Sub
 
@@ -602,7 +599,6 @@ Partial Public Class FrmNewPatient
             ' PaperSize is in hundredths of an inch, so the label is 1.90 by 0.94 inches.
             .PaperSize = New System.Drawing.Printing.PaperSize("Custom", 190, 94)
         End With
-        Dim pprs As New System.Drawing.Printing.PrinterSettings
 
 
         p.Document = PDocBC
@@ -616,10 +612,6 @@ Partial Public Class FrmNewPatient
     Private Sub PDocBC_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PDocBC.PrintPage
 
         Dim g As Graphics = e.Graphics
-        Dim x, y As Integer
-        x = Me.leftX
-        y = Me.topx
-        Dim p As New Pen(Color.Black)
         Dim bc As Bitmap
         Dim pname, refno As String
         refno = TxtRefNo.Text
@@ -635,11 +627,9 @@ Partial Public Class FrmNewPatient
         bc = createBarCodeWithDescription(pname, refno, 30)
         g.DrawImage(bc, 3, 10)
         bc.Dispose()
-        p.Dispose()
 
     End Sub
     Public Function createBarCodeSimple(ByVal info As String) As Bitmap
-        Dim ini As String = info
         Dim finish As String = String.Empty
         Dim code As Char
         Dim strStar As String = "*"
@@ -668,16 +658,11 @@ Partial Public Class FrmNewPatient
 
     Public Function createBarCodeWithDescription(ByVal barcodeDescription As String, ByVal BarcodeNumber As String, ByVal BarcodeSize As Int32) As Bitmap
         Dim Finish As String = String.Empty
-        Dim BarcodeForeColor As Color = Color.Black
-        Dim BarcodeBackColor As Color = Color.Black
         Dim originalBarcodeString = BarcodeNumber
         Dim strStar As String = "*"
         ' The asterisks are the Code 39 start and stop characters that scanners need around the
         ' data.
         BarcodeNumber = strStar & BarcodeNumber & strStar
-
-        ' A little buffer for the barcode to not stick to the left/right
-        Dim BarcodeX As Integer = BarcodeSize / 2
 
         ' Preparing the Bitmap
         Dim bmp As Bitmap = New Bitmap(BarcodeSize * 8, BarcodeSize * 3)

@@ -214,14 +214,13 @@ Partial Public Class FrmNewPatient
         ss = fNote.Split("$")
         labelFont = Integer.Parse(ss(4))
         myFont = New Font("Arial", Integer.Parse(ss(3)), labelFont)
-        g.DrawString(ss(0), myFont, pen.Brush, Integer.Parse(ss(1)), CInt(topx))
+        g.DrawString(ss(0), myFont, pen.Brush, Integer.Parse(ss(1)), topx)
 
-        Dim nextln As Integer = topx
         'draw a dot line below 
         pen.DashStyle = Drawing2D.DashStyle.Dot
         ' This vertical dotted line, from the top of the page down to the footer, separates the
         ' bill from the sample-label strip on its right.
-        g.DrawLine(pen, leftX + 480, 10, leftX + 480, nextln)
+        g.DrawLine(pen, leftX + 480, 10, leftX + 480, topx)
 
 
         topx = Me.topx
@@ -422,7 +421,6 @@ Partial Public Class FrmNewPatient
             g.DrawString(sline, myFont, pen.Brush, leftX + 280, topx + 2)
             topx = topx + 25
         Next
-        topx = topx + 0
 
         ' Me.leftX is used because the local leftX was moved 8 px right for the rows.
         g.DrawLine(pen, leftX - 8, topx, pWidth - Me.leftX, topx)
@@ -471,7 +469,7 @@ Partial Public Class FrmNewPatient
         myFont = New Font("Arial", Integer.Parse(ss(3)), labelFont)
         ' "." and "TEST" act as markers, not footer text, so neither is printed.
         If ss(0) <> "TEST" And ss(0) <> "." Then
-            g.DrawString(ss(0), myFont, pen.Brush, Integer.Parse(ss(1)), CInt(topx))
+            g.DrawString(ss(0), myFont, pen.Brush, Integer.Parse(ss(1)), topx)
         End If
 
     End Sub

@@ -361,8 +361,6 @@ Partial Public Class FrmNewPatient
         Next
 
         posTop = botTopX
-        posLeft = billLeftX
-        posTop = botTopX
         posLeft = botLeftX
         font1.Dispose()
         font1 = New Font("Courier New", 11, FontStyle.Bold)

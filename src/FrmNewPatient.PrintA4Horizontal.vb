@@ -55,32 +55,26 @@ Partial Public Class FrmNewPatient
         f = New Font("Arial", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L2.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Arial", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L3.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Arial", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L4.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Arial", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L5.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Arial", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L6.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Arial", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = tinno.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         ' In this layout the tin line is the only header line in Times New Roman; the others use
         ' Arial.
@@ -89,11 +83,9 @@ Partial Public Class FrmNewPatient
         ' Only part 0 of cst is drawn, near the bottom of the page, at a fixed offset rather than
         ' its stored x and y.
         L7UPR = cst.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L7UPR(4))
         f = New Font("Arial", Integer.Parse(L7UPR(3)), font_sty)
         footerNotesIUpr = footerNotes.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(footerNotesIUpr(4))
         f = New Font("Arial", Integer.Parse(footerNotesIUpr(3)), font_sty)
         ' A footer text of "TEST" draws guide lines at quarter, half and three-quarter width. With
@@ -285,42 +277,34 @@ Partial Public Class FrmNewPatient
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L2.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L3.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L4.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L5.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L1UPR = L6.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
 
         L1UPR = tinno.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L1UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L1UPR(3)), font_sty)
         g.DrawString(L1UPR(0), f, p.Brush, Integer.Parse(L1UPR(1)), Integer.Parse(L1UPR(2)))
         L7UPR = cst.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(L7UPR(4))
         f = New Font("Times New Roman", Integer.Parse(L7UPR(3)), font_sty)
         footerNotesIUpr = footerNotes.Split("$")
-        font_sty = FontStyle.Regular
         font_sty = Integer.Parse(footerNotesIUpr(4))
         f = New Font("Times New Roman", Integer.Parse(footerNotesIUpr(3)), font_sty)
 
@@ -338,7 +322,7 @@ Partial Public Class FrmNewPatient
 
 
         curr_y = billTopX
-        curr_x = billLeftX + 0
+        curr_x = billLeftX
         p.DashStyle = Drawing2D.DashStyle.Solid
         g.DrawLine(p, curr_x, curr_y - 5, pWidth - curr_x, curr_y - 5)
         curr_y = curr_y + 5

@@ -153,7 +153,6 @@ Partial Public Class FrmNewPatient
 
         G.DrawLine(pen, X, Y - 5, Me.pWidth, Y - 5)
         'PRINT BILL GENERAL DATA
-        Y = Y + 0
         mfont.Dispose()
         mfont = New Font("Arial", 10, FontStyle.Regular)
         G.DrawString("Bill No:", mfont, pen.Brush, X + 10, Y + 2)
@@ -191,13 +190,13 @@ Partial Public Class FrmNewPatient
         bshItem1 = Brushes.LightGray
         ' The band runs from billLeftX to pWidth and is 25 units tall, and the header text stays
         ' black on it.
-        G.FillRectangle(bshItem1, X, CInt(Y + 2), Me.pWidth - Me.billLeftX, 25)
+        G.FillRectangle(bshItem1, X, Y + 2, Me.pWidth - Me.billLeftX, 25)
 
         mfont.Dispose()
         mfont = New Font("Arial", 11, FontStyle.Regular)
-        G.DrawString("Sl.No.", mfont, pen.Brush, X + 10, CInt(Y + 7))
-        G.DrawString("Test Details", mfont, pen.Brush, X + 110, CInt(Y + 7))
-        G.DrawString("Rate", mfont, pen.Brush, X + 480, CInt(Y + 7))
+        G.DrawString("Sl.No.", mfont, pen.Brush, X + 10, Y + 7)
+        G.DrawString("Test Details", mfont, pen.Brush, X + 110, Y + 7)
+        G.DrawString("Rate", mfont, pen.Brush, X + 480, Y + 7)
 
         Y = Y + 25
 
@@ -400,7 +399,6 @@ Partial Public Class FrmNewPatient
 
         G.DrawLine(pen, X, Y - 5, Me.pWidth, Y - 5)
         'PRINT BILL GENERAL DATA
-        Y = Y + 0
         mfont = New Font("Arial", 10, FontStyle.Regular)
         G.DrawString("Bill No:", mfont, pen.Brush, X + 10, Y + 2)
         G.DrawString("Ref.Date:", mfont, pen.Brush, X + 440, Y + 2)
@@ -426,7 +424,7 @@ Partial Public Class FrmNewPatient
 
         ' A darker band than in the barcode layout, so the header text is drawn in white.
         bshItem1 = Brushes.Gray
-        G.FillRectangle(bshItem1, X, CInt(Y + 2), Me.pWidth - Me.billLeftX, 20)
+        G.FillRectangle(bshItem1, X, Y + 2, Me.pWidth - Me.billLeftX, 20)
 
         mfont = New Font("Arial", 9, FontStyle.Regular)
         bshItem1 = Brushes.White

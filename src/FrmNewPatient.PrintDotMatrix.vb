@@ -163,7 +163,6 @@ Partial Public Class FrmNewPatient
             y += 25
 
         Next
-        y += 0
         g.DrawLine(blackPen, x - 8, y, pWidth - leftX, y)
 
         fnt = New Font("Arial", 10, FontStyle.Bold)
@@ -354,7 +353,6 @@ Partial Public Class FrmNewPatient
         For j As Integer = i To 3
             y += 15
         Next
-        y += 0
         g.DrawLine(blackPen, x, y, pWidth - leftX, y)
         fnt = New Font("Arial", 9, FontStyle.Bold)
 

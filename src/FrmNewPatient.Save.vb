@@ -129,7 +129,6 @@ Partial Public Class FrmNewPatient
   End Sub
 
   Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-    Dim res As Boolean = True
     If TxtPaid.Text.Trim = "" And TxtPaidBank.Text.Trim = "" Then
       MsgBox("Enter paid amount", MsgBoxStyle.Exclamation, "Save") : TxtPaid.Focus() : Exit Sub
     End If
@@ -183,8 +182,6 @@ Partial Public Class FrmNewPatient
         PDoc.PrinterSettings.PrinterName = prn_name
       End If
     End If
-
-    Dim t As Integer = dt.Rows.Count
 
     ' BtnSave.Text doubles as the mode. "Save" creates a new bill. "Print" reprints a bill
     ' loaded through the ref no.
@@ -288,7 +285,7 @@ Partial Public Class FrmNewPatient
         BtnSMS_Click(sender, e)
         newClick()
 
-      ElseIf ObratecGlobals.billShowPreview = res Then
+      ElseIf ObratecGlobals.billShowPreview = True Then
         Dim preview As New System.Windows.Forms.PrintPreviewDialog
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
         preview.Document = PDoc
@@ -309,7 +306,7 @@ Partial Public Class FrmNewPatient
       'PRINT
       If ObratecGlobals.billShowPreview = False Then
 
-      ElseIf ObratecGlobals.billShowPreview = res Then
+      ElseIf ObratecGlobals.billShowPreview = True Then
         Dim preview As New System.Windows.Forms.PrintPreviewDialog
         PDoc.DocumentName = "Bill:" & TxtRefNo.Text
         preview.Document = PDoc
@@ -394,9 +391,7 @@ Partial Public Class FrmNewPatient
   Private Sub BtnDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDel.Click
     'chk for security
     If CLayer.UserMode <> "Admin" Then
-      Dim a As Boolean
-      a = check("select * from bill_det where scode<>'Nil' and billno='" & SqlText(TxtRefNo.Text) & "'")
-      If a = True Then
+      If check("select * from bill_det where scode<>'Nil' and billno='" & SqlText(TxtRefNo.Text) & "'") Then
         MsgBox("Cancell Not allowed. Some results are already saved." & vbCrLf & "Please contact Admin user", MsgBoxStyle.Exclamation, "Sorry") : Exit Sub
       End If
     End If

@@ -9,15 +9,13 @@ Friend Class ToExcel
         ' at row 10.
         Dim APP As Excel.Application = New Excel.ApplicationClass
         APP.Visible = True
-        Dim WB As Excel.Workbook = APP.Workbooks.Add
+        APP.Workbooks.Add()
         Dim sheet As Excel.Worksheet
         sheet = APP.Worksheets(1)
         sheet.Name = "Invoice"
-        Dim xrow As Integer = 2
-        Dim xcol As Integer = 2
+        Dim xrow As Integer
+        Dim xcol As Integer
         APP.DisplayAlerts = False
-        xrow = 10
-        xcol = 2
 
         Dim cellRange As Excel.Range = sheet.Range("B10", "G10")
         cellRange.Font.Bold = True
@@ -113,15 +111,13 @@ Friend Class ToExcel
     Public Shared Sub exportToExcelSMS(ByVal f As String, ByVal dt As DataTable)
         Dim APP As Excel.Application = New Excel.ApplicationClass
         APP.Visible = True
-        Dim WB As Excel.Workbook = APP.Workbooks.Add
+        APP.Workbooks.Add()
         Dim sheet As Excel.Worksheet
         sheet = APP.Worksheets(1)
         sheet.Name = "Invoice"
-        Dim xrow As Integer = 2
-        Dim xcol As Integer = 2
+        Dim xrow As Integer
+        Dim xcol As Integer
         APP.DisplayAlerts = False
-        xrow = 10
-        xcol = 2
 
         Dim cellRange As Excel.Range = sheet.Range("B10", "H10")
         cellRange.Font.Bold = True
@@ -209,15 +205,13 @@ Friend Class ToExcel
     Public Shared Sub exportToExcelVAT(ByVal f As String, ByVal dt As DataTable)
         Dim APP As New Excel.ApplicationClass
         APP.Visible = True
-        Dim WB As Excel.Workbook = APP.Workbooks.Add
+        APP.Workbooks.Add()
         Dim sheet As Excel.Worksheet
         sheet = APP.Worksheets(1)
         sheet.Name = "Invoice"
-        Dim xrow As Integer = 2
-        Dim xcol As Integer = 2
+        Dim xrow As Integer
+        Dim xcol As Integer
         APP.DisplayAlerts = False
-        xrow = 10
-        xcol = 2
 
         Dim cellRange As Excel.Range = sheet.Range("B10", "J10")
         cellRange.Font.Bold = True
@@ -294,6 +288,5 @@ Friend Class ToExcel
         cellRange.Font.Bold = True
         cellRange.Font.Size = 12
         cellRange.Borders.Color = RGB(0, 0, 0)
-        xrow = xrow + 1
     End Sub
 End Class
