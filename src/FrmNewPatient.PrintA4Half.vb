@@ -347,7 +347,7 @@ Partial Public Class FrmNewPatient
 
         ' Takes at most five rows per page and resumes from curr_row. For example, 12 tests print
         ' as 5, 5 and 2 rows over three pages.
-        For rowno = 1 To 5
+        For rowno = 1 To no_of_rows
             If curr_row <= dt.Rows.Count Then
                 ' Shifts the 1-based curr_row to the 0-based index of the table.
                 r2 = dt.Rows(curr_row - 1)

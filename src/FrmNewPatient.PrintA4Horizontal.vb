@@ -168,14 +168,14 @@ Partial Public Class FrmNewPatient
             curr_row = curr_row + 1
             ' cnt starts at 1 and rises after each row, so the loop stops after five rows. Twelve
             ' tests print as rows 1-5, 6-10 and 11-12 on three pages.
-            If cnt > 5 Then Exit While
+            If cnt > no_of_rows Then Exit While
         End While
         curr_x = billLeftX
         ' Blank space is added for the unused rows so the closing line sits at the same height on
         ' every page. With two rows printed, cnt is 3 and 60 units are added, three empty rows of
         ' 20.
         If cnt <= 5 Then
-            curr_y += (5 - cnt + 1) * 20
+            curr_y += (no_of_rows - cnt + 1) * 20
         End If
         g.DrawLine(p, billLeftX, curr_y + 3, pWidth - billLeftX, curr_y + 3)
         curr_y = curr_y + 5
