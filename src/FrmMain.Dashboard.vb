@@ -385,7 +385,7 @@ x:
     Private Sub BackupToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim fb As New FrmBackup
         ' ShowDialog blocks until the backup form closes, so the patient list reloads only after
-        ' that, picking up any restored data.
+        ' that.
         fb.ShowDialog()
         loadpatients()
     End Sub

@@ -105,7 +105,6 @@ Partial Public Class FrmMain
         LabTotBank.Text = Format(Val(LabRecBank.Text) + Val(LabBillBank.Text), "#0.00")
         LabTotColl.Text = Format(Val(LabTotBColl.Text) + Val(LabTotRColl.Text), "#0.00")
 
-        ' Label26 is also written by xload_backup_data. Whichever runs last sets its text.
         obj = ODBCCLayer.CLayer.getValue("select date_value from datetable where date_type='last_backup'")
         If Not obj Is Nothing Then
             Label26.Text = "Last Back up: " & obj

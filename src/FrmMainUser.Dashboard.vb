@@ -595,7 +595,7 @@ Partial Public Class FrmMainUser
 
     ''' <summary>
     ''' ShowDialog blocks until the backup dialog closes, so the patient list reloads after the
-    ''' backup or restore has finished.
+    ''' backup has finished.
     ''' </summary>
     Private Sub Button8_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Dim ff As New FrmBackup
@@ -613,8 +613,7 @@ Partial Public Class FrmMainUser
         fab.Show()
         ' With no patient row selected, the billing form opens empty and find() is not called.
         If GVRef.CurrentRow IsNot Nothing Then
-            ' The first cell of the current GVRef row is taken as the reference number. The column
-            ' order of GVRef must keep it first.
+            ' The reference number is read from the RefNo column of the current GVRef row.
             fab.TxtRefNo.Text = GVRef.CurrentRow.Cells("RefNo").Value
             fab.find()
         End If

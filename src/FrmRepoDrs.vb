@@ -18,8 +18,8 @@ Public Class FrmRepoDrs
         ' Index 0 is the "Net Collection" entry. doctorwiseStatement shows the per-doctor summary
         ' for it, and Button2 refuses to print it.
         List1.Items.Insert(0, "Net Collection")
-        ' Fires List1_SelectedIndexChanged. The query it runs is replaced by the one triggered at
-        ' 601.
+        ' Fires List1_SelectedIndexChanged. The query it runs is replaced by the one that the
+        ' CmbScheme.SelectedIndex line below triggers.
         List1.SelectedIndex = 0
         Dtp1.Value = Today
         Dtp2.Value = Today
@@ -27,8 +27,8 @@ Public Class FrmRepoDrs
         ' pat_scheme = 'No Scheme' like any other scheme.
         CmbScheme.Items.Insert(0, "View All")
         ' Setting SelectedIndex here fires CmbScheme_SelectedIndexChanged, which reloads the grid
-        ' with today's dates. The earlier load at 597 ran with no scheme selected and the designer
-        ' dates, so this line must stay last.
+        ' with today's dates. The earlier load from List1.SelectedIndex ran with no scheme selected
+        ' and the designer dates, so this line must stay last.
         CmbScheme.SelectedIndex = 0
 
     End Sub
@@ -238,8 +238,8 @@ Public Class FrmRepoDrs
                     str2 = str2 & dt.Rows(Jl).Item(0) & ", "
                     count2 = count2 + 1
                     ' A line break is added after every 12 codes. count1 counts the breaks, and
-                    ' each one adds 12 units of height at 789. For example, 30 codes give count1 =
-                    ' 2 and an advance of 35 + 24 = 59.
+                    ' each one adds 12 units of height to the advance of topM below. For example, 30
+                    ' codes give count1 = 2 and an advance of 35 + 24 = 59.
                     If (count2 >= 12) Then
                         str2 = str2 + vbNewLine
                         count2 = 0

@@ -44,7 +44,7 @@ Partial Public Class FrmResults
             logo1 = "."
         End If
 
-        ' load_res_set runs first because the report is bound to Me.dt on the next line.
+        ' load_res_set fills ctech, ltech and bf, which the footer text objects below take.
         load_res_set()
         Dim crd As LabResMod.RptPdfActive = New LabResMod.RptPdfActive()
         crd.SetDataSource(Me.dt)

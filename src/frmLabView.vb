@@ -60,7 +60,6 @@ Public Class FrmLabView
         End Select
     End Sub
     Public Sub load_BillSummary()
-        'billno,entry_date, pname+','+psex+','+cstr(page)  ,iname,icost,col_lab,dname
         Dim flds As String = "billno,patients.rdate, pname+','+psex+','+cstr(page) As pdet,iname,icost as dueamt,col_lab,dname"
         Dim tabs As String = "patients, bill_det"
         Dim link As String = "patients.refno=bill_det.billno"
@@ -105,7 +104,6 @@ Public Class FrmLabView
         Label3.Text = dt.Rows.Count
     End Sub
     Public Sub load_CollSummary()
-        'refno,edate, pname+','+psex+','+cstr(page)  ,incamt,ahead+' '+ehead
         Dim flds As String = "refno,rdate,edate, pname+'('+psex+','+cstr(page)+')' As pdet,incamt,ahead+' '+ehead as entry_note,ehead"
         Dim tabs As String = "patients, acc_entry"
         Dim link As String = "patients.refno=acc_entry.edesc"
@@ -165,7 +163,6 @@ Public Class FrmLabView
         Label3.Text = dt.Rows.Count
     End Sub
     Public Sub load_DueBillSummary()
-        'refno,pname+','+psex+','+cstr(page)+']'  ,tamt-damt,pamt+bank_amt,rdate
         Dim flds As String = "refno,rdate, pname+','+psex+','+cstr(page) As pdet,tamt-damt as net_amt,pamt+bank_amt as paid_amt,tamt-damt-pamt-bank_amt as bal_amt"
         Dim tabs As String = "patients"
         ' Only bills with something still owed are listed. Example: tamt 1000, damt 100, pamt 500,
