@@ -266,9 +266,7 @@ Public Class FrmLabView
 
     Public Sub print_outWordSummary(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim pagebounds As Rectangle = e.PageBounds
-        Dim dotedPen As Pen = New Pen(Color.Black)
         Dim rs As String
-        dotedPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
 
         Dim r As DataRow
 
@@ -380,9 +378,7 @@ Public Class FrmLabView
     End Sub
     Public Sub print_CollSummary(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim pagebounds As Rectangle = e.PageBounds
-        Dim dotedPen As Pen = New Pen(Color.Black)
         Dim rs As String
-        dotedPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
 
         Dim r As DataRow
 
@@ -481,9 +477,7 @@ Public Class FrmLabView
 
     Public Sub print_DueBillSummary(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim pagebounds As Rectangle = e.PageBounds
-        Dim dotedPen As Pen = New Pen(Color.Black)
         Dim rs As String
-        dotedPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
 
         Dim r As DataRow
 
@@ -547,7 +541,6 @@ Public Class FrmLabView
             rs = Format(Val(r!net_amt), "0.00").PadLeft(10, " ")
             g.DrawString(rs, printFont, Brushes.Black, x, y + 2)
 
-            x = leftX + 540
             x = leftX + 545
             pamt = pamt + Val(r!paid_amt)
             rs = Format(Val(r!paid_amt), "0.00").PadLeft(10, " ")
