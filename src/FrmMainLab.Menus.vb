@@ -33,7 +33,7 @@ Partial Public Class FrmMainLab
             MsgBox("Invald User." & vbCrLf & "This option is not avaolable", MsgBoxStyle.Exclamation, "User")
             Exit Sub
         End If
-        If MsgBox("You are going to clear the data...!" & vbCrLf & "Do you want to continue ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Data Clear") = MsgBoxResult.Yes Then
+        If MsgBox("You are going to clear the data...!" & vbCrLf & "Do you want to continue ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Data Clear") = MsgBoxResult.Yes Then
             Dim f As New FrmDataClear
             f.ShowDialog()
         End If
@@ -55,7 +55,7 @@ Partial Public Class FrmMainLab
             Exit Sub
         End If
         ' FrmDataClear is created only on Yes; No or closing the box leaves the data untouched.
-        If MsgBox("You are going to clear the data...!" & vbCrLf & "Do you want to continue ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Data Clear") = MsgBoxResult.Yes Then
+        If MsgBox("You are going to clear the data...!" & vbCrLf & "Do you want to continue ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Data Clear") = MsgBoxResult.Yes Then
             Dim f As New FrmDataClear
             f.ShowDialog()
         End If

@@ -33,7 +33,7 @@ Partial Public Class FrmResults
         ' trigger a warning, so the user can still send.
         dt = ODBCCLayer.CLayer.getDataTable("select * from QTestResult where refno='" + SqlText(TxtRefNo.Text) + "' and ltrim(tresult)='-'")
         If dt.Rows.Count > 0 Then
-            If MsgBox("Sum rsults are pending." + vbCrLf + "Yet you want to send SMS", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "SMS Alert") = MsgBoxResult.No Then
+            If MsgBox("Sum rsults are pending." + vbCrLf + "Yet you want to send SMS", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SMS Alert") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
@@ -191,7 +191,7 @@ NextBill:
 
         dt = ODBCCLayer.CLayer.getDataTable("select * from QTestResult where refno='" + SqlText(TxtRefNo.Text) + "' and ltrim(tresult)='-'")
         If dt.Rows.Count > 0 Then
-            If MsgBox("Sum rsults are pending." + vbCrLf + "Yet you want to send SMS", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "SMS Alert") = MsgBoxResult.No Then
+            If MsgBox("Sum rsults are pending." + vbCrLf + "Yet you want to send SMS", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SMS Alert") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
