@@ -67,6 +67,20 @@ Public Class FrmResultSett
         End If
     End Sub
 
+    ''' <summary>
+    ''' Adds the settings row when it is missing, so the UPDATE that follows has a row to store into.
+    ''' </summary>
+    Private Sub EnsureRow(ByVal name As String)
+        If Not check("select * from result_settings where item_name=?", name) Then executeUpdate("insert into result_settings (item_name) values (?)", name)
+    End Sub
+
+    ''' <summary>
+    ''' A position as SQL number text: "1,000", which IsNumeric accepts, becomes "1000".
+    ''' </summary>
+    Private Function SqlNumber(ByVal text As String) As String
+        Return CDbl(text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Private Sub ButtSave_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ' Blank lines are saved as one space, so the joined text always keeps three parts.
         If TxtMF1.Text.Trim = "" Then TxtMF1.Text = " "
@@ -93,8 +107,8 @@ Public Class FrmResultSett
         Dim str As String = TxtMF1.Text & "#" & TxtMF2.Text & "#" & TxtMF3.Text
         ' Single quotes are doubled for the string literal. A row missing from the table is
         ' created first so the UPDATE has a row to store into.
-        If Not check("select * from result_settings where item_name=?", "middle_footer") Then executeUpdate("insert into result_settings (item_name) values (?)", "middle_footer")
-        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & CDbl(TxtMFLeft.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtMFTop.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='middle_footer'")
+        EnsureRow("middle_footer")
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & SqlNumber(TxtMFLeft.Text) & ", item_y=" & SqlNumber(TxtMFTop.Text) & " where item_name='middle_footer'")
 
         If TxtRF1.Text.Trim = "" Then TxtRF1.Text = " "
         If TxtRF2.Text.Trim = "" Then TxtRF2.Text = " "
@@ -114,8 +128,8 @@ Public Class FrmResultSett
         End If
 
         str = TxtRF1.Text & "#" & TxtRF2.Text & "#" & TxtRF3.Text
-        If Not check("select * from result_settings where item_name=?", "right_footer") Then executeUpdate("insert into result_settings (item_name) values (?)", "right_footer")
-        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & CDbl(TxtRFLeft.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtRFTop.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='right_footer'")
+        EnsureRow("right_footer")
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & SqlNumber(TxtRFLeft.Text) & ", item_y=" & SqlNumber(TxtRFTop.Text) & " where item_name='right_footer'")
 
         If TxtBF.Text.Trim = "" Then TxtBF.Text = " "
         If Not IsNumeric(TxtBFTop.Text) Then
@@ -132,8 +146,8 @@ Public Class FrmResultSett
         End If
 
         str = TxtBF.Text
-        If Not check("select * from result_settings where item_name=?", "bottom_footer") Then executeUpdate("insert into result_settings (item_name) values (?)", "bottom_footer")
-        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & CDbl(TxtBFLeft.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtBFTop.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='bottom_footer'")
+        EnsureRow("bottom_footer")
+        executeUpdate("update result_settings SET item_text='" & str.Replace("'", "''") & "', item_x=" & SqlNumber(TxtBFLeft.Text) & ", item_y=" & SqlNumber(TxtBFTop.Text) & " where item_name='bottom_footer'")
 
         If Not IsNumeric(TxtHHeight.Text) Then
             errstr = "Invalid Header Height"
@@ -148,8 +162,8 @@ Public Class FrmResultSett
             Exit Sub
         End If
 
-        If Not check("select * from result_settings where item_name=?", "height") Then executeUpdate("insert into result_settings (item_name) values (?)", "height")
-        executeUpdate("update result_settings SET item_x=" & CDbl(TxtHHeight.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", item_y=" & CDbl(TxtFHeight.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where item_name='height'")
+        EnsureRow("height")
+        executeUpdate("update result_settings SET item_x=" & SqlNumber(TxtHHeight.Text) & ", item_y=" & SqlNumber(TxtFHeight.Text) & " where item_name='height'")
 
         MsgBox("Changes have been saved", MsgBoxStyle.Information, "Save")
     End Sub
