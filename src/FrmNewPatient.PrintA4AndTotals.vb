@@ -29,15 +29,15 @@ Partial Public Class FrmNewPatient
             fNote = lRow.Item("fnote")
             LogoString = lRow.Item("logo1")
         Else
-            cName = "THE COMPANY NAME "
-            cAbout = "A description about the company"
-            cAddr1 = "NEAR CENTRAL PARK"
-            cAddr2 = "SAMPLE P.O. SAMPLETOWN-01"
-            cAddr3 = "Ph: 0000 5550100"
-            cAddr4 = "Mob:0000000000"
-            TinNo = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            fNote = "Some Footer Notes Here"
+            cName = "THE COMPANY NAME $250$20$16$1"
+            cAbout = "A description about the company$270$50$10$2"
+            cAddr1 = "NEAR CENTRAL PARK$30$75$9$0"
+            cAddr2 = "SAMPLE P.O. SAMPLETOWN-01$30$92$9$0"
+            cAddr3 = "Ph: 0000 5550100$550$75$9$0"
+            cAddr4 = "Mob:0000000000$550$92$9$0"
+            TinNo = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            fNote = "Some Footer Notes Here$30$520$8$2"
             LogoString = "."
         End If
         Dim labelFont As FontStyle = FontStyle.Regular
@@ -297,15 +297,15 @@ Partial Public Class FrmNewPatient
             fNote = lRow.Item("fnote")
             LogoString = lRow.Item("logo1")
         Else
-            cName = "THE COMPANY NAME "
-            cAbout = "A description about the company"
-            cAddr1 = "NEAR CENTRAL PARK"
-            cAddr2 = "SAMPLE P.O. SAMPLETOWN-01"
-            cAddr3 = "Ph: 0000 5550100"
-            cAddr4 = "Mob:0000000000"
-            TinNo = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            fNote = "Some Footer Notes Here"
+            cName = "THE COMPANY NAME $250$20$16$1"
+            cAbout = "A description about the company$270$50$10$2"
+            cAddr1 = "NEAR CENTRAL PARK$30$75$9$0"
+            cAddr2 = "SAMPLE P.O. SAMPLETOWN-01$30$92$9$0"
+            cAddr3 = "Ph: 0000 5550100$550$75$9$0"
+            cAddr4 = "Mob:0000000000$550$92$9$0"
+            TinNo = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            fNote = "Some Footer Notes Here$30$520$8$2"
             LogoString = "."
         End If
 

@@ -37,15 +37,15 @@ Partial Public Class FrmNewPatient
             fnote = r1("fnote")
             logo1 = r1("logo1")
         Else
-            cname = "THE COMPANY NAME "
-            cabout = "A description about the company"
-            caddr1 = "12 SAMPLE STREET"
-            caddr2 = "SAMPLE TOWN P.O. 000000"
-            caddr3 = "Ph: 0000 5550100"
-            caddr4 = "Mob:0000000000"
-            tinno = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            fnote = "Some Footer Notes Here"
+            cname = "THE COMPANY NAME $250$20$16$1"
+            cabout = "A description about the company$270$50$10$2"
+            caddr1 = "12 SAMPLE STREET$30$75$9$0"
+            caddr2 = "SAMPLE TOWN P.O. 000000$30$92$9$0"
+            caddr3 = "Ph: 0000 5550100$550$75$9$0"
+            caddr4 = "Mob:0000000000$550$92$9$0"
+            tinno = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            fnote = "Some Footer Notes Here$30$520$8$2"
             logo1 = "."
         End If
         Dim fst As FontStyle = FontStyle.Bold
@@ -295,15 +295,15 @@ Partial Public Class FrmNewPatient
             fnote = r1("fnote")
             logo1 = r1("logo1")
         Else
-            cname = "THE COMPANY NAME "
-            cabout = "A description about the company"
-            caddr1 = "12 SAMPLE STREET"
-            caddr2 = "SAMPLE TOWN P.O. 000000"
-            caddr3 = "Ph: 0000 5550100"
-            caddr4 = "Mob:0000000000"
-            tinno = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            fnote = "Some Footer Notes Here"
+            cname = "THE COMPANY NAME $250$20$16$1"
+            cabout = "A description about the company$270$50$10$2"
+            caddr1 = "12 SAMPLE STREET$30$75$9$0"
+            caddr2 = "SAMPLE TOWN P.O. 000000$30$92$9$0"
+            caddr3 = "Ph: 0000 5550100$550$75$9$0"
+            caddr4 = "Mob:0000000000$550$92$9$0"
+            tinno = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            fnote = "Some Footer Notes Here$30$520$8$2"
             logo1 = "."
         End If
         '============ HEADER PART =================

@@ -33,15 +33,15 @@ Partial Public Class FrmNewPatient
             footerNotes = Frow.Item("fnote")
             logo1 = Frow.Item("logo1")
         Else
-            L1 = "THE COMPANY NAME "
-            L2 = "A description about the company"
-            L3 = "NEAR CITY POST OFFICE"
-            L4 = "MAIN STREET P.O. SAMPLETOWN-01"
-            L5 = "Ph: 0000 1234567"
-            L6 = "Mob:9000000001"
-            tinno = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            footerNotes = "Some Footer Notes Here"
+            L1 = "THE COMPANY NAME $250$20$16$1"
+            L2 = "A description about the company$270$50$10$2"
+            L3 = "NEAR CITY POST OFFICE$30$75$9$0"
+            L4 = "MAIN STREET P.O. SAMPLETOWN-01$30$92$9$0"
+            L5 = "Ph: 0000 1234567$550$75$9$0"
+            L6 = "Mob:9000000001$550$92$9$0"
+            tinno = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            footerNotes = "Some Footer Notes Here$30$520$8$2"
             logo1 = "."
         End If
         Dim f As Font
@@ -257,15 +257,15 @@ Partial Public Class FrmNewPatient
             logo1 = Frow.Item("logo1")
 
         Else
-            L1 = "THE COMPANY NAME "
-            L2 = "A description about the company"
-            L3 = "NEAR CITY POST OFFICE"
-            L4 = "MAIN STREET P.O. SAMPLETOWN-01"
-            L5 = "Ph: 0000 1234567"
-            L6 = "Mob:9000000001"
-            tinno = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            footerNotes = "Some Footer Notes Here"
+            L1 = "THE COMPANY NAME $250$20$16$1"
+            L2 = "A description about the company$270$50$10$2"
+            L3 = "NEAR CITY POST OFFICE$30$75$9$0"
+            L4 = "MAIN STREET P.O. SAMPLETOWN-01$30$92$9$0"
+            L5 = "Ph: 0000 1234567$550$75$9$0"
+            L6 = "Mob:9000000001$550$92$9$0"
+            tinno = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            footerNotes = "Some Footer Notes Here$30$520$8$2"
             logo1 = "."
 
         End If

@@ -58,16 +58,16 @@ Partial Public Class FrmNewPatient
             tnote = dr("fnote")
             logo = dr("logo1")
         Else
-            tname = "THE COMPANY NAME "
-            tabout = "A description about the company"
-            taddr1 = "OPPOSITE CITY PARK"
-            taddr2 = "SAMPLE ROAD P.O. SAMPLETOWN-01"
-            taddr3 = "Ph: 0000 0000000"
-            taddr4 = "Mob:0000000000"
-            ttinno = "Tin: 000TIN000"
-            tcst = "CST: 000CST000"
-            tnote = "Some Footer Notes Here"
-            logo = "."
+            tname = "THE COMPANY NAME $250$20$16$1"
+            tabout = "A description about the company$270$50$10$2"
+            taddr1 = "OPPOSITE CITY PARK$30$75$9$0"
+            taddr2 = "SAMPLE ROAD P.O. SAMPLETOWN-01$30$92$9$0"
+            taddr3 = "Ph: 0000 0000000$550$75$9$0"
+            taddr4 = "Mob:0000000000$550$92$9$0"
+            ttinno = "Tin: 000TIN000$30$110$9$0"
+            tcst = "CST: 000CST000$30$400$9$0"
+            tnote = "Some Footer Notes Here$30$520$8$2"
+            logo = ".$30$20"
         End If
 
         ' Only parts 1 and 2 of the logo value, the X and Y, are read. The picture itself always
@@ -334,16 +334,16 @@ Partial Public Class FrmNewPatient
             tnote = dr("fnote")
             logo = dr("logo1")
         Else
-            tname = "THE COMPANY NAME "
-            tabout = "A description about the company"
-            taddr1 = "OPPOSITE CITY PARK"
-            taddr2 = "SAMPLE ROAD P.O. SAMPLETOWN-01"
-            taddr3 = "Ph: 0000 0000000"
-            taddr4 = "Mob:0000000000"
-            ttinno = "Tin: 000TIN000"
-            tcst = "CST: 000CST000"
-            tnote = "Some Footer Notes Here"
-            logo = "."
+            tname = "THE COMPANY NAME $250$20$16$1"
+            tabout = "A description about the company$270$50$10$2"
+            taddr1 = "OPPOSITE CITY PARK$30$75$9$0"
+            taddr2 = "SAMPLE ROAD P.O. SAMPLETOWN-01$30$92$9$0"
+            taddr3 = "Ph: 0000 0000000$550$75$9$0"
+            taddr4 = "Mob:0000000000$550$92$9$0"
+            ttinno = "Tin: 000TIN000$30$110$9$0"
+            tcst = "CST: 000CST000$30$400$9$0"
+            tnote = "Some Footer Notes Here$30$520$8$2"
+            logo = ".$30$20"
         End If
 
         retval = logo.Split("$")

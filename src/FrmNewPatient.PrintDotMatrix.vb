@@ -33,15 +33,15 @@ Partial Public Class FrmNewPatient
             fnote = billinfo.Item("fnote")
             logo = CStr(billinfo.Item("logo1"))
         Else
-            cname = "THE COMPANY NAME "
-            cabout = "A description about the company"
-            caddr1 = "12 MAIN ROAD"
-            caddr2 = "SAMPLE TOWN PIN 000000"
-            caddr3 = "Ph: 000 0000000"
-            caddr4 = "Mob:0000000000"
-            ctax = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            fnote = "Some Footer Notes Here"
+            cname = "THE COMPANY NAME $250$20$16$1"
+            cabout = "A description about the company$270$50$10$2"
+            caddr1 = "12 MAIN ROAD$30$75$9$0"
+            caddr2 = "SAMPLE TOWN PIN 000000$30$92$9$0"
+            caddr3 = "Ph: 000 0000000$550$75$9$0"
+            caddr4 = "Mob:0000000000$550$92$9$0"
+            ctax = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            fnote = "Some Footer Notes Here$30$520$8$2"
             logo = "."
         End If
 
@@ -232,15 +232,15 @@ Partial Public Class FrmNewPatient
             fnote = billinfo.Item("fnote")
             logo = CStr(billinfo.Item("logo1"))
         Else
-            cname = "THE COMPANY NAME "
-            cabout = "A description about the company"
-            caddr1 = "12 MAIN ROAD"
-            caddr2 = "SAMPLE TOWN PIN 000000"
-            caddr3 = "Ph: 000 0000000"
-            caddr4 = "Mob:0000000000"
-            ctax = "Tin: 000TIN000"
-            cst = "CST: 000CST000"
-            fnote = "Some Footer Notes Here"
+            cname = "THE COMPANY NAME $250$20$16$1"
+            cabout = "A description about the company$270$50$10$2"
+            caddr1 = "12 MAIN ROAD$30$75$9$0"
+            caddr2 = "SAMPLE TOWN PIN 000000$30$92$9$0"
+            caddr3 = "Ph: 000 0000000$550$75$9$0"
+            caddr4 = "Mob:0000000000$550$92$9$0"
+            ctax = "Tin: 000TIN000$30$110$9$0"
+            cst = "CST: 000CST000$30$400$9$0"
+            fnote = "Some Footer Notes Here$30$520$8$2"
             logo = "."
         End If
 

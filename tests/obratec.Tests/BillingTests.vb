@@ -245,6 +245,18 @@ Public Class BillingTests
                 Assert.Equal({"bill Bill:" & refno & " T4 Meera Iyer 900", "bill Bill:" & refno & " T4 Meera Iyer 900", "label " & refno & " T4 Meera Iyer", "label " & refno & " T4 Meera Iyer"}, printed)
                 Assert.Equal({"page", "page", "page", "page"}, Previews)
                 Assert.Equal("", boxes.Text)
+
+                ' Without a letterhead row in billtext the bill prints the built-in letterhead.
+                Dim letterhead As DataRow = CLayer.getDataRow("select * from billtext")
+                CLayer.executeUpdate("delete from billtext")
+                Try
+                    dialogs.Then(Of PrintPreviewDialog)(AddressOf Preview)
+                    f.BtnSave.PerformClick()
+                Finally
+                    CLayer.executeUpdate("insert into billtext values(?,?,?,?,?,?,?,?,?,?)", letterhead.ItemArray)
+                End Try
+                Assert.Equal({"page", "page", "page", "page", "page"}, Previews)
+                Assert.Equal("", boxes.Text)
             Finally
                 main.Dispose()
             End Try
