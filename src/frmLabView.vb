@@ -316,7 +316,7 @@ Public Class FrmLabView
 
         Dim dt As DataTable = Dg1.DataSource
         Dim oldDate As String = ""
-        While True
+        While i < dt.Rows.Count
             r = dt.Rows(i)
             x = leftX
             printFont = New Font("Ariel", 10, FontStyle.Regular)
@@ -421,7 +421,7 @@ Public Class FrmLabView
 
         Dim dt As DataTable = dg2.DataSource
         Dim oldDate As String = ""
-        While True
+        While i < dt.Rows.Count
             r = dt.Rows(i)
             x = leftX
             printFont = New Font("Ariel", 9, FontStyle.Regular)
@@ -520,7 +520,7 @@ Public Class FrmLabView
 
         Dim dt As DataTable = DgDueBill.DataSource
         Dim oldDate As String = ""
-        While True
+        While i < dt.Rows.Count
             r = dt.Rows(i)
             x = leftX
             printFont = New Font("Ariel", 10, FontStyle.Regular)

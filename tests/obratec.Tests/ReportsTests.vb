@@ -403,6 +403,10 @@ Public Class ReportsTests
         Assert.Equal("Total: 500.00 (Cash: 400.00,Bank: 100.00)", f.LabFoot.Text)
         f.Cmb1.SelectedIndex = 4
         Assert.Equal({"LabFees(Balance) CASH"}, Col(f.dg2.DataSource, "entry_note"))
+        f.Dtp1.Value = New Date(2042, 6, 1)
+        f.Dtp2.Value = New Date(2042, 6, 2)
+        f.BtnOk.PerformClick()
+        Assert.Contains("END OF REOPRT", Printed(f.BtnPrint, f.PDoc))
     End Sub
 
     <Fact>
@@ -418,6 +422,7 @@ Public Class ReportsTests
         f.Dtp1.Value = New Date(2042, 7, 5)
         f.BtnOk.PerformClick()
         Assert.Equal("0.00", f.LabFoot.Text)
+        Assert.Contains("END OF REOPRT", Printed(f.BtnPrint, f.PDoc))
     End Sub
 
     <Fact>
@@ -434,5 +439,6 @@ Public Class ReportsTests
         f.Dtp1.Value = New Date(2042, 8, 4)
         f.BtnOk.PerformClick()
         Assert.Equal("0.00", f.LabFoot.Text)
+        Assert.Contains("END OF REOPRT", Printed(f.BtnPrint, f.PDoc))
     End Sub
 End Class
