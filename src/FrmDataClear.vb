@@ -13,7 +13,8 @@ Public Class FrmDataClear
             If MsgBox("You are going to clear the data before " & Format(Dtp1.Value, "dd-MMM-yyyy") & " and " & vbCrLf & "Do you want to continue ?", vbQuestion + vbCritical + vbYesNo, "Data Clear") = MsgBoxResult.Yes Then
 
                 ODBCCLayer.CLayer.beginTrans()
-                ODBCCLayer.CLayer.exeUpdate("delete from patient_mas")
+                ' A registered patient stays while a bill after the chosen day carries its id.
+                ODBCCLayer.CLayer.exeUpdate("delete from patient_mas where pid not in (select pid from patients where rdate>=?)", Dtp1.Value.Date.AddDays(1))
                 ' The <= comparison also removes rows dated on the chosen day. A bill's rdate holds the
                 ' time of billing, so its bound is the last second of that day.
                 ODBCCLayer.CLayer.exeUpdate("delete from patients where rdate<=#" & Format(Dtp1.Value, "dd-MMM-yyyy") & " 23:59:59#")

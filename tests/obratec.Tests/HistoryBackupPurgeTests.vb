@@ -183,6 +183,11 @@ Public Class HistoryBackupPurgeTests
         PurgeBill("P10/1", day.AddDays(-1).AddHours(9))
         PurgeBill("P10/2", day.AddHours(18))
         PurgeBill("P10/3", day.AddDays(1).AddHours(8))
+        Dim pid As Integer = CLayer.getValue("select max(pid) from patient_mas") + 1
+        Patient(pid, "P10 Old", "9000001001")
+        Patient(pid + 1, "P10 New", "9000001003")
+        CLayer.executeUpdate("update patients set pid=? where refno='P10/1'", pid)
+        CLayer.executeUpdate("update patients set pid=? where refno='P10/3'", pid + 1)
         Dim mode As String = CLayer.UserMode
         CLayer.UserMode = "Admin"
         Try
@@ -205,6 +210,8 @@ Public Class HistoryBackupPurgeTests
             CLayer.UserMode = mode
         End Try
         Assert.Equal({"P10/3", "P10/3", "P10/3"}, Remaining("P10/%"))
+        Assert.Equal("Mrs.P10 New", CLayer.getValue("select pname from patient_mas where pname like 'Mrs.P10%'"))
+        Assert.Equal(1L, CLng(CLayer.getValue("select count(*) from patient_mas where pname like 'Mrs.P10%'")))
     End Sub
 
     <Theory>
