@@ -41,6 +41,11 @@ Public Class FrmUserSettings
                 Exit Sub
             End If
 
+            ' A non-admin, who is shown no admin in the list, makes no admin and deletes none.
+            If UserMode <> "Admin" AndAlso CmbUMode.Text = "Admin" Then
+                MsgBox("Invald User." & vbCrLf & "This option is not avaolable", MsgBoxStyle.Exclamation, "User")
+                Exit Sub
+            End If
             If (MsgBox("Do you want to save ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Save") = MsgBoxResult.Yes) Then
                 Dim rset = getDataRow("select * From user_mas where uname='" & TxtUName.Text.Replace("'", "''") & "'")
                 If Not rset Is Nothing Then
@@ -117,6 +122,10 @@ Public Class FrmUserSettings
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If UserMode <> "Admin" AndAlso check("select * from user_mas where uname=? and utype='Admin'", TxtUName.Text) Then
+            MsgBox("Invald User." & vbCrLf & "This option is not avaolable", MsgBoxStyle.Exclamation, "User")
+            Exit Sub
+        End If
         If (MsgBox("Do you want to Delete ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete") = MsgBoxResult.Yes) Then
             executeUpdate("delete from user_mas where uname='" & TxtUName.Text.Replace("'", "''") & "'")
             fill()

@@ -298,6 +298,31 @@ Public Class MastersTests
         Assert.Empty(Rows("select * from user_mas where uname='m8New'"))
         Assert.Equal({"Admin|admin|Admin"}, Rows("select * from user_mas where uname='Admin'"))
     End Sub
+
+    <Fact>
+    Public Sub AUserWhoIsNoAdminMakesNoAdminAndDeletesNone()
+        Dim mode As String = CLayer.UserMode
+        CLayer.UserMode = "User"
+        Try
+            Using boxes As New MsgBoxes(), f As New FrmUserSettings
+                f.Show()
+                Assert.DoesNotContain("Admin", f.LstName.Items.Cast(Of String))
+                f.TxtUName.Text = "m8Boss"
+                f.CmbUMode.SelectedItem = "Admin"
+                f.TxtNew.Text = "pw"
+                f.TxtConfirm.Text = "pw"
+                f.Button2.PerformClick()
+                f.TxtUName.Text = "Admin"
+                f.Button3.PerformClick()
+                Dim refused As String = "User: Invald User." & vbCrLf & "This option is not avaolable"
+                Assert.Equal({refused, refused}, boxes.Shown)
+            End Using
+        Finally
+            CLayer.UserMode = mode
+        End Try
+        Assert.Empty(Rows("select * from user_mas where uname='m8Boss'"))
+        Assert.Equal({"Admin|admin|Admin"}, Rows("select * from user_mas where uname='Admin'"))
+    End Sub
 #End Region
 
 #Region "Result settings"
