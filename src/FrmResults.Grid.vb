@@ -182,6 +182,11 @@ Partial Public Class FrmResults
                 Dim fn As String = TxtRefNo.Text.Substring(3) + TxtAddr.Text.Substring(6) + ".pdf"
                 Dim ftpstatus As String
                 ftpstatus = OnlineReports.FtpUploadFile(exportStr, fn)
+                If ftpstatus = "0" Then
+                    Me.Cursor = Cursors.Default
+                    MsgBox("Failed to upload the report", MsgBoxStyle.Critical, "Error")
+                    Exit Sub
+                End If
                 ftpstatus = OnlineReports.resultUrl + "/" + fn
 
                 ' Spaces are written as %20 because the text is placed in a URL query string.

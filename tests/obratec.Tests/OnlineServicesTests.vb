@@ -223,6 +223,26 @@ Public Class OnlineServicesTests
         Assert.Equal(0L, CLng(CLayer.getValue("select up_stat from patients where refno='W9P/2'")))
     End Sub
 
+    <Fact>
+    Public Sub NoWhatsAppLinkIsSentForAReportThatFailedToUpload()
+        ' The upload name starts at the bill number's fourth character: "2/10000.pdf", in a folder
+        ' the FTP server doesn't have.
+        TestData.Bill("W9L2/1", New Date(2032, 4, 7, 10, 0, 0), 0, 100, 0, "W9 Sugar", 100)
+        ResultEntryTests.Results("W9L2/1", 1, ResultEntryTests.Item("W9 Sugar", "W9 Glucose", 1, "Numeric", "mg/dl", "70 - 110"))
+        CLayer.executeUpdate("update test_result set tresult='95' where refno='W9L2/1'")
+        Dim pdf As String = Path.Combine(Path.GetTempPath(), "obratec-W9L2_1-" & Guid.NewGuid().ToString("N") & ".pdf")
+        Try
+            Using boxes As New MsgBoxes(), f As FrmResults = ResultEntryTests.Open("W9L2/1")
+                Using ResultEntryTests.WhenSaving(pdf)
+                    Click(f.BtnLinkWhatsapp)
+                End Using
+                Assert.Equal("Upload: Upload result to server and Send link to WhatsApp?" & vbLf & "Error: Failed to upload the report", boxes.Text)
+            End Using
+        Finally
+            File.Delete(pdf)
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         ToSMS.SENDID = ""
         ToSMS.smsBal = 0
